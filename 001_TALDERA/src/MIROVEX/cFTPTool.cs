@@ -259,7 +259,7 @@ namespace MIROVEX
                 sMsgErreur = ex.Message;
                 // The error appears in a message box only when the TRACE key of section PARAM in
                 // pmsftpmaj.ini reads 1; the default is 0.
-                if (TALDERA.winAPI.ReadIni("PARAM", "TRACE", "0", "pmsftpmaj.ini").Trim() == "1")
+                if (TALDERA.global.ReadIni("PARAM", "TRACE", "0", "pmsftpmaj.ini").Trim() == "1")
                 {
                     MessageBox.Show(sMsgErreur, "WebRequestMethods.Ftp.PrintWorkingDirectory");
                 }
@@ -281,7 +281,7 @@ namespace MIROVEX
                 catch (Exception ex)
                 {
                     sMsgErreur = ex.Message;
-                    if (TALDERA.winAPI.ReadIni("PARAM", "TRACE", "0", "pmsftpmaj.ini").Trim() == "1")
+                    if (TALDERA.global.ReadIni("PARAM", "TRACE", "0", "pmsftpmaj.ini").Trim() == "1")
                     {
                         MessageBox.Show(sMsgErreur, ftpRequest.Method.ToString());
                     }

@@ -8,7 +8,6 @@
  * deductions change sign on the way in, and optional amounts are marked present only when they are
  * non-zero.
  */
-using TALDERA.DAP;
 
 namespace TALDERA
 {

@@ -1,5 +1,5 @@
 /*
- * Copies one year's accounting and office data from a cDataDORLELIO source into the _dap2016
+ * Copies one year's accounting and office data from a cDataPMS source into the _dap2016
  * declaration tree, which this partial class holds as shared state. SetData_v2016 is the single
  * entry point. It writes the header fields directly onto the existing _dap2016 object. It then
  * builds each section again from new objects: volet1 to volet3 under dap, volet4 and volet5 under
@@ -12,7 +12,6 @@ using System;
 using System.Windows.Forms;
 using System.Data;
 using System.Xml.Serialization;
-using O2S.Components.PDF4NET.Drawing;
 
 namespace TALDERA
 {
@@ -28,7 +27,7 @@ namespace TALDERA
         /// half filled. Sections already replaced hold new objects, while later sections still hold
         /// those of the previous call.
         /// </summary>
-        private void SetData_v2016(cDataDORLELIO data)
+        private void SetData_v2016(cDataPMS data)
         {
             // Each date passes through stringToDapDate before it is stored, so every date in the
             // declaration has the string form that helper returns, whatever form the source field

@@ -15,9 +15,7 @@ using System.Data;
 using System.Xml.Schema;
 using System.Xml.Serialization;
 using SELLETIA;
-using o2s.helpers;
 using System.Windows.Forms;
-using o2s.winforms;
 
 namespace TALDERA
 {

@@ -260,8 +260,8 @@ namespace TALDERA
 								// Adds up the six full-time counts. For example, 2+1+0+1+3+4 = 11
 								// gives an error if the entered full-time equivalent is 10, or if
 								// the total head count is below 11.
-								int nTotalEtp = @global.StringToLong(dataCompta.GetFieldValue("notSal_full")) + @global.StringToLong(dataCompta.GetFieldValue("notAssist_full"));
-								nTotalEtp = nTotalEtp + @global.StringToLong(dataCompta.GetFieldValue("notStag_full")) + @global.StringToLong(dataCompta.GetFieldValue("cadre_full")) + @global.StringToLong(dataCompta.GetFieldValue("tech_full")) + @global.StringToLong(dataCompta.GetFieldValue("employe_full"));
+								int nTotalEtp = @global.StringToLong(dataCompta.GetFieldValue("notSal_plein")) + @global.StringToLong(dataCompta.GetFieldValue("notAssist_plein"));
+								nTotalEtp = nTotalEtp + @global.StringToLong(dataCompta.GetFieldValue("notStag_plein")) + @global.StringToLong(dataCompta.GetFieldValue("cadre_plein")) + @global.StringToLong(dataCompta.GetFieldValue("tech_plein")) + @global.StringToLong(dataCompta.GetFieldValue("employe_plein"));
 
 								if (nTotalEtp > dTeTotalEnEquivalentTempsPlein || nTotalEtp > fullTe)
 								{

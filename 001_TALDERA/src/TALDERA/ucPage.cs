@@ -146,9 +146,12 @@ namespace TALDERA
             if (this is ucPageUn) ctlPage = ((ucPageUn)this).panel1;
             if (this is ucPageDeux) ctlPage = ((ucPageDeux)this).ucPageDeuxItemsContainer1;
             if (this is ucPageTrois) ctlPage = ((ucPageTrois)this).panel1;
+            if (this is ucPageTrois_2016) ctlPage = ((ucPageTrois_2016)this).panel1;
+            if (this is ucPageTrois_2017) ctlPage = ((ucPageTrois_2017)this).panel1;
             if (this is ucPageQuatre) ctlPage = ((ucPageQuatre)this).panel1;
             if (this is ucPageCinq) ctlPage = ((ucPageCinq)this).panel1;
             if (this is ucPageSix) ctlPage = ((ucPageSix)this).panel1;
+            if (this is ucPageSix_2016) ctlPage = ((ucPageSix_2016)this).panel1;
             if (this is ucPageSept) ctlPage = ((ucPageSept)this).panel1;
             if (this is ucPageHuit) ctlPage = ((ucPageHuit)this).panel1;
             if (this is ucPageNeuf) ctlPage = ((ucPageNeuf)this).panel1;

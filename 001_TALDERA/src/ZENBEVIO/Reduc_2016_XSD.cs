@@ -1,4 +1,4 @@
-namespace ZENBEVIO {
+namespace TALDERA.ZENBEVIO {
     using System.Xml.Serialization;
 
 

@@ -1,4 +1,4 @@
-namespace ZENBEVIO{
+namespace TALDERA.ZENBEVIO{
     using System.Xml.Serialization;
     
     [System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "2.0.50727.1432")]
