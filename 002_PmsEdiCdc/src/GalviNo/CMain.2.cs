@@ -1,9 +1,9 @@
 using System;
 using System.Web.Services.Protocols;
 using System.Xml.Serialization;
-using GalviNo.WebReference;
+using PmsEdiCdc.WebReference;
 
-namespace GalviNo
+namespace PmsEdiCdc
 {
 	public partial class CMain
 	{

@@ -2,10 +2,10 @@ using System;
 using System.Resources;
 using System.Text;
 using System.Windows.Forms;
-using GalviNo.WebReference100;
+using PmsEdiCdc.WebReference100;
 using System.Xml.Serialization;
 using System.Xml;
-namespace GalviNo
+namespace PmsEdiCdc
 {
     public partial class CMain
     {

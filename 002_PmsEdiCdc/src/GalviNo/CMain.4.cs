@@ -1,16 +1,15 @@
 using System;
 using PlaneteMessageV4;
 using PlaneteParametrageV4;
-using MgsLib;
 using Mangusta.Tokens;
-using GalviNo.WebReference;
-using GalviNo.WebReference85;
-using GalviNo.WebReference90;
-using GalviNo.WebReference100;
-using GalviNo.WebReference11;
+using PmsEdiCdc.WebReference;
+using PmsEdiCdc.WebReference85;
+using PmsEdiCdc.WebReference90;
+using PmsEdiCdc.WebReference100;
+using PmsEdiCdc.WebReference11;
 
 
-namespace GalviNo
+namespace PmsEdiCdc
 {
     public partial class CMain
     {

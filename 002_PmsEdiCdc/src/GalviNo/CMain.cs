@@ -9,41 +9,40 @@ using System.Xml.Schema;
 using System.Xml.Serialization;
 using System.Windows.Forms;
 using System.Web.Services;
-using CHILKATFTPLib;   // FTP
 using Mangusta.Tokens; // SecurePGP
 using System.Web.Services.Protocols;
 using Encoding = System.Text.Encoding;
 
-namespace GalviNo
+namespace PmsEdiCdc
 {
     public partial class CMain
     {
         private static string execValidation90(string sCodeOp, string fNameTxt)
         {
             // Celle-ci porte le nom du web service
-            WebReference90.tVIREMENT virt = new GalviNo.WebReference90.tVIREMENT();
-            WebReference90.tDEM demopere = new GalviNo.WebReference90.tDEM();
+            WebReference90.tVIREMENT virt = new PmsEdiCdc.WebReference90.tVIREMENT();
+            WebReference90.tDEM demopere = new PmsEdiCdc.WebReference90.tDEM();
             // Gestion du client du service web
-            WebReference90.bValidationVirementBind bValidationVir = new GalviNo.WebReference90.bValidationVirementBind();
-            WebReference90.bValidationVirementMultiBind bValidationVirMulti = new GalviNo.WebReference90.bValidationVirementMultiBind();
+            WebReference90.bValidationVirementBind bValidationVir = new PmsEdiCdc.WebReference90.bValidationVirementBind();
+            WebReference90.bValidationVirementMultiBind bValidationVirMulti = new PmsEdiCdc.WebReference90.bValidationVirementMultiBind();
             if (sCodeOp == "VRTMULTI")
             {
-                bValidationVirMulti.ENTETE = new GalviNo.WebReference90.tENTETE();
+                bValidationVirMulti.ENTETE = new PmsEdiCdc.WebReference90.tENTETE();
                 InitEntete90(bValidationVirMulti.ENTETE);
             }
             else
             {
-                bValidationVir.ENTETE = new GalviNo.WebReference90.tENTETE();
+                bValidationVir.ENTETE = new PmsEdiCdc.WebReference90.tENTETE();
                 InitEntete90(bValidationVir.ENTETE);
             }
-            WebReference90.bAvisOpereBind bAvisOpere = new GalviNo.WebReference90.bAvisOpereBind();
-            bAvisOpere.ENTETE = new GalviNo.WebReference90.tENTETE();
+            WebReference90.bAvisOpereBind bAvisOpere = new PmsEdiCdc.WebReference90.bAvisOpereBind();
+            bAvisOpere.ENTETE = new PmsEdiCdc.WebReference90.tENTETE();
             InitEntete90(bAvisOpere.ENTETE);
-            WebReference90.bAvisReceptionBind bAvisRecept = new GalviNo.WebReference90.bAvisReceptionBind();
-            bAvisRecept.ENTETE = new GalviNo.WebReference90.tENTETE();
+            WebReference90.bAvisReceptionBind bAvisRecept = new PmsEdiCdc.WebReference90.bAvisReceptionBind();
+            bAvisRecept.ENTETE = new PmsEdiCdc.WebReference90.tENTETE();
             InitEntete90(bAvisRecept.ENTETE);
-            WebReference90.tAVOPERE avisopere = new GalviNo.WebReference90.tAVOPERE();
-            WebReference90.tMSG ToutPourLArch = new GalviNo.WebReference90.tMSG();
+            WebReference90.tAVOPERE avisopere = new PmsEdiCdc.WebReference90.tAVOPERE();
+            WebReference90.tMSG ToutPourLArch = new PmsEdiCdc.WebReference90.tMSG();
             bool blExec = true;
             string sRetour = "";
             string NomFichierAO = fNameTxt.Substring(0, fNameTxt.Length - 4) + "-AO.xml";
@@ -61,14 +60,14 @@ namespace GalviNo
             else
             {
                 // Structure de la demande de l'avis d'opéré 
-                demopere.INFODEM = new GalviNo.WebReference90.tDEMINFODEM();
+                demopere.INFODEM = new PmsEdiCdc.WebReference90.tDEMINFODEM();
                 demopere.INFODEM.IDDEM = WebReference90.tDEMINFODEMIDDEM.Item30;
                 demopere.INFODEM.TYPEDEM = WebReference90.tDEMINFODEMTYPEDEM.AO;
-                demopere.REFDEM = new GalviNo.WebReference90.tDEMCLEDEM[1];
-                demopere.REFDEM[0] = new GalviNo.WebReference90.tDEMCLEDEM();
+                demopere.REFDEM = new PmsEdiCdc.WebReference90.tDEMCLEDEM[1];
+                demopere.REFDEM[0] = new PmsEdiCdc.WebReference90.tDEMCLEDEM();
                 demopere.REFDEM[0].TYPECLEDEM = WebReference90.tDEMCLEDEMTYPECLEDEM.RefVirement;
                 demopere.REFDEM[0].NOMCLEDEM = "REFVIRT";
-                demopere.REFDEM[0].VCLEDEM = new GalviNo.WebReference90.tDEMCLEDEMVCLEDEM();
+                demopere.REFDEM[0].VCLEDEM = new PmsEdiCdc.WebReference90.tDEMCLEDEMVCLEDEM();
                 demopere.REFDEM[0].VCLEDEM.REFVIRT = new WebReference90.tREFVIRT();
                 SetTxtToRefVirt90(fNameTxt, demopere.REFDEM[0].VCLEDEM.REFVIRT);
                 XmlSerializer xs = new XmlSerializer(typeof(WebReference90.tDEM));
@@ -170,7 +169,7 @@ namespace GalviNo
                 {
                     sRetour = "ERR";
                     CGlobal.WriteIni("EXE", "EXEERR", sCodeOp + " : L'avis d'opéré reçu ne contient pas de message", fNameTxt);
-                    CGlobal.WriteIni("EXE", "ERRCLASS", "GalviNo", fNameTxt);
+                    CGlobal.WriteIni("EXE", "ERRCLASS", "PmsEdiCdc", fNameTxt);
                     blExec = true;
                 }
                 else
@@ -179,7 +178,7 @@ namespace GalviNo
                     {
                         sRetour = "ERR";
                         CGlobal.WriteIni("EXE", "EXEERR", sCodeOp + " : L'avis d'opéré reçu ne contient pas de message", fNameTxt);
-                        CGlobal.WriteIni("EXE", "ERRCLASS", "GalviNo", fNameTxt);
+                        CGlobal.WriteIni("EXE", "ERRCLASS", "PmsEdiCdc", fNameTxt);
                         blExec = true;
                     }
                 }
@@ -200,24 +199,24 @@ namespace GalviNo
                     if (TypeOp != "ERR")
                     {
                         // Création de l'avis de reception	
-                        WebReference90.tMSGINFOMSG INFOMSG = new GalviNo.WebReference90.tMSGINFOMSG();
+                        WebReference90.tMSGINFOMSG INFOMSG = new PmsEdiCdc.WebReference90.tMSGINFOMSG();
                         INFOMSG.TYPEMSG = WebReference90.tMSGINFOMSGTYPEMSG.ARV;
                         INFOMSG.IDMSG = "800";
                         INFOMSG.LIBMSG = "";
                         INFOMSG.CPLMSG = "";
-                        ToutPourLArch.INFOMSG = new GalviNo.WebReference90.tMSGINFOMSG[1];
+                        ToutPourLArch.INFOMSG = new PmsEdiCdc.WebReference90.tMSGINFOMSG[1];
                         ToutPourLArch.INFOMSG.SetValue(INFOMSG, 0);
-                        WebReference90.tMSGCLEMSG RefMsg = new GalviNo.WebReference90.tMSGCLEMSG();
-                        ToutPourLArch.REFMSG = new GalviNo.WebReference90.tMSGCLEMSG[2];
-                        ToutPourLArch.REFMSG[0] = new GalviNo.WebReference90.tMSGCLEMSG();
+                        WebReference90.tMSGCLEMSG RefMsg = new PmsEdiCdc.WebReference90.tMSGCLEMSG();
+                        ToutPourLArch.REFMSG = new PmsEdiCdc.WebReference90.tMSGCLEMSG[2];
+                        ToutPourLArch.REFMSG[0] = new PmsEdiCdc.WebReference90.tMSGCLEMSG();
                         ToutPourLArch.REFMSG[0].NOMCLEMSG = "reponse";
                         ToutPourLArch.REFMSG[0].TYPECLEMSG = WebReference90.tMSGCLEMSGTYPECLEMSG.Alphanumerique;
-                        ToutPourLArch.REFMSG[0].VCLEMSG = new GalviNo.WebReference90.tMSGCLEMSGVCLEMSG();
+                        ToutPourLArch.REFMSG[0].VCLEMSG = new PmsEdiCdc.WebReference90.tMSGCLEMSGVCLEMSG();
                         ToutPourLArch.REFMSG[0].VCLEMSG.Chaine = "OK";
-                        ToutPourLArch.REFMSG[1] = new GalviNo.WebReference90.tMSGCLEMSG();
+                        ToutPourLArch.REFMSG[1] = new PmsEdiCdc.WebReference90.tMSGCLEMSG();
                         ToutPourLArch.REFMSG[1].NOMCLEMSG = "RefVirt";
                         ToutPourLArch.REFMSG[1].TYPECLEMSG = WebReference90.tMSGCLEMSGTYPECLEMSG.Complexe;
-                        ToutPourLArch.REFMSG[1].VCLEMSG = new GalviNo.WebReference90.tMSGCLEMSGVCLEMSG();
+                        ToutPourLArch.REFMSG[1].VCLEMSG = new PmsEdiCdc.WebReference90.tMSGCLEMSGVCLEMSG();
                         ToutPourLArch.REFMSG[1].VCLEMSG.REFVIRT = avisopere.VIREMENT.REFVIRT;
                         string xmlfilename = fNameTxt;
                         if (xmlfilename.ToUpper().EndsWith(".TXT"))
@@ -235,7 +234,7 @@ namespace GalviNo
                         }
                         catch (System.Exception ex)
                         {
-                            MessageBox.Show(ex.Message, "GalviNo - Service web : AVISRECEPTION");
+                            MessageBox.Show(ex.Message, "PmsEdiCdc - Service web : AVISRECEPTION");
                         }
                         execAOSave90(avisopere, fNameTxt);
                     }
@@ -247,29 +246,29 @@ namespace GalviNo
         private static string execValidation100(string sCodeOp, string fNameTxt)
         {
             // Celle-ci porte le nom du web service
-            WebReference100.tVIREMENT virt = new GalviNo.WebReference100.tVIREMENT();
-            WebReference100.tDEM demopere = new GalviNo.WebReference100.tDEM();
+            WebReference100.tVIREMENT virt = new PmsEdiCdc.WebReference100.tVIREMENT();
+            WebReference100.tDEM demopere = new PmsEdiCdc.WebReference100.tDEM();
             // Gestion du client du service web
-            WebReference100.bValidationVirementBind bValidationVir = new GalviNo.WebReference100.bValidationVirementBind();
-            WebReference100.bValidationVirementMultiBind bValidationVirMulti = new GalviNo.WebReference100.bValidationVirementMultiBind();
+            WebReference100.bValidationVirementBind bValidationVir = new PmsEdiCdc.WebReference100.bValidationVirementBind();
+            WebReference100.bValidationVirementMultiBind bValidationVirMulti = new PmsEdiCdc.WebReference100.bValidationVirementMultiBind();
             if (sCodeOp == "VRTMULTI")
             {
-                bValidationVirMulti.ENTETE = new GalviNo.WebReference100.tENTETE();
+                bValidationVirMulti.ENTETE = new PmsEdiCdc.WebReference100.tENTETE();
                 InitEntete100(bValidationVirMulti.ENTETE);
             }
             else
             {
-                bValidationVir.ENTETE = new GalviNo.WebReference100.tENTETE();
+                bValidationVir.ENTETE = new PmsEdiCdc.WebReference100.tENTETE();
                 InitEntete100(bValidationVir.ENTETE);
             }
-            WebReference100.bAvisOpereBind bAvisOpere = new GalviNo.WebReference100.bAvisOpereBind();
-            bAvisOpere.ENTETE = new GalviNo.WebReference100.tENTETE();
+            WebReference100.bAvisOpereBind bAvisOpere = new PmsEdiCdc.WebReference100.bAvisOpereBind();
+            bAvisOpere.ENTETE = new PmsEdiCdc.WebReference100.tENTETE();
             InitEntete100(bAvisOpere.ENTETE);
-            WebReference100.bAvisReceptionBind bAvisRecept = new GalviNo.WebReference100.bAvisReceptionBind();
-            bAvisRecept.ENTETE = new GalviNo.WebReference100.tENTETE();
+            WebReference100.bAvisReceptionBind bAvisRecept = new PmsEdiCdc.WebReference100.bAvisReceptionBind();
+            bAvisRecept.ENTETE = new PmsEdiCdc.WebReference100.tENTETE();
             InitEntete100(bAvisRecept.ENTETE);
-            WebReference100.tAVOPERE avisopere = new GalviNo.WebReference100.tAVOPERE();
-            WebReference100.tMSG ToutPourLArch = new GalviNo.WebReference100.tMSG();
+            WebReference100.tAVOPERE avisopere = new PmsEdiCdc.WebReference100.tAVOPERE();
+            WebReference100.tMSG ToutPourLArch = new PmsEdiCdc.WebReference100.tMSG();
             bool blExec = true;
             string sRetour = "";
             string NomFichierAO = fNameTxt.Substring(0, fNameTxt.Length - 4) + "-AO.xml";
@@ -287,14 +286,14 @@ namespace GalviNo
             else
             {
                 // Structure de la demande de l'avis d'opéré 
-                demopere.INFODEM = new GalviNo.WebReference100.tDEMINFODEM();
+                demopere.INFODEM = new PmsEdiCdc.WebReference100.tDEMINFODEM();
                 demopere.INFODEM.IDDEM = WebReference100.tDEMINFODEMIDDEM.Item30;
                 demopere.INFODEM.TYPEDEM = WebReference100.tDEMINFODEMTYPEDEM.AO;
-                demopere.REFDEM = new GalviNo.WebReference100.tDEMCLEDEM[1];
-                demopere.REFDEM[0] = new GalviNo.WebReference100.tDEMCLEDEM();
+                demopere.REFDEM = new PmsEdiCdc.WebReference100.tDEMCLEDEM[1];
+                demopere.REFDEM[0] = new PmsEdiCdc.WebReference100.tDEMCLEDEM();
                 demopere.REFDEM[0].TYPECLEDEM = WebReference100.tDEMCLEDEMTYPECLEDEM.RefVirement;
                 demopere.REFDEM[0].NOMCLEDEM = "REFVIRT";
-                demopere.REFDEM[0].VCLEDEM = new GalviNo.WebReference100.tDEMCLEDEMVCLEDEM();
+                demopere.REFDEM[0].VCLEDEM = new PmsEdiCdc.WebReference100.tDEMCLEDEMVCLEDEM();
                 demopere.REFDEM[0].VCLEDEM.REFVIRT = new WebReference100.tREFVIRT();
                 SetTxtToRefVirt100(fNameTxt, demopere.REFDEM[0].VCLEDEM.REFVIRT);
                 XmlSerializer xs = new XmlSerializer(typeof(WebReference100.tDEM));
@@ -396,7 +395,7 @@ namespace GalviNo
                 {
                     sRetour = "ERR";
                     CGlobal.WriteIni("EXE", "EXEERR", sCodeOp + " : L'avis d'opéré reçu ne contient pas de message", fNameTxt);
-                    CGlobal.WriteIni("EXE", "ERRCLASS", "GalviNo", fNameTxt);
+                    CGlobal.WriteIni("EXE", "ERRCLASS", "PmsEdiCdc", fNameTxt);
                     blExec = true;
                 }
                 else
@@ -405,7 +404,7 @@ namespace GalviNo
                     {
                         sRetour = "ERR";
                         CGlobal.WriteIni("EXE", "EXEERR", sCodeOp + " : L'avis d'opéré reçu ne contient pas de message", fNameTxt);
-                        CGlobal.WriteIni("EXE", "ERRCLASS", "GalviNo", fNameTxt);
+                        CGlobal.WriteIni("EXE", "ERRCLASS", "PmsEdiCdc", fNameTxt);
                         blExec = true;
                     }
                 }
@@ -426,24 +425,24 @@ namespace GalviNo
                     if (TypeOp != "ERR")
                     {
                         // Création de l'avis de reception	
-                        WebReference100.tMSGINFOMSG INFOMSG = new GalviNo.WebReference100.tMSGINFOMSG();
+                        WebReference100.tMSGINFOMSG INFOMSG = new PmsEdiCdc.WebReference100.tMSGINFOMSG();
                         INFOMSG.TYPEMSG = WebReference100.tMSGINFOMSGTYPEMSG.ARV;
                         INFOMSG.IDMSG = "800";
                         INFOMSG.LIBMSG = "";
                         INFOMSG.CPLMSG = "";
-                        ToutPourLArch.INFOMSG = new GalviNo.WebReference100.tMSGINFOMSG[1];
+                        ToutPourLArch.INFOMSG = new PmsEdiCdc.WebReference100.tMSGINFOMSG[1];
                         ToutPourLArch.INFOMSG.SetValue(INFOMSG, 0);
-                        WebReference100.tMSGCLEMSG RefMsg = new GalviNo.WebReference100.tMSGCLEMSG();
-                        ToutPourLArch.REFMSG = new GalviNo.WebReference100.tMSGCLEMSG[2];
-                        ToutPourLArch.REFMSG[0] = new GalviNo.WebReference100.tMSGCLEMSG();
+                        WebReference100.tMSGCLEMSG RefMsg = new PmsEdiCdc.WebReference100.tMSGCLEMSG();
+                        ToutPourLArch.REFMSG = new PmsEdiCdc.WebReference100.tMSGCLEMSG[2];
+                        ToutPourLArch.REFMSG[0] = new PmsEdiCdc.WebReference100.tMSGCLEMSG();
                         ToutPourLArch.REFMSG[0].NOMCLEMSG = "reponse";
                         ToutPourLArch.REFMSG[0].TYPECLEMSG = WebReference100.tMSGCLEMSGTYPECLEMSG.Alphanumerique;
-                        ToutPourLArch.REFMSG[0].VCLEMSG = new GalviNo.WebReference100.tMSGCLEMSGVCLEMSG();
+                        ToutPourLArch.REFMSG[0].VCLEMSG = new PmsEdiCdc.WebReference100.tMSGCLEMSGVCLEMSG();
                         ToutPourLArch.REFMSG[0].VCLEMSG.Chaine = "OK";
-                        ToutPourLArch.REFMSG[1] = new GalviNo.WebReference100.tMSGCLEMSG();
+                        ToutPourLArch.REFMSG[1] = new PmsEdiCdc.WebReference100.tMSGCLEMSG();
                         ToutPourLArch.REFMSG[1].NOMCLEMSG = "RefVirt";
                         ToutPourLArch.REFMSG[1].TYPECLEMSG = WebReference100.tMSGCLEMSGTYPECLEMSG.Complexe;
-                        ToutPourLArch.REFMSG[1].VCLEMSG = new GalviNo.WebReference100.tMSGCLEMSGVCLEMSG();
+                        ToutPourLArch.REFMSG[1].VCLEMSG = new PmsEdiCdc.WebReference100.tMSGCLEMSGVCLEMSG();
                         ToutPourLArch.REFMSG[1].VCLEMSG.REFVIRT = avisopere.VIREMENT.REFVIRT;
                         string xmlfilename = fNameTxt;
                         if (xmlfilename.ToUpper().EndsWith(".TXT"))
@@ -461,7 +460,7 @@ namespace GalviNo
                         }
                         catch (System.Exception ex)
                         {
-                            MessageBox.Show(ex.Message, "GalviNo - Service web : AVISRECEPTION");
+                            MessageBox.Show(ex.Message, "PmsEdiCdc - Service web : AVISRECEPTION");
                         }
                         execAOSave100(avisopere, fNameTxt);
                     }

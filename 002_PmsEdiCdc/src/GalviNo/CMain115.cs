@@ -5,7 +5,7 @@ using System.Text;
 using System.Web.Services;
 
 
-namespace GalviNo
+namespace PmsEdiCdc
 {
 	/// <summary>
 	/// Description résumée de CMain.
@@ -35,7 +35,7 @@ namespace GalviNo
             SetXmlValue( ref s, CGlobal.ReadIni( "VIREMENT", "DEVISE" , "EUR", fNameIn ) );  
             o_VIRT.DEVISE = s;
             o_VIRT.ORIGINE = new WebReference115.tVIREMENTORIGINE();
-            o_VIRT.ORIGINE.CPTO = new GalviNo.WebReference115.tCPT();
+            o_VIRT.ORIGINE.CPTO = new PmsEdiCdc.WebReference115.tCPT();
             SetXmlValue( ref s, CGlobal.ReadIni( "ORIGINE", "BBAN" , "", fNameIn ) );      
             o_VIRT.ORIGINE.CPTO.BBAN = s;
             SetXmlValue( ref s, CGlobal.ReadIni( "ORIGINE", "CBQ" , "", fNameIn ) );      
@@ -273,7 +273,7 @@ namespace GalviNo
             SetXmlValue( ref s, CGlobal.ReadIni( "VIREMENT", "DEVISE" , "EUR", fNameIn ) );  
             o_VIRT.DEVISE = s;
             o_VIRT.ORIGINE = new WebReference120.tVIREMENTORIGINE();
-            o_VIRT.ORIGINE.CPTO = new GalviNo.WebReference120.tCPT();
+            o_VIRT.ORIGINE.CPTO = new PmsEdiCdc.WebReference120.tCPT();
             SetXmlValue( ref s, CGlobal.ReadIni( "ORIGINE", "BBAN" , "", fNameIn ) );      
             o_VIRT.ORIGINE.CPTO.BBAN = s;
             SetXmlValue( ref s, CGlobal.ReadIni( "ORIGINE", "CBQ" , "", fNameIn ) );      

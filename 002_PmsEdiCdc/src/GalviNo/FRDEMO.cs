@@ -10,7 +10,7 @@ using System.Drawing;
 
 #endregion
 
-namespace GalviNo
+namespace PmsEdiCdc
 {
     public class frDEMO : System.Windows.Forms.Form
     {
@@ -211,8 +211,8 @@ namespace GalviNo
         private void InitializeComponent()
         {
             this.components = new System.ComponentModel.Container();
-            System.Resources.ComponentResourceManager resources =
-                new System.Resources.ComponentResourceManager(typeof (frDEMO));
+            System.ComponentModel.ComponentResourceManager resources =
+                new System.ComponentModel.ComponentResourceManager(typeof (frDEMO));
             this.imageList1 = new System.Windows.Forms.ImageList(this.components);
             this.panel3 = new System.Windows.Forms.Panel();
             this.panelVERIFIBAN = new System.Windows.Forms.Panel();
@@ -1776,22 +1776,22 @@ namespace GalviNo
                         switch (CMain.sVersionCDC)
                         {
                             case "8.4": // ------------------------------------------------------------------------------------------------
-                                GalviNo.WebReference.tAVOPERE oAv = new GalviNo.WebReference.tAVOPERE();
+                                PmsEdiCdc.WebReference.tAVOPERE oAv = new PmsEdiCdc.WebReference.tAVOPERE();
                                 StreamReader stream = new StreamReader(CMain.TxtToXml(sCodeOp, fNameResult));
-                                XmlSerializer ser = new XmlSerializer(typeof (GalviNo.WebReference.tVIREMENT));
-                                oAv.VIREMENT = (GalviNo.WebReference.tVIREMENT) ser.Deserialize(stream);
+                                XmlSerializer ser = new XmlSerializer(typeof (PmsEdiCdc.WebReference.tVIREMENT));
+                                oAv.VIREMENT = (PmsEdiCdc.WebReference.tVIREMENT) ser.Deserialize(stream);
                                 stream.Close();
 
-                                oAv.MSG = new GalviNo.WebReference.tMSG[1];
-                                oAv.MSG[0] = new GalviNo.WebReference.tMSG();
-                                oAv.MSG[0].INFOMSG = new GalviNo.WebReference.tMSGINFOMSG[1];
-                                oAv.MSG[0].INFOMSG[0] = new GalviNo.WebReference.tMSGINFOMSG();
-                                oAv.MSG[0].INFOMSG[0].TYPEMSG = GalviNo.WebReference.tMSGINFOMSGTYPEMSG.AO;
+                                oAv.MSG = new PmsEdiCdc.WebReference.tMSG[1];
+                                oAv.MSG[0] = new PmsEdiCdc.WebReference.tMSG();
+                                oAv.MSG[0].INFOMSG = new PmsEdiCdc.WebReference.tMSGINFOMSG[1];
+                                oAv.MSG[0].INFOMSG[0] = new PmsEdiCdc.WebReference.tMSGINFOMSG();
+                                oAv.MSG[0].INFOMSG[0].TYPEMSG = PmsEdiCdc.WebReference.tMSGINFOMSGTYPEMSG.AO;
 
                                 oAv.VIREMENT.REFVIRT.ETATSpecified = true;
                                 if (radioButton4.Checked)
                                 {
-                                    oAv.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference.tREFVIRTETAT.OK;
+                                    oAv.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference.tREFVIRTETAT.OK;
 
                                     oAv.MSG[0].INFOMSG[0].IDMSG = "1500";
                                     oAv.MSG[0].INFOMSG[0].LIBMSG = "OK : Votre ordre a bien été pris en charge";
@@ -1806,7 +1806,7 @@ namespace GalviNo
                                 }
                                 if (radioButton5.Checked)
                                 {
-                                    oAv.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference.tREFVIRTETAT.KO;
+                                    oAv.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference.tREFVIRTETAT.KO;
 
                                     oAv.MSG[0].INFOMSG[0].IDMSG = "1510";
                                     oAv.MSG[0].INFOMSG[0].LIBMSG = "KO : Votre ordre a été refusé";
@@ -1814,7 +1814,7 @@ namespace GalviNo
                                 }
                                 if (radioButton6.Checked)
                                 {
-                                    oAv.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference.tREFVIRTETAT.AT;
+                                    oAv.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference.tREFVIRTETAT.AT;
 
                                     oAv.MSG[0].INFOMSG[0].IDMSG = "1530";
                                     oAv.MSG[0].INFOMSG[0].LIBMSG = "AT : Votre ordre est en attente de traitement";
@@ -1822,7 +1822,7 @@ namespace GalviNo
                                 }
                                 if (radioButton7.Checked)
                                 {
-                                    oAv.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference.tREFVIRTETAT.BA;
+                                    oAv.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference.tREFVIRTETAT.BA;
 
                                     oAv.MSG[0].INFOMSG[0].IDMSG = "1520";
                                     oAv.MSG[0].INFOMSG[0].LIBMSG = "BA : Votre ordre est en base alerte";
@@ -1876,7 +1876,7 @@ namespace GalviNo
                                 string file = fNameResult.Substring(0, fNameResult.Length - 4) + "-AO.xml";
                                 System.IO.Stream oStm = new FileStream(file, FileMode.Create);
                                 XmlTextWriter oXmlText = new XmlTextWriter(oStm, new UTF8Encoding());
-                                XmlSerializer oSerializer = new XmlSerializer(typeof (GalviNo.WebReference.tAVOPERE));
+                                XmlSerializer oSerializer = new XmlSerializer(typeof (PmsEdiCdc.WebReference.tAVOPERE));
                                 oSerializer.Serialize(oXmlText, oAv);
                                 oXmlText.Close();
                                 CMain.ReplaceTextFile(file, "tAVOPERE", "AVOPERE");
@@ -1886,22 +1886,22 @@ namespace GalviNo
                                 break;
 
                             case "8.5": // ------------------------------------------------------------------------------------------------
-                                GalviNo.WebReference85.tAVOPERE oAv85 = new GalviNo.WebReference85.tAVOPERE();
+                                PmsEdiCdc.WebReference85.tAVOPERE oAv85 = new PmsEdiCdc.WebReference85.tAVOPERE();
                                 StreamReader stream85 = new StreamReader(CMain.TxtToXml(sCodeOp, fNameResult));
-                                XmlSerializer ser85 = new XmlSerializer(typeof (GalviNo.WebReference85.tVIREMENT));
-                                oAv85.VIREMENT = (GalviNo.WebReference85.tVIREMENT) ser85.Deserialize(stream85);
+                                XmlSerializer ser85 = new XmlSerializer(typeof (PmsEdiCdc.WebReference85.tVIREMENT));
+                                oAv85.VIREMENT = (PmsEdiCdc.WebReference85.tVIREMENT) ser85.Deserialize(stream85);
                                 stream85.Close();
 
-                                oAv85.MSG = new GalviNo.WebReference85.tMSG[1];
-                                oAv85.MSG[0] = new GalviNo.WebReference85.tMSG();
-                                oAv85.MSG[0].INFOMSG = new GalviNo.WebReference85.tMSGINFOMSG[1];
-                                oAv85.MSG[0].INFOMSG[0] = new GalviNo.WebReference85.tMSGINFOMSG();
-                                oAv85.MSG[0].INFOMSG[0].TYPEMSG = GalviNo.WebReference85.tMSGINFOMSGTYPEMSG.AO;
+                                oAv85.MSG = new PmsEdiCdc.WebReference85.tMSG[1];
+                                oAv85.MSG[0] = new PmsEdiCdc.WebReference85.tMSG();
+                                oAv85.MSG[0].INFOMSG = new PmsEdiCdc.WebReference85.tMSGINFOMSG[1];
+                                oAv85.MSG[0].INFOMSG[0] = new PmsEdiCdc.WebReference85.tMSGINFOMSG();
+                                oAv85.MSG[0].INFOMSG[0].TYPEMSG = PmsEdiCdc.WebReference85.tMSGINFOMSGTYPEMSG.AO;
 
                                 oAv85.VIREMENT.REFVIRT.ETATSpecified = true;
                                 if (radioButton4.Checked)
                                 {
-                                    oAv85.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference85.tREFVIRTETAT.OK;
+                                    oAv85.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference85.tREFVIRTETAT.OK;
 
                                     oAv85.MSG[0].INFOMSG[0].IDMSG = "1500";
                                     oAv85.MSG[0].INFOMSG[0].LIBMSG = "OK : Votre ordre a bien été pris en charge";
@@ -1916,7 +1916,7 @@ namespace GalviNo
                                 }
                                 if (radioButton5.Checked)
                                 {
-                                    oAv85.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference85.tREFVIRTETAT.KO;
+                                    oAv85.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference85.tREFVIRTETAT.KO;
 
                                     oAv85.MSG[0].INFOMSG[0].IDMSG = "1510";
                                     oAv85.MSG[0].INFOMSG[0].LIBMSG = "KO : Votre ordre a été refusé";
@@ -1924,7 +1924,7 @@ namespace GalviNo
                                 }
                                 if (radioButton6.Checked)
                                 {
-                                    oAv85.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference85.tREFVIRTETAT.AT;
+                                    oAv85.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference85.tREFVIRTETAT.AT;
 
                                     oAv85.MSG[0].INFOMSG[0].IDMSG = "1530";
                                     oAv85.MSG[0].INFOMSG[0].LIBMSG = "AT : Votre ordre est en attente de traitement";
@@ -1932,7 +1932,7 @@ namespace GalviNo
                                 }
                                 if (radioButton7.Checked)
                                 {
-                                    oAv85.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference85.tREFVIRTETAT.BA;
+                                    oAv85.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference85.tREFVIRTETAT.BA;
 
                                     oAv85.MSG[0].INFOMSG[0].IDMSG = "1520";
                                     oAv85.MSG[0].INFOMSG[0].LIBMSG = "BA : Votre ordre est en base alerte";
@@ -2012,7 +2012,7 @@ namespace GalviNo
                                 System.IO.Stream oStm85 = new FileStream(file85, FileMode.Create);
                                 XmlTextWriter oXmlText85 = new XmlTextWriter(oStm85, new UTF8Encoding());
                                 XmlSerializer oSerializer85 =
-                                    new XmlSerializer(typeof (GalviNo.WebReference85.tAVOPERE));
+                                    new XmlSerializer(typeof (PmsEdiCdc.WebReference85.tAVOPERE));
                                 oSerializer85.Serialize(oXmlText85, oAv85);
                                 oXmlText85.Close();
                                 CMain.ReplaceTextFile(file85, "tAVOPERE", "AVOPERE");
@@ -2022,24 +2022,24 @@ namespace GalviNo
                                 break;
 
                             case "9.0": // ------------------------------------------------------------------------------------------------
-                                GalviNo.WebReference90.tAVOPERE oAv90 = new GalviNo.WebReference90.tAVOPERE();
+                                PmsEdiCdc.WebReference90.tAVOPERE oAv90 = new PmsEdiCdc.WebReference90.tAVOPERE();
                                 StreamReader stream90 = new StreamReader(CMain.TxtToXml(sCodeOp, fNameResult));
                                 if (sCodeOp == "CLOTURE" || sCodeOp == "ETATCLOTURE")
                                 {
                                     XmlSerializer ser90 =
-                                        new XmlSerializer(typeof (GalviNo.WebReference90.tCLOTURE));
-                                    oAv90.CLOTURE = (GalviNo.WebReference90.tCLOTURE) ser90.Deserialize(stream90);
+                                        new XmlSerializer(typeof (PmsEdiCdc.WebReference90.tCLOTURE));
+                                    oAv90.CLOTURE = (PmsEdiCdc.WebReference90.tCLOTURE) ser90.Deserialize(stream90);
 
                                     if (oAv90.CLOTURE.DEST_CLOT != null && oAv90.CLOTURE.ORIGINE_CLOT != null)
                                     {
-                                        oAv90.CLOTURE.LIBS = new GalviNo.WebReference90.tLIB[3];
-                                        oAv90.CLOTURE.LIBS[0] = new GalviNo.WebReference90.tLIB();
+                                        oAv90.CLOTURE.LIBS = new PmsEdiCdc.WebReference90.tLIB[3];
+                                        oAv90.CLOTURE.LIBS[0] = new PmsEdiCdc.WebReference90.tLIB();
                                         oAv90.CLOTURE.LIBS[0].IDLIB = "1";
                                         oAv90.CLOTURE.LIBS[0].TXTLIB = "INTERETS VERSES POUR LE COMPTE DO";
-                                        oAv90.CLOTURE.LIBS[1] = new GalviNo.WebReference90.tLIB();
+                                        oAv90.CLOTURE.LIBS[1] = new PmsEdiCdc.WebReference90.tLIB();
                                         oAv90.CLOTURE.LIBS[1].IDLIB = "2";
                                         oAv90.CLOTURE.LIBS[1].TXTLIB = oAv90.CLOTURE.REFCLOT.AFF.IDAFF;
-                                        oAv90.CLOTURE.LIBS[2] = new GalviNo.WebReference90.tLIB();
+                                        oAv90.CLOTURE.LIBS[2] = new PmsEdiCdc.WebReference90.tLIB();
                                         oAv90.CLOTURE.LIBS[2].IDLIB = "3";
                                         oAv90.CLOTURE.LIBS[2].TXTLIB = oAv90.CLOTURE.REFCLOT.AFF.NOMAFF;
 
@@ -2052,17 +2052,17 @@ namespace GalviNo
                                 else
                                 {
                                     XmlSerializer ser90 =
-                                        new XmlSerializer(typeof (GalviNo.WebReference90.tVIREMENT));
-                                    oAv90.VIREMENT = (GalviNo.WebReference90.tVIREMENT) ser90.Deserialize(stream90);
+                                        new XmlSerializer(typeof (PmsEdiCdc.WebReference90.tVIREMENT));
+                                    oAv90.VIREMENT = (PmsEdiCdc.WebReference90.tVIREMENT) ser90.Deserialize(stream90);
                                 }
 
                                 stream90.Close();
 
-                                oAv90.MSG = new GalviNo.WebReference90.tMSG[1];
-                                oAv90.MSG[0] = new GalviNo.WebReference90.tMSG();
-                                oAv90.MSG[0].INFOMSG = new GalviNo.WebReference90.tMSGINFOMSG[1];
-                                oAv90.MSG[0].INFOMSG[0] = new GalviNo.WebReference90.tMSGINFOMSG();
-                                oAv90.MSG[0].INFOMSG[0].TYPEMSG = GalviNo.WebReference90.tMSGINFOMSGTYPEMSG.AO;
+                                oAv90.MSG = new PmsEdiCdc.WebReference90.tMSG[1];
+                                oAv90.MSG[0] = new PmsEdiCdc.WebReference90.tMSG();
+                                oAv90.MSG[0].INFOMSG = new PmsEdiCdc.WebReference90.tMSGINFOMSG[1];
+                                oAv90.MSG[0].INFOMSG[0] = new PmsEdiCdc.WebReference90.tMSGINFOMSG();
+                                oAv90.MSG[0].INFOMSG[0].TYPEMSG = PmsEdiCdc.WebReference90.tMSGINFOMSGTYPEMSG.AO;
 
                                 if (oAv90.VIREMENT != null)
                                 {
@@ -2080,7 +2080,7 @@ namespace GalviNo
 
                                     if (oAv90.VIREMENT != null)
                                     {
-                                        oAv90.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference90.tETAT.OK;
+                                        oAv90.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference90.tETAT.OK;
                                         oAv90.VIREMENT.REFVIRT.CODE.DTEDISpecified = true;
                                         oAv90.VIREMENT.REFVIRT.CODE.DTEDI = DateTime.Now;
                                         oAv90.VIREMENT.REFVIRT.CODE.DTTCSpecified = true;
@@ -2090,7 +2090,7 @@ namespace GalviNo
                                     }
                                     if (oAv90.CLOTURE != null)
                                     {
-                                        oAv90.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference90.tETAT.OK;
+                                        oAv90.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference90.tETAT.OK;
                                         oAv90.CLOTURE.REFCLOT.CODE.DTEDISpecified = true;
                                         oAv90.CLOTURE.REFCLOT.CODE.DTEDI = DateTime.Now;
                                         oAv90.CLOTURE.REFCLOT.CODE.DTTCSpecified = true;
@@ -2110,11 +2110,11 @@ namespace GalviNo
 
                                     if (oAv90.VIREMENT != null)
                                     {
-                                        oAv90.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference90.tETAT.KO;
+                                        oAv90.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference90.tETAT.KO;
                                     }
                                     if (oAv90.CLOTURE != null)
                                     {
-                                        oAv90.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference90.tETAT.KO;
+                                        oAv90.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference90.tETAT.KO;
                                     }
                                 }
                                 if (radioButton6.Checked)
@@ -2128,11 +2128,11 @@ namespace GalviNo
 
                                     if (oAv90.VIREMENT != null)
                                     {
-                                        oAv90.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference90.tETAT.AT;
+                                        oAv90.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference90.tETAT.AT;
                                     }
                                     if (oAv90.CLOTURE != null)
                                     {
-                                        oAv90.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference90.tETAT.AT;
+                                        oAv90.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference90.tETAT.AT;
                                     }
                                 }
                                 if (radioButton7.Checked)
@@ -2143,11 +2143,11 @@ namespace GalviNo
 
                                     if (oAv90.VIREMENT != null)
                                     {
-                                        oAv90.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference90.tETAT.BA;
+                                        oAv90.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference90.tETAT.BA;
                                     }
                                     if (oAv90.CLOTURE != null)
                                     {
-                                        oAv90.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference90.tETAT.BA;
+                                        oAv90.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference90.tETAT.BA;
                                     }
                                 }
 
@@ -2243,7 +2243,7 @@ namespace GalviNo
                                             CGlobal.WriteIni("AO", "NOMCRE", "", fNameResult);
                                     }
 
-                                    if (oAv90.VIREMENT.REFVIRT.TYPE == GalviNo.WebReference90.tREFVIRTTYPE.Item8)
+                                    if (oAv90.VIREMENT.REFVIRT.TYPE == PmsEdiCdc.WebReference90.tREFVIRTTYPE.Item8)
                                     {
                                         if (oAv90.VIREMENT.REFVIRT.CATVIR != null)
                                         {
@@ -2299,7 +2299,7 @@ namespace GalviNo
                                 System.IO.Stream oStm90 = new FileStream(file90, FileMode.Create);
                                 XmlTextWriter oXmlText90 = new XmlTextWriter(oStm90, new UTF8Encoding());
                                 XmlSerializer oSerializer90 =
-                                    new XmlSerializer(typeof (GalviNo.WebReference90.tAVOPERE));
+                                    new XmlSerializer(typeof (PmsEdiCdc.WebReference90.tAVOPERE));
                                 oSerializer90.Serialize(oXmlText90, oAv90);
                                 oXmlText90.Close();
                                 CMain.ReplaceTextFile(file90, "tAVOPERE", "AVOPERE");
@@ -2310,26 +2310,26 @@ namespace GalviNo
                                 break;
 
                             case "10.0": // ------------------------------------------------------------------------------------------------
-                                GalviNo.WebReference100.tAVOPERE oAv100 =
-                                    new GalviNo.WebReference100.tAVOPERE();
+                                PmsEdiCdc.WebReference100.tAVOPERE oAv100 =
+                                    new PmsEdiCdc.WebReference100.tAVOPERE();
                                 StreamReader stream100 = new StreamReader(CMain.TxtToXml(sCodeOp, fNameResult));
                                 if (sCodeOp == "CLOTURE" || sCodeOp == "ETATCLOTURE")
                                 {
                                     XmlSerializer ser100 =
-                                        new XmlSerializer(typeof (GalviNo.WebReference100.tCLOTURE));
+                                        new XmlSerializer(typeof (PmsEdiCdc.WebReference100.tCLOTURE));
                                     oAv100.CLOTURE =
-                                        (GalviNo.WebReference100.tCLOTURE) ser100.Deserialize(stream100);
+                                        (PmsEdiCdc.WebReference100.tCLOTURE) ser100.Deserialize(stream100);
 
                                     if (oAv100.CLOTURE.DEST_CLOT != null && oAv100.CLOTURE.ORIGINE_CLOT != null)
                                     {
-                                        oAv100.CLOTURE.LIBS = new GalviNo.WebReference100.tLIB[3];
-                                        oAv100.CLOTURE.LIBS[0] = new GalviNo.WebReference100.tLIB();
+                                        oAv100.CLOTURE.LIBS = new PmsEdiCdc.WebReference100.tLIB[3];
+                                        oAv100.CLOTURE.LIBS[0] = new PmsEdiCdc.WebReference100.tLIB();
                                         oAv100.CLOTURE.LIBS[0].IDLIB = "1";
                                         oAv100.CLOTURE.LIBS[0].TXTLIB = "INTERETS VERSES POUR LE COMPTE DO";
-                                        oAv100.CLOTURE.LIBS[1] = new GalviNo.WebReference100.tLIB();
+                                        oAv100.CLOTURE.LIBS[1] = new PmsEdiCdc.WebReference100.tLIB();
                                         oAv100.CLOTURE.LIBS[1].IDLIB = "2";
                                         oAv100.CLOTURE.LIBS[1].TXTLIB = oAv100.CLOTURE.REFCLOT.AFF.IDAFF;
-                                        oAv100.CLOTURE.LIBS[2] = new GalviNo.WebReference100.tLIB();
+                                        oAv100.CLOTURE.LIBS[2] = new PmsEdiCdc.WebReference100.tLIB();
                                         oAv100.CLOTURE.LIBS[2].IDLIB = "3";
                                         oAv100.CLOTURE.LIBS[2].TXTLIB = oAv100.CLOTURE.REFCLOT.AFF.NOMAFF;
 
@@ -2342,18 +2342,18 @@ namespace GalviNo
                                 else
                                 {
                                     XmlSerializer ser100 =
-                                        new XmlSerializer(typeof (GalviNo.WebReference100.tVIREMENT));
+                                        new XmlSerializer(typeof (PmsEdiCdc.WebReference100.tVIREMENT));
                                     oAv100.VIREMENT =
-                                        (GalviNo.WebReference100.tVIREMENT) ser100.Deserialize(stream100);
+                                        (PmsEdiCdc.WebReference100.tVIREMENT) ser100.Deserialize(stream100);
                                 }
 
                                 stream100.Close();
 
-                                oAv100.MSG = new GalviNo.WebReference100.tMSG[1];
-                                oAv100.MSG[0] = new GalviNo.WebReference100.tMSG();
-                                oAv100.MSG[0].INFOMSG = new GalviNo.WebReference100.tMSGINFOMSG[1];
-                                oAv100.MSG[0].INFOMSG[0] = new GalviNo.WebReference100.tMSGINFOMSG();
-                                oAv100.MSG[0].INFOMSG[0].TYPEMSG = GalviNo.WebReference100.tMSGINFOMSGTYPEMSG.AO;
+                                oAv100.MSG = new PmsEdiCdc.WebReference100.tMSG[1];
+                                oAv100.MSG[0] = new PmsEdiCdc.WebReference100.tMSG();
+                                oAv100.MSG[0].INFOMSG = new PmsEdiCdc.WebReference100.tMSGINFOMSG[1];
+                                oAv100.MSG[0].INFOMSG[0] = new PmsEdiCdc.WebReference100.tMSGINFOMSG();
+                                oAv100.MSG[0].INFOMSG[0].TYPEMSG = PmsEdiCdc.WebReference100.tMSGINFOMSGTYPEMSG.AO;
 
                                 if (oAv100.VIREMENT != null)
                                 {
@@ -2371,7 +2371,7 @@ namespace GalviNo
 
                                     if (oAv100.VIREMENT != null)
                                     {
-                                        oAv100.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference100.tETAT.OK;
+                                        oAv100.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference100.tETAT.OK;
                                         oAv100.VIREMENT.REFVIRT.CODE.DTEDISpecified = true;
                                         oAv100.VIREMENT.REFVIRT.CODE.DTEDI = DateTime.Now;
                                         oAv100.VIREMENT.REFVIRT.CODE.DTTCSpecified = true;
@@ -2381,7 +2381,7 @@ namespace GalviNo
                                     }
                                     if (oAv100.CLOTURE != null)
                                     {
-                                        oAv100.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference100.tETAT.OK;
+                                        oAv100.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference100.tETAT.OK;
                                         oAv100.CLOTURE.REFCLOT.CODE.DTEDISpecified = true;
                                         oAv100.CLOTURE.REFCLOT.CODE.DTEDI = DateTime.Now;
                                         oAv100.CLOTURE.REFCLOT.CODE.DTTCSpecified = true;
@@ -2401,11 +2401,11 @@ namespace GalviNo
 
                                     if (oAv100.VIREMENT != null)
                                     {
-                                        oAv100.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference100.tETAT.KO;
+                                        oAv100.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference100.tETAT.KO;
                                     }
                                     if (oAv100.CLOTURE != null)
                                     {
-                                        oAv100.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference100.tETAT.KO;
+                                        oAv100.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference100.tETAT.KO;
                                     }
                                 }
                                 if (radioButton6.Checked)
@@ -2419,11 +2419,11 @@ namespace GalviNo
 
                                     if (oAv100.VIREMENT != null)
                                     {
-                                        oAv100.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference100.tETAT.AT;
+                                        oAv100.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference100.tETAT.AT;
                                     }
                                     if (oAv100.CLOTURE != null)
                                     {
-                                        oAv100.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference100.tETAT.AT;
+                                        oAv100.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference100.tETAT.AT;
                                     }
                                 }
                                 if (radioButton7.Checked)
@@ -2434,11 +2434,11 @@ namespace GalviNo
 
                                     if (oAv100.VIREMENT != null)
                                     {
-                                        oAv100.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference100.tETAT.BA;
+                                        oAv100.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference100.tETAT.BA;
                                     }
                                     if (oAv100.CLOTURE != null)
                                     {
-                                        oAv100.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference100.tETAT.BA;
+                                        oAv100.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference100.tETAT.BA;
                                     }
                                 }
 
@@ -2536,7 +2536,7 @@ namespace GalviNo
                                     }
 
                                     if (oAv100.VIREMENT.REFVIRT.TYPE ==
-                                        GalviNo.WebReference100.tREFVIRTTYPE.Item8)
+                                        PmsEdiCdc.WebReference100.tREFVIRTTYPE.Item8)
                                     {
                                         if (oAv100.VIREMENT.REFVIRT.CATVIR != null)
                                         {
@@ -2595,7 +2595,7 @@ namespace GalviNo
                                 System.IO.Stream oStm100 = new FileStream(file100, FileMode.Create);
                                 XmlTextWriter oXmlText100 = new XmlTextWriter(oStm100, new UTF8Encoding());
                                 XmlSerializer oSerializer100 =
-                                    new XmlSerializer(typeof (GalviNo.WebReference100.tAVOPERE));
+                                    new XmlSerializer(typeof (PmsEdiCdc.WebReference100.tAVOPERE));
                                 oSerializer100.Serialize(oXmlText100, oAv100);
                                 oXmlText100.Close();
                                 CMain.ReplaceTextFile(file100, "tAVOPERE", "AVOPERE");
@@ -2606,24 +2606,24 @@ namespace GalviNo
                                 break;
 
                             case "11.0": // ------------------------------------------------------------------------------------------------
-                                GalviNo.WebReference11.tAVOPERE oAv11 = new GalviNo.WebReference11.tAVOPERE();
+                                PmsEdiCdc.WebReference11.tAVOPERE oAv11 = new PmsEdiCdc.WebReference11.tAVOPERE();
                                 StreamReader stream11 = new StreamReader(CMain.TxtToXml(sCodeOp, fNameResult));
                                 if (sCodeOp == "CLOTURE" || sCodeOp == "ETATCLOTURE")
                                 {
                                     XmlSerializer ser11 =
-                                        new XmlSerializer(typeof (GalviNo.WebReference11.tCLOTURE));
-                                    oAv11.CLOTURE = (GalviNo.WebReference11.tCLOTURE) ser11.Deserialize(stream11);
+                                        new XmlSerializer(typeof (PmsEdiCdc.WebReference11.tCLOTURE));
+                                    oAv11.CLOTURE = (PmsEdiCdc.WebReference11.tCLOTURE) ser11.Deserialize(stream11);
 
                                     if (oAv11.CLOTURE.DEST_CLOT != null && oAv11.CLOTURE.ORIGINE_CLOT != null)
                                     {
-                                        oAv11.CLOTURE.LIBS = new GalviNo.WebReference11.tLIB[3];
-                                        oAv11.CLOTURE.LIBS[0] = new GalviNo.WebReference11.tLIB();
+                                        oAv11.CLOTURE.LIBS = new PmsEdiCdc.WebReference11.tLIB[3];
+                                        oAv11.CLOTURE.LIBS[0] = new PmsEdiCdc.WebReference11.tLIB();
                                         oAv11.CLOTURE.LIBS[0].IDLIB = "1";
                                         oAv11.CLOTURE.LIBS[0].TXTLIB = "INTERETS VERSES POUR LE COMPTE DO";
-                                        oAv11.CLOTURE.LIBS[1] = new GalviNo.WebReference11.tLIB();
+                                        oAv11.CLOTURE.LIBS[1] = new PmsEdiCdc.WebReference11.tLIB();
                                         oAv11.CLOTURE.LIBS[1].IDLIB = "2";
                                         oAv11.CLOTURE.LIBS[1].TXTLIB = oAv11.CLOTURE.REFCLOT.AFF.IDAFF;
-                                        oAv11.CLOTURE.LIBS[2] = new GalviNo.WebReference11.tLIB();
+                                        oAv11.CLOTURE.LIBS[2] = new PmsEdiCdc.WebReference11.tLIB();
                                         oAv11.CLOTURE.LIBS[2].IDLIB = "3";
                                         oAv11.CLOTURE.LIBS[2].TXTLIB = oAv11.CLOTURE.REFCLOT.AFF.NOMAFF;
 
@@ -2636,18 +2636,18 @@ namespace GalviNo
                                 else
                                 {
                                     XmlSerializer ser11 =
-                                        new XmlSerializer(typeof (GalviNo.WebReference11.tVIREMENT));
+                                        new XmlSerializer(typeof (PmsEdiCdc.WebReference11.tVIREMENT));
                                     oAv11.VIREMENT =
-                                        (GalviNo.WebReference11.tVIREMENT) ser11.Deserialize(stream11);
+                                        (PmsEdiCdc.WebReference11.tVIREMENT) ser11.Deserialize(stream11);
                                 }
 
                                 stream11.Close();
 
-                                oAv11.MSG = new GalviNo.WebReference11.tMSG[1];
-                                oAv11.MSG[0] = new GalviNo.WebReference11.tMSG();
-                                oAv11.MSG[0].INFOMSG = new GalviNo.WebReference11.tMSGINFOMSG[1];
-                                oAv11.MSG[0].INFOMSG[0] = new GalviNo.WebReference11.tMSGINFOMSG();
-                                oAv11.MSG[0].INFOMSG[0].TYPEMSG = GalviNo.WebReference11.tTYPEMSG.AO;
+                                oAv11.MSG = new PmsEdiCdc.WebReference11.tMSG[1];
+                                oAv11.MSG[0] = new PmsEdiCdc.WebReference11.tMSG();
+                                oAv11.MSG[0].INFOMSG = new PmsEdiCdc.WebReference11.tMSGINFOMSG[1];
+                                oAv11.MSG[0].INFOMSG[0] = new PmsEdiCdc.WebReference11.tMSGINFOMSG();
+                                oAv11.MSG[0].INFOMSG[0].TYPEMSG = PmsEdiCdc.WebReference11.tTYPEMSG.AO;
 
                                 if (oAv11.VIREMENT != null)
                                 {
@@ -2665,7 +2665,7 @@ namespace GalviNo
 
                                     if (oAv11.VIREMENT != null)
                                     {
-                                        oAv11.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference11.tETAT.OK;
+                                        oAv11.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference11.tETAT.OK;
                                         oAv11.VIREMENT.REFVIRT.CODE.DTEDISpecified = true;
                                         oAv11.VIREMENT.REFVIRT.CODE.DTEDI = DateTime.Now.ToUniversalTime();
                                         oAv11.VIREMENT.REFVIRT.CODE.DTTCSpecified = true;
@@ -2675,7 +2675,7 @@ namespace GalviNo
                                     }
                                     if (oAv11.CLOTURE != null)
                                     {
-                                        oAv11.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference11.tETAT.OK;
+                                        oAv11.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference11.tETAT.OK;
                                         oAv11.CLOTURE.REFCLOT.CODE.DTEDISpecified = true;
                                         oAv11.CLOTURE.REFCLOT.CODE.DTEDI = DateTime.Now.ToUniversalTime();
                                         oAv11.CLOTURE.REFCLOT.CODE.DTTCSpecified = true;
@@ -2695,11 +2695,11 @@ namespace GalviNo
 
                                     if (oAv11.VIREMENT != null)
                                     {
-                                        oAv11.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference11.tETAT.KO;
+                                        oAv11.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference11.tETAT.KO;
                                     }
                                     if (oAv11.CLOTURE != null)
                                     {
-                                        oAv11.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference11.tETAT.KO;
+                                        oAv11.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference11.tETAT.KO;
                                     }
                                 }
                                 if (radioButton6.Checked)
@@ -2713,11 +2713,11 @@ namespace GalviNo
 
                                     if (oAv11.VIREMENT != null)
                                     {
-                                        oAv11.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference11.tETAT.AT;
+                                        oAv11.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference11.tETAT.AT;
                                     }
                                     if (oAv11.CLOTURE != null)
                                     {
-                                        oAv11.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference11.tETAT.AT;
+                                        oAv11.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference11.tETAT.AT;
                                     }
                                 }
                                 if (radioButton7.Checked)
@@ -2728,11 +2728,11 @@ namespace GalviNo
 
                                     if (oAv11.VIREMENT != null)
                                     {
-                                        oAv11.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference11.tETAT.BA;
+                                        oAv11.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference11.tETAT.BA;
                                     }
                                     if (oAv11.CLOTURE != null)
                                     {
-                                        oAv11.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference11.tETAT.BA;
+                                        oAv11.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference11.tETAT.BA;
                                     }
                                 }
 
@@ -2839,7 +2839,7 @@ namespace GalviNo
                                     }
 
                                     if (oAv11.VIREMENT.REFVIRT.TYPE ==
-                                        GalviNo.WebReference11.tTYPE.Item8)
+                                        PmsEdiCdc.WebReference11.tTYPE.Item8)
                                     {
                                         if (oAv11.VIREMENT.REFVIRT.CATVIR != null)
                                         {
@@ -2896,7 +2896,7 @@ namespace GalviNo
                                 System.IO.Stream oStm11 = new FileStream(file11, FileMode.Create);
                                 XmlTextWriter oXmlText11 = new XmlTextWriter(oStm11, new UTF8Encoding());
                                 XmlSerializer oSerializer11 =
-                                    new XmlSerializer(typeof (GalviNo.WebReference11.tAVOPERE));
+                                    new XmlSerializer(typeof (PmsEdiCdc.WebReference11.tAVOPERE));
                                 oSerializer11.Serialize(oXmlText11, oAv11);
                                 oXmlText11.Close();
                                 CMain.ReplaceTextFile(file11, "tAVOPERE", "AVOPERE");
@@ -2907,26 +2907,26 @@ namespace GalviNo
                                 break;
 
                             case "11.5": // ------------------------------------------------------------------------------------------------
-                                GalviNo.WebReference115.tAVOPERE oAv115 =
-                                    new GalviNo.WebReference115.tAVOPERE();
+                                PmsEdiCdc.WebReference115.tAVOPERE oAv115 =
+                                    new PmsEdiCdc.WebReference115.tAVOPERE();
                                 StreamReader stream115 = new StreamReader(CMain.TxtToXml(sCodeOp, fNameResult));
                                 if (sCodeOp == "CLOTURE" || sCodeOp == "ETATCLOTURE")
                                 {
                                     XmlSerializer ser115 =
-                                        new XmlSerializer(typeof (GalviNo.WebReference115.tCLOTURE));
+                                        new XmlSerializer(typeof (PmsEdiCdc.WebReference115.tCLOTURE));
                                     oAv115.CLOTURE =
-                                        (GalviNo.WebReference115.tCLOTURE) ser115.Deserialize(stream115);
+                                        (PmsEdiCdc.WebReference115.tCLOTURE) ser115.Deserialize(stream115);
 
                                     if (oAv115.CLOTURE.DEST_CLOT != null && oAv115.CLOTURE.ORIGINE_CLOT != null)
                                     {
-                                        oAv115.CLOTURE.LIBS = new GalviNo.WebReference115.tLIB[3];
-                                        oAv115.CLOTURE.LIBS[0] = new GalviNo.WebReference115.tLIB();
+                                        oAv115.CLOTURE.LIBS = new PmsEdiCdc.WebReference115.tLIB[3];
+                                        oAv115.CLOTURE.LIBS[0] = new PmsEdiCdc.WebReference115.tLIB();
                                         oAv115.CLOTURE.LIBS[0].IDLIB = "1";
                                         oAv115.CLOTURE.LIBS[0].TXTLIB = "INTERETS VERSES POUR LE COMPTE DO";
-                                        oAv115.CLOTURE.LIBS[1] = new GalviNo.WebReference115.tLIB();
+                                        oAv115.CLOTURE.LIBS[1] = new PmsEdiCdc.WebReference115.tLIB();
                                         oAv115.CLOTURE.LIBS[1].IDLIB = "2";
                                         oAv115.CLOTURE.LIBS[1].TXTLIB = oAv115.CLOTURE.REFCLOT.AFF.IDAFF;
-                                        oAv115.CLOTURE.LIBS[2] = new GalviNo.WebReference115.tLIB();
+                                        oAv115.CLOTURE.LIBS[2] = new PmsEdiCdc.WebReference115.tLIB();
                                         oAv115.CLOTURE.LIBS[2].IDLIB = "3";
                                         oAv115.CLOTURE.LIBS[2].TXTLIB = oAv115.CLOTURE.REFCLOT.AFF.NOMAFF;
 
@@ -2939,18 +2939,18 @@ namespace GalviNo
                                 else
                                 {
                                     XmlSerializer ser115 =
-                                        new XmlSerializer(typeof (GalviNo.WebReference115.tVIREMENT));
+                                        new XmlSerializer(typeof (PmsEdiCdc.WebReference115.tVIREMENT));
                                     oAv115.VIREMENT =
-                                        (GalviNo.WebReference115.tVIREMENT) ser115.Deserialize(stream115);
+                                        (PmsEdiCdc.WebReference115.tVIREMENT) ser115.Deserialize(stream115);
                                 }
 
                                 stream115.Close();
 
-                                oAv115.MSG = new GalviNo.WebReference115.tMSG[1];
-                                oAv115.MSG[0] = new GalviNo.WebReference115.tMSG();
-                                oAv115.MSG[0].INFOMSG = new GalviNo.WebReference115.tMSGINFOMSG[1];
-                                oAv115.MSG[0].INFOMSG[0] = new GalviNo.WebReference115.tMSGINFOMSG();
-                                oAv115.MSG[0].INFOMSG[0].TYPEMSG = GalviNo.WebReference115.tTYPEMSG.AO;
+                                oAv115.MSG = new PmsEdiCdc.WebReference115.tMSG[1];
+                                oAv115.MSG[0] = new PmsEdiCdc.WebReference115.tMSG();
+                                oAv115.MSG[0].INFOMSG = new PmsEdiCdc.WebReference115.tMSGINFOMSG[1];
+                                oAv115.MSG[0].INFOMSG[0] = new PmsEdiCdc.WebReference115.tMSGINFOMSG();
+                                oAv115.MSG[0].INFOMSG[0].TYPEMSG = PmsEdiCdc.WebReference115.tTYPEMSG.AO;
 
                                 if (oAv115.VIREMENT != null)
                                 {
@@ -2968,7 +2968,7 @@ namespace GalviNo
 
                                     if (oAv115.VIREMENT != null)
                                     {
-                                        oAv115.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference115.tETAT.OK;
+                                        oAv115.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference115.tETAT.OK;
                                         oAv115.VIREMENT.REFVIRT.CODE.DTEDISpecified = true;
                                         oAv115.VIREMENT.REFVIRT.CODE.DTEDI = DateTime.Now.ToUniversalTime();
                                         oAv115.VIREMENT.REFVIRT.CODE.DTTCSpecified = true;
@@ -2978,7 +2978,7 @@ namespace GalviNo
                                     }
                                     if (oAv115.CLOTURE != null)
                                     {
-                                        oAv115.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference115.tETAT.OK;
+                                        oAv115.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference115.tETAT.OK;
                                         oAv115.CLOTURE.REFCLOT.CODE.DTEDISpecified = true;
                                         oAv115.CLOTURE.REFCLOT.CODE.DTEDI = DateTime.Now.ToUniversalTime();
                                         oAv115.CLOTURE.REFCLOT.CODE.DTTCSpecified = true;
@@ -2998,11 +2998,11 @@ namespace GalviNo
 
                                     if (oAv115.VIREMENT != null)
                                     {
-                                        oAv115.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference115.tETAT.KO;
+                                        oAv115.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference115.tETAT.KO;
                                     }
                                     if (oAv115.CLOTURE != null)
                                     {
-                                        oAv115.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference115.tETAT.KO;
+                                        oAv115.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference115.tETAT.KO;
                                     }
                                 }
                                 if (radioButton6.Checked)
@@ -3016,11 +3016,11 @@ namespace GalviNo
 
                                     if (oAv115.VIREMENT != null)
                                     {
-                                        oAv115.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference115.tETAT.AT;
+                                        oAv115.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference115.tETAT.AT;
                                     }
                                     if (oAv115.CLOTURE != null)
                                     {
-                                        oAv115.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference115.tETAT.AT;
+                                        oAv115.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference115.tETAT.AT;
                                     }
                                 }
                                 if (radioButton7.Checked)
@@ -3031,11 +3031,11 @@ namespace GalviNo
 
                                     if (oAv115.VIREMENT != null)
                                     {
-                                        oAv115.VIREMENT.REFVIRT.ETAT = GalviNo.WebReference115.tETAT.BA;
+                                        oAv115.VIREMENT.REFVIRT.ETAT = PmsEdiCdc.WebReference115.tETAT.BA;
                                     }
                                     if (oAv115.CLOTURE != null)
                                     {
-                                        oAv115.CLOTURE.REFCLOT.ETAT = GalviNo.WebReference115.tETAT.BA;
+                                        oAv115.CLOTURE.REFCLOT.ETAT = PmsEdiCdc.WebReference115.tETAT.BA;
                                     }
                                 }
 
@@ -3143,7 +3143,7 @@ namespace GalviNo
                                     }
 
                                     if (oAv115.VIREMENT.REFVIRT.TYPE ==
-                                        GalviNo.WebReference115.tTYPE.Item8)
+                                        PmsEdiCdc.WebReference115.tTYPE.Item8)
                                     {
                                         if (oAv115.VIREMENT.REFVIRT.CATVIR != null)
                                         {
@@ -3200,7 +3200,7 @@ namespace GalviNo
                                 System.IO.Stream oStm115 = new FileStream(file115, FileMode.Create);
                                 XmlTextWriter oXmlText115 = new XmlTextWriter(oStm115, new UTF8Encoding());
                                 XmlSerializer oSerializer115 =
-                                    new XmlSerializer(typeof (GalviNo.WebReference115.tAVOPERE));
+                                    new XmlSerializer(typeof (PmsEdiCdc.WebReference115.tAVOPERE));
                                 oSerializer115.Serialize(oXmlText115, oAv115);
                                 oXmlText115.Close();
                                 CMain.ReplaceTextFile(file115, "tAVOPERE", "AVOPERE");
@@ -3225,10 +3225,10 @@ namespace GalviNo
                     break;
 
                 case "VERIFIBAN":
-                    GalviNo.WebReference115.tMSG oMsg = new GalviNo.WebReference115.tMSG();
-                    oMsg.INFOMSG = new GalviNo.WebReference115.tMSGINFOMSG[1];
-                    oMsg.INFOMSG[0] = new GalviNo.WebReference115.tMSGINFOMSG();
-                    oMsg.INFOMSG[0].TYPEMSG = GalviNo.WebReference115.tTYPEMSG.RET;
+                    PmsEdiCdc.WebReference115.tMSG oMsg = new PmsEdiCdc.WebReference115.tMSG();
+                    oMsg.INFOMSG = new PmsEdiCdc.WebReference115.tMSGINFOMSG[1];
+                    oMsg.INFOMSG[0] = new PmsEdiCdc.WebReference115.tMSGINFOMSG();
+                    oMsg.INFOMSG[0].TYPEMSG = PmsEdiCdc.WebReference115.tTYPEMSG.RET;
                     if (radioButton20.Checked == false)
                     {
                         if (radioButton19.Checked)

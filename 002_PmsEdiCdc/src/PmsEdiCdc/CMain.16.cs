@@ -9,10 +9,8 @@ using System.IO;
 
 namespace PmsEdiCdc
 {
-	public class CMain
+	public partial class CMain
 	{
-		private static string sIdVersionClient;
-
 		public static void execPLANETE_SEND_REST(string fNameTxt)
 		{
 			string dirEchange = CGlobal.ReadIni("DEM", "DIR_ECHANGE", "C:\\tmp", fNameTxt).Trim();

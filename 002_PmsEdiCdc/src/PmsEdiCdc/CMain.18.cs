@@ -8,18 +8,10 @@ using System.Security.Cryptography;
 
 using System.Net.Sockets;
    
-using PlaneteTools;
-using PlaneteParametrageV4.WinComponents.WinExplorer;
 
 using MangustaLib;
-using MangustaLib.DB;
 
-using Planete;
-using PlaneteOffice.PlaneteMailLib;
-using Hermes;
 
-using Tokens.Common;
-using Mangusta.Tokens.HttpHandlerHelper;
 
 namespace PmsEdiCdc
 {

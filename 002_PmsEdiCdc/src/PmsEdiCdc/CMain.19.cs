@@ -7,7 +7,6 @@ using System.Windows.Forms;
 using System.Data.Sql;
 using System.Data.SqlClient;
 using System.Web.Services.Description;
-using Modules;
 
 
 namespace PmsEdiCdc

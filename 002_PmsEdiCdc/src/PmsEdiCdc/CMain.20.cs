@@ -1,6 +1,5 @@
 using System;
 using System.Windows.Forms;
-using Planete;
 using Mangusta.Tokens;
 using MangustaLib;
 using System.Xml.Schema;

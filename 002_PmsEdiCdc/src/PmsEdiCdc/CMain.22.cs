@@ -10,7 +10,6 @@ using System.Windows.Forms;
 
 using PmsEdiCdc.WebReference100;
 using PmsEdiCdc.WebReference11;
-using Mangusta.Tokens.Common.Library;
 using Mangusta.Tokens;
 
 

@@ -8,11 +8,8 @@ using System.Xml.Serialization;
 using System.Reflection;
 using System.Data.SqlTypes;
 
-using PMS.Libraries.ToolsWinForm;
-using PMS.Libraries.ToolsFtp;
 
 using PmsEdiCdc.WebReference120;
-using PmsEdiNot.WebReferenceAnap120;
 namespace PmsEdiCdc
 {
 	public partial class CMain

@@ -9,7 +9,6 @@ using System.Windows.Forms;
 
 using PmsEdiCdc.WebReference;
 
-using PlaneteMessage.Bd;
 
 namespace PmsEdiCdc
 {

@@ -4,7 +4,7 @@ using System.IO;
 using System.Xml;
 using System.Xml.Serialization;
 
-namespace PmsEdiDalrivik
+namespace PmsEdiCdc
 {
   public partial class CMain
   {

@@ -1,0 +1,31 @@
+/*
+ * The program's own application settings: the address of the RMN IBAN directory read by the
+ * IbanRmnService proxy's constructor (execRMNIBAN then sets the proxy's Url from [URL] RMNIBAN
+ * of PmsEdiCdc.ini). The default points at this machine.
+ */
+namespace PmsEdiCdc.Properties
+{
+    internal sealed partial class Settings : global::System.Configuration.ApplicationSettingsBase
+    {
+        private static Settings defaultInstance = ((Settings)(global::System.Configuration.ApplicationSettingsBase.Synchronized(new Settings())));
+
+        public static Settings Default
+        {
+            get
+            {
+                return defaultInstance;
+            }
+        }
+
+        [global::System.Configuration.ApplicationScopedSettingAttribute()]
+        [global::System.Configuration.SpecialSettingAttribute(global::System.Configuration.SpecialSetting.WebServiceUrl)]
+        [global::System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8731/rmn-iban/v1.0/IbanRmnService")]
+        public string PmsEdiCdc_WebReference1_IbanRmnService
+        {
+            get
+            {
+                return ((string)(this["PmsEdiCdc_WebReference1_IbanRmnService"]));
+            }
+        }
+    }
+}
