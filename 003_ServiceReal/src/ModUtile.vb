@@ -97,6 +97,6 @@ Module ModUtile
 
         ' Only the first value stored under the key is returned. A missing key makes GetValues
         ' return Nothing, so this line throws.
-        Return Configuration.ConfigurationSettings.AppSettings.GetValues(aKeyName).GetValue(0).ToString()
+        Return Global.System.Configuration.ConfigurationSettings.AppSettings.GetValues(aKeyName).GetValue(0).ToString()
     End Function
 End Module
