@@ -29,7 +29,7 @@ Public Class JobsTests
     ''' Runs the program in its own application domain, with a copy of its configuration file
     ''' where the card holder setting (PorteurCarteDN) is given.
     ''' </summary>
-    Private Sub LancerAvecCarte(ByVal commande As String, ByVal porteur As String)
+    Private Function LancerAvecCarte(ByVal commande As String, ByVal porteur As String) As Integer
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ServiceReal.exe")
         Dim config As XDocument = XDocument.Load(exe & ".config")
         config.Root.Element("appSettings").Elements("add").Single(Function(e) e.@key = "PorteurCarteDN").SetAttributeValue("value", porteur)
@@ -37,11 +37,11 @@ Public Class JobsTests
         config.Save(fichierConfig)
         Dim domaine As AppDomain = AppDomain.CreateDomain("ServiceReal", Nothing, New AppDomainSetup With {.ApplicationBase = AppDomain.CurrentDomain.BaseDirectory, .ConfigurationFile = fichierConfig})
         Try
-            CType(domaine.CreateInstanceAndUnwrap(GetType(Lanceur).Assembly.FullName, GetType(Lanceur).FullName), Lanceur).Lancer(commande)
+            Return CType(domaine.CreateInstanceAndUnwrap(GetType(Lanceur).Assembly.FullName, GetType(Lanceur).FullName), Lanceur).Lancer(commande)
         Finally
             AppDomain.Unload(domaine)
         End Try
-    End Sub
+    End Function
 
     Private Shared Function Retour() As String
         Return File.ReadAllText("C:\tmp\WebRetour.txt", Encoding.GetEncoding(28591))
@@ -99,7 +99,11 @@ End Class
 Public Class Lanceur
     Inherits MarshalByRefObject
 
-    Public Sub Lancer(ByVal commande As String)
+    ''' <summary>Titles of the message boxes closed while the command ran.</summary>
+    Public ReadOnly Boites As New List(Of String)
+
+    ''' <summary>Runs the command and returns the program's exit code.</summary>
+    Public Function Lancer(ByVal commande As String) As Integer
         Dim clic As New Timer With {.Interval = 200}
         AddHandler clic.Tick, Sub()
                                   For Each fenetre As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -107,16 +111,17 @@ Public Class Lanceur
                                       If ok.Length = 1 AndAlso ok(0).Enabled Then
                                           CType(ok(0), Button).PerformClick()
                                       ElseIf fenetre.Modal Then
+                                          Boites.Add(fenetre.Text)
                                           fenetre.Close()
                                       End If
                                   Next
                               End Sub
         clic.Start()
         Try
-            GetType(ServiceReal.ComptaManager).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {commande}})
+            Return CInt(GetType(ServiceReal.ComptaManager).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {commande}}))
         Finally
             clic.Stop()
         End Try
-    End Sub
+    End Function
 
 End Class
