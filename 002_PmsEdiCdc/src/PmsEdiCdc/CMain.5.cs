@@ -132,7 +132,7 @@ namespace PmsEdiCdc {
             string fnameAO = fNameTxt2.Substring(0, fNameTxt2.Length - 4) + "-AO.xml";
             if (ediAVO.VIREMENT != null) {
 
-                CGlobal.WriteIni("AO", "ETAT", GetStringStr(((PmsEdiCdc.WebReference11.tAVO_ETAT)ediAVO.VIREMENT.REFVIRT.ETAT).ToString()), fNameTxt);
+                CGlobal.WriteIni("AO", "ETAT", GetStringStr(((PmsEdiCdc.WebReference11.tETAT)ediAVO.VIREMENT.REFVIRT.ETAT).ToString()), fNameTxt);
                 CGlobal.WriteIni("AO", "REFCLT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFCLT), fNameTxt);
                 CGlobal.WriteIni("AO", "REFEDI", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEDI), fNameTxt);
                 CGlobal.WriteIni("AO", "DTEDI", GetDateTimeStrFromUtc(ediAVO.VIREMENT.REFVIRT.CODE.DTEDI), fNameTxt);
@@ -181,7 +181,7 @@ namespace PmsEdiCdc {
                 }
             }
             if (ediAVO.CLOTURE != null) {
-                CGlobal.WriteIni("AO", "ETAT", GetStringStr(((PmsEdiCdc.WebReference11.tAVO_ETAT)ediAVO.CLOTURE.REFCLOT.ETAT).ToString()), fNameTxt);
+                CGlobal.WriteIni("AO", "ETAT", GetStringStr(((PmsEdiCdc.WebReference11.tETAT)ediAVO.CLOTURE.REFCLOT.ETAT).ToString()), fNameTxt);
                 CGlobal.WriteIni("AO", "REFCLT", GetStringStr(ediAVO.CLOTURE.REFCLOT.CODE.REFCLT), fNameTxt);
                 CGlobal.WriteIni("AO", "REFEDI", GetStringStr(ediAVO.CLOTURE.REFCLOT.CODE.REFEDI), fNameTxt);
                 CGlobal.WriteIni("AO", "DTEDI", GetDateTimeStrFromUtc(ediAVO.CLOTURE.REFCLOT.CODE.DTEDI), fNameTxt);
@@ -245,7 +245,7 @@ namespace PmsEdiCdc {
             string fnameAO = fNameTxt2.Substring(0, fNameTxt2.Length - 4) + "-AO.xml";
             if (ediAVO.VIREMENT != null) {
 
-                CGlobal.WriteIni("AO", "ETAT", GetStringStr(((PmsEdiCdc.WebReference115.tAVO_ETAT)ediAVO.VIREMENT.REFVIRT.ETAT).ToString()), fNameTxt);
+                CGlobal.WriteIni("AO", "ETAT", GetStringStr(((PmsEdiCdc.WebReference115.tETAT)ediAVO.VIREMENT.REFVIRT.ETAT).ToString()), fNameTxt);
                 CGlobal.WriteIni("AO", "REFCLT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFCLT), fNameTxt);
                 CGlobal.WriteIni("AO", "REFEDI", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEDI), fNameTxt);
                 CGlobal.WriteIni("AO", "DTEDI", GetDateTimeStrFromUtc(ediAVO.VIREMENT.REFVIRT.CODE.DTEDI), fNameTxt);
@@ -294,7 +294,7 @@ namespace PmsEdiCdc {
                 }
             }
             if (ediAVO.CLOTURE != null) {
-                CGlobal.WriteIni("AO", "ETAT", GetStringStr(((PmsEdiCdc.WebReference115.tAVO_ETAT)ediAVO.CLOTURE.REFCLOT.ETAT).ToString()), fNameTxt);
+                CGlobal.WriteIni("AO", "ETAT", GetStringStr(((PmsEdiCdc.WebReference115.tETAT)ediAVO.CLOTURE.REFCLOT.ETAT).ToString()), fNameTxt);
                 CGlobal.WriteIni("AO", "REFCLT", GetStringStr(ediAVO.CLOTURE.REFCLOT.CODE.REFCLT), fNameTxt);
                 CGlobal.WriteIni("AO", "REFEDI", GetStringStr(ediAVO.CLOTURE.REFCLOT.CODE.REFEDI), fNameTxt);
                 CGlobal.WriteIni("AO", "DTEDI", GetDateTimeStrFromUtc(ediAVO.CLOTURE.REFCLOT.CODE.DTEDI), fNameTxt);

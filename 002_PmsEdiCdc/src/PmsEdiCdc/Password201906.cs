@@ -27,89 +27,17 @@ using System.Xml;
 
 # region for global functions that use relative paths
 using PmsEdiCdc.WebReference;
-using PmsEdiCdc.WebReference65;
-using PmsEdiCdc.WebReference69;
-using PmsEdiCdc.WebReference71;
-using PmsEdiCdc.WebReference72;
-using PmsEdiCdc.WebReference73;
-using PmsEdiCdc.WebReference74;
-using PmsEdiCdc.WebReference75;
-using PmsEdiCdc.WebReference76;
-using PmsEdiCdc.WebReference77;
-using PmsEdiCdc.WebReference78;
-using PmsEdiCdc.WebReference79;
-using PmsEdiCdc.WebReference80;
-using PmsEdiCdc.WebReference81;
-using PmsEdiCdc.WebReference82;
-using PmsEdiCdc.WebReference83;
-using PmsEdiCdc.WebReference84;
 using PmsEdiCdc.WebReference85;
-using PmsEdiCdc.WebReference86;
-using PmsEdiCdc.WebReference87;
-using PmsEdiCdc.WebReference88;
-using PmsEdiCdc.WebReference89;
 using PmsEdiCdc.WebReference90;
-using PmsEdiCdc.WebReference91;
-using PmsEdiCdc.WebReference93;
-using PmsEdiCdc.WebReference95;
-using PmsEdiCdc.WebReference96;
-using PmsEdiCdc.WebReference97;
-using PmsEdiCdc.WebReference98;
-using PmsEdiCdc.WebReference99;
 using PmsEdiCdc.WebReference100;
-using PmsEdiCdc.WebReference101;
-using PmsEdiCdc.WebReference102;
-using PmsEdiCdc.WebReference103;
-using PmsEdiCdc.WebReference104;
-using PmsEdiCdc.WebReference105;
-using PmsEdiCdc.WebReference106;
-using PmsEdiCdc.WebReference107;
-using PmsEdiCdc.WebReference108;
-using PmsEdiCdc.WebReference109;
-using PmsEdiCdc.WebReference110;
-using PmsEdiCdc.WebReference111;
-using PmsEdiCdc.WebReference112;
-using PmsEdiCdc.WebReference113;
-using PmsEdiCdc.WebReference114;
 using PmsEdiCdc.WebReference115;
-using PmsEdiCdc.WebReference116;
-using PmsEdiCdc.WebReference117;
-using PmsEdiCdc.WebReference118;
-using PmsEdiCdc.WebReference119;
 using PmsEdiCdc.WebReference120;
-using PmsEdiCdc.WebReference121;
-using PmsEdiCdc.WebReference126;
-using PmsEdiCdc.WebReference127;
-using PmsEdiCdc.WebReference128;
-using PmsEdiCdc.WebReference129;
-using PmsEdiCdc.WebReference130;
-using PmsEdiCdc.WebReference131;
-using PmsEdiCdc.WebReference133;
-using PmsEdiCdc.WebReference134;
-using PmsEdiCdc.WebReference135;
-using PmsEdiCdc.WebReference136;
-using PmsEdiCdc.WebReference137;
-using PmsEdiCdc.WebReference138;
-using PmsEdiCdc.WebReference139;
-using PmsEdiCdc.WebReference140;
-using PmsEdiCdc.WebReference141;
-using PmsEdiCdc.WebReference142;
-using PmsEdiCdc.WebReference143;
-using PmsEdiCdc.WebReference145;
-using PmsEdiCdc.WebReference150;
-using PmsEdiCdc.WebReference151;
-using PmsEdiCdc.WebReference154;
-using PmsEdiCdc.WebReference156;
-using PmsEdiCdc.WebReference160;
-using PmsEdiCdc.WebReference161;
 # endregion
 
 #region for M2N
-using PmsEdiCdc.WebReferenceM2N;
 #endregion
 
 #region for TEST
-using PmsEdiCdc.WebReferenceTest;
 #endregion
 
 [System.Xml.Serialization.XmlTypeAttribute(Namespace = "interoperabilite.real.not/FR/2007")]

@@ -7,11 +7,7 @@ using System.Xml;
 using System.Net.Sockets;
 using Mangusta.Tokens;
 using Mangusta.Tokens.Common;
-using planeteMessageToken;
-using planeteMessage;
 
-using globaloffice.PmsEdiCdc.service;
-using globaloffice.PmsEdiCdc.engine;
 
 namespace tdbv2 {
 	[System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "2.0.50727.1432")]

@@ -7,7 +7,6 @@ namespace PmsEdiCdc.WebReference {
     using System.Web.Services.Protocols;
     using System.Web.Services;
     using System.ComponentModel;
-    using PmsEdiCdc.WebReference90;
     
     
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053")]

@@ -8,6 +8,7 @@ namespace PmsEdiCdc.WebReference11 {
     [System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "2.0.50727.3038")]
     [System.Diagnostics.DebuggerStepThroughAttribute()]
     [System.ComponentModel.DesignerCategoryAttribute("code")]
+    [System.Web.Services.WebServiceBindingAttribute(Name="bExtraitCompteBind", Namespace="webservices.notaire.edi.icdc.fr")]
     public partial class bExtraitCompteService : System.Web.Services.Protocols.SoapHttpClientProtocol {
         
         private System.Threading.SendOrPostCallback oExtraitCompteOperationCompleted;
@@ -16,15 +17,24 @@ namespace PmsEdiCdc.WebReference11 {
         
         private bool useDefaultCredentialsSetExplicitly;
         
+        private tENTETE eNTETEField;
+        
+        public tENTETE ENTETE {
+            get {
+                return this.eNTETEField;
+            }
+            set {
+                this.eNTETEField = value;
+            }
+        }
+        
         public event oExtraitCompteCompletedEventHandler oExtraitCompteCompleted;
         
-        public event oExtraitCompte_tActionCompletedEventHandler oExtraitCompte_tActionCompleted;
-        
-        [System.Web.Services.Protocols.SoapHeaderAttribute("ENTETE")]
-        [System.Web.Services.Protocols.SoapDocumentMethodAttribute("", Use=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle=System.Web.Services.Protocols.SoapParameterStyle.Bare)]
-        [return: System.Xml.Serialization.XmlElementAttribute("EXTRAIT", Namespace="urn:ws-extraitcompte", IsNullable=false)]
+        [System.Web.Services.Protocols.SoapHeaderAttribute("ENTETE", Direction=System.Web.Services.Protocols.SoapHeaderDirection.InOut)]
+        [System.Web.Services.Protocols.SoapDocumentMethodAttribute("urn:#ExtraitCompte", Use=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle=System.Web.Services.Protocols.SoapParameterStyle.Bare)]
+        [return: System.Xml.Serialization.XmlElementAttribute("EXTRAIT", Namespace="elements.schema.notaire.edi.icdc.fr")]
         public tEXTRAIT oExtraitCompte(
-                    [System.Xml.Serialization.XmlElementAttribute("DEM", Namespace="urn:ws-extraitcompte", IsNullable=false)] tDEM DEM) {
+                    [System.Xml.Serialization.XmlElementAttribute(Namespace="elements.schema.notaire.edi.icdc.fr")] tDEM DEM) {
             object[] results = this.Invoke("oExtraitCompte", new object[] {
                         DEM});
             return ((tEXTRAIT)(results[0]));

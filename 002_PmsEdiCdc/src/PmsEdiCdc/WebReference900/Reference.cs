@@ -1,4 +1,4 @@
-namespace PmsEdiCdc.WebReference900 {
+namespace PmsEdiCdc.WebReference90 {
     using System.Diagnostics;
     using System.Xml.Serialization;
     using System;

@@ -1,6 +1,5 @@
 #pragma warning disable 1591
 
-namespace Free.Ccs.WsAmiCommun {
     using System.Xml.Serialization;
     
     
@@ -1143,6 +1142,5 @@ namespace Free.Ccs.WsAmiCommun {
             }
         }
     }
-}
 
 #pragma warning restore 1591
