@@ -1,7 +1,8 @@
 /*
  * Gathers the static helpers shared by the declaration screens in one class: progress windows,
  * input error and confirmation dialogs, amount, number and date conversion, schema validation and
- * XML serialization, and settings read and written through the Windows profile-string API.
+ * XML serialization, and settings read and written through profile-string functions that
+ * behave as the Windows API's.
  * Signing, sending, card checks, office code lookup and setup are each handed to an external
  * executable. One route builds a quoted command line and runs the tool through myShellExecute,
  * which talks to it through status and result files next to the executable. The other route,
@@ -73,64 +74,57 @@ namespace TALDERA
         public static cDataPMS data = null;
 
         /// <summary>
-        /// Used by myShellExecute to start the external tool without waiting for it; the wait is
-        /// done separately by polling process names and status files.
-        /// </summary>
-        [DllImport("shell32.dll", EntryPoint = "ShellExecute")]
-        public static extern IntPtr ShellExecute(IntPtr hwnd, string lpOperation, string lpFile, string lpParameters, string lpDirectory, int nShowCmd);
-
-        /// <summary>
-        /// Window and GDI handles are carried as int in these declarations; CaptureScreen pairs
-        /// each device context and bitmap it obtains with a release or delete.
-        /// </summary>
-        [DllImport("User32.DLL")]
-        public static extern int GetDesktopWindow();
-        [DllImport("User32.DLL")]
-        public static extern int GetWindowDC(int hWnd);
-
-        [DllImport("GDI32.DLL")]
-
-        public static extern bool BitBlt(int hdcDest, int nXDest, int nYDest, int nWidth, int nHeight, int hdcSrc, int nXSrc, int nYSrc, int dwRop);
-
-
-        [DllImport("GDI32.DLL")]
-        public static extern int CreateCompatibleBitmap(int hdc, int nWidth, int nHeight);
-
-
-        [DllImport("GDI32.DLL")]
-        public static extern int CreateCompatibleDC(int hdc);
-
-
-        [DllImport("GDI32.DLL")]
-        public static extern int SelectObject(int hdc, int hgdiobj);
-
-
-        [DllImport("User32.DLL")]
-        public static extern int ReleaseDC(int hWnd, int hDC);
-
-
-        [DllImport("GDI32.DLL")]
-        public static extern bool DeleteDC(int hdc);
-
-
-        [DllImport("GDI32.DLL")]
-        public static extern bool DeleteObject(int hObject);
-
-        /// <summary>
         /// Reads one key from a settings file; lpDefault is copied when the key or section is
-        /// missing, and the value is cut to nSize characters. ReadIni wraps it.
+        /// missing, and the value is cut to nSize characters. ReadIni wraps it. Sections and keys
+        /// are matched without regard to case, and the first matching key wins.
         /// </summary>
-        [DllImport("KERNEL32.DLL")]
-        public static extern int GetPrivateProfileString(string lpApplicationName, string lpKeyName,
-           string lpDefault, System.Text.StringBuilder lpReturnedString, int nSize, string lpFileName);
+        public static int GetPrivateProfileString(string lpApplicationName, string lpKeyName,
+           string lpDefault, System.Text.StringBuilder lpReturnedString, int nSize, string lpFileName)
+        {
+            string sValue = lpDefault ?? "", sSection = null;
+            string[] lines = File.Exists(lpFileName) ? File.ReadAllLines(lpFileName) : new string[0];
+            foreach (string sLine in lines)
+            {
+                string s = sLine.Trim();
+                if (s.StartsWith("[") && s.EndsWith("]")) sSection = s.Substring(1, s.Length - 2).Trim();
+                else if (s.Contains("=") && string.Equals(sSection, lpApplicationName, StringComparison.OrdinalIgnoreCase)
+                    && string.Equals(s.Substring(0, s.IndexOf('=')).Trim(), lpKeyName, StringComparison.OrdinalIgnoreCase))
+                {
+                    sValue = s.Substring(s.IndexOf('=') + 1).Trim();
+                    break;
+                }
+            }
+            if (sValue.Length > nSize - 1) sValue = sValue.Substring(0, nSize - 1);
+            lpReturnedString.Append(sValue);
+            return sValue.Length;
+        }
 
         /// <summary>
         /// Writes or replaces one key, creating the section and the file as needed; WriteIni wraps
         /// it.
         /// </summary>
-        [DllImport("KERNEL32.DLL")]
-        public static extern int WritePrivateProfileString(string lpApplicationName, string lpKeyName,
-           string lpszString, string lpFileName);
+        public static int WritePrivateProfileString(string lpApplicationName, string lpKeyName,
+           string lpszString, string lpFileName)
+        {
+            List<string> lines = new List<string>(File.Exists(lpFileName) ? File.ReadAllLines(lpFileName) : new string[0]);
+            int iSection = -1, iEnd = lines.Count, iKey = -1;
+            for (int i = 0; i < lines.Count && iKey < 0; i++)
+            {
+                string s = lines[i].Trim();
+                if (s.StartsWith("[") && s.EndsWith("]"))
+                {
+                    if (iSection >= 0) { iEnd = i; break; }
+                    if (string.Equals(s.Substring(1, s.Length - 2).Trim(), lpApplicationName, StringComparison.OrdinalIgnoreCase)) iSection = i;
+                }
+                else if (iSection >= 0 && s.Contains("=") && string.Equals(s.Substring(0, s.IndexOf('=')).Trim(), lpKeyName, StringComparison.OrdinalIgnoreCase))
+                    iKey = i;
+            }
+            if (iSection < 0) { lines.Add("[" + lpApplicationName + "]"); iEnd = lines.Count; }
+            if (iKey >= 0) lines[iKey] = lpKeyName + "=" + lpszString;
+            else lines.Insert(iEnd, lpKeyName + "=" + lpszString);
+            File.WriteAllLines(lpFileName, lines.ToArray());
+            return 1;
+        }
 
         /// <summary>
         /// Scale factor of the page control relative to a 966-pixel reference width, e.g. a width
@@ -211,30 +205,19 @@ namespace TALDERA
         {
             System.Drawing.Rectangle s = new System.Drawing.Rectangle(whichControl.FindForm().Location, whichControl.FindForm().Size);
 
-            int sourceDC = GetWindowDC(GetDesktopWindow());
-            int destDC = CreateCompatibleDC(sourceDC);
-            int bitmap = CreateCompatibleBitmap(sourceDC, s.Width, s.Height);
-            SelectObject(destDC, bitmap);
+            System.Drawing.Bitmap smap = new System.Drawing.Bitmap(s.Width, s.Height);
             // The copy starts at the form's screen location, so whatever is visible over that
             // rectangle at this moment is captured, including other windows lying on top.
-            BitBlt(destDC, 0, 0, s.Width, s.Height, sourceDC, s.Left, s.Top, 13369376);
-            System.Drawing.Bitmap smap = new
-                System.Drawing.Bitmap(System.Drawing.Image.FromHbitmap(new IntPtr(bitmap)), System.Drawing.Image.FromHbitmap(new IntPtr(bitmap)).Width, System.Drawing.Image.FromHbitmap(new IntPtr(bitmap)).Height);
+            using (Graphics g = Graphics.FromImage(smap)) g.CopyFromScreen(s.Left, s.Top, 0, 0, s.Size);
 
 
             fCapture f = new fCapture();
 
-            f.BackgroundImage = System.Drawing.Image.FromHbitmap(smap.GetHbitmap()); ;
+            f.BackgroundImage = smap;
             f.StartPosition = FormStartPosition.Manual;
 
             f.Size = whichControl.FindForm().Size;
             f.Location = whichControl.FindForm().Location;
-
-            // The device contexts and the bitmap handle are released only after every FromHbitmap
-            // call above has used the handle.
-            ReleaseDC(GetDesktopWindow(), sourceDC);
-            DeleteDC(destDC);
-            DeleteObject(bitmap);
 
             return f;
         }
@@ -403,16 +386,16 @@ namespace TALDERA
 
                 // Expected answer: "LORROZA_LIST", the padded number, "=", a six-character office
                 // code, one separator and the list. With number 001234,
-                // "LORROZA_LIST001234=ABCDEF;X,Y" gives office ABCDEF and list X,Y, since 9 + 6 = 15
-                // characters come before the code.
+                // "LORROZA_LIST001234=ABCDEF;X;Y" gives office ABCDEF and list X;Y, since 12 + 6 + 1
+                // = 19 characters come before the code.
                 if (sRes.StartsWith("LORROZA_LIST" + sCRPCEN + "="))
                 {
-                    sLORROZAOffice = sRes.Substring(9 + sCRPCEN.Length, 6);
+                    sLORROZAOffice = sRes.Substring(13 + sCRPCEN.Length, 6);
                     try
                     {
                         // An answer that stops right after the code throws here and leaves
                         // sListLORROZA empty while the office code is kept.
-                        sListLORROZA = sRes.Substring(9 + sCRPCEN.Length + 7);
+                        sListLORROZA = sRes.Substring(13 + sCRPCEN.Length + 7);
                     }
                     catch
                     {
@@ -466,7 +449,7 @@ namespace TALDERA
             frProcessing f = new frProcessing("API REST", "Exécution de '"+ 
                 sExeProgName+"' en cours...");
 
-            string sFileXMLIn = ReadIni("DEM", "SOURCE", "", fNameTxt).ToLower();
+            string sFileXMLIn = ReadIni("DEM", "SOURCE", "", fNameTxt);
             string sFileXMLToSend = ReadIni("DEM", "ENVOI_ALLER", "WebAller.txt", fNameTxt);
             string sFileXMLRetour = ReadIni("DEM", "ENVOI_RETOUR", "WebRetour.txt", fNameTxt);
             // The sender account id is passed with every "not_" removed.
@@ -587,13 +570,12 @@ namespace TALDERA
                     {
                         fi = new FileInfo(sFileXMLIn);
 
-                        // The signed file is expected next to the source with an s_ prefix,
-                        // C:\d\dap.xml giving C:\d\s_dap.xml; SOURCE was lower-cased on reading,
-                        // so this name is lower case too. Any older copy is deleted so that its
-                        // presence after the run means a new signature. If the source does not
-                        // exist, sOutFileName stays empty and the run ends with the not-signed
-                        // error.
-                        sOutFileName = fi.FullName.Replace(fi.Name, "s_" + fi.Name);
+                        // The signed file is expected next to the source with the S_ prefix that
+                        // ServiceReal gives it, C:\d\dap.xml giving C:\d\S_dap.xml. Any older copy
+                        // is deleted so that its presence after the run means a new signature.
+                        // If the source does not exist, sOutFileName stays empty and the run ends
+                        // with the not-signed error.
+                        sOutFileName = fi.FullName.Replace(fi.Name, "S_" + fi.Name);
 
                         if (File.Exists(sOutFileName))
                         {
@@ -813,6 +795,7 @@ namespace TALDERA
                 WriteIni("DEM", "ENVOI_EXE", sServiceReal_exeFullPath, sRetourDemo);
                 WriteIni("DEM", "SOURCE", sFileXML, sRetourDemo);
                 WriteIni("DEM", "MANUFACTURERID", sModeTest, sRetourDemo);
+                WriteIni("DEM", "FROM", sCRPCEN, sRetourDemo);
                 string sShow = "0";
                 if (bShowServiceRealExe) sShow="1";
                 WriteIni("DEM", "SHOW_SERVICEREAL.EXE", sShow, sRetourDemo);
@@ -988,7 +971,9 @@ namespace TALDERA
         }
 
         /// <summary>
-        /// Counts the processes with the given name, without extension, that have not exited.
+        /// Counts the processes with the given name, without extension, that have not exited. Under
+        /// Mono a managed tool runs under the runtime's name, so the tool that myShellExecute
+        /// started (pTool) counts as one when no process carries the name.
         /// </summary>
         private static int processGetRunningCount(string sProcessName)
         {
@@ -997,6 +982,7 @@ namespace TALDERA
             for (int i = 0; i < sProc.GetLength(0); i++)
                 if (!sProc[i].HasExited)
                     iRes++;
+            if (iRes == 0 && pTool != null && !pTool.HasExited) iRes = 1;
 
             return iRes;
         }
@@ -1163,9 +1149,9 @@ namespace TALDERA
                 File.WriteAllText(sStatus, "_start");
                 File.WriteAllText(sResult, "");
 
-                // ShellExecute returns at once; the loops below poll process names and the status
-                // file instead.
-                ShellExecute(IntPtr.Zero, "OPEN", sToRun, sCmdLine, null, 1);
+                // Process.Start returns at once; the loops below poll process names and the status
+                // file instead. The tool is started directly, without the shell.
+                pTool = Process.Start(new ProcessStartInfo(sToRun, sCmdLine) { UseShellExecute = false });
 
                 // Up to five seconds for the process to appear; this loop polls without pumping
                 // messages.
@@ -1999,7 +1985,7 @@ namespace TALDERA
 
             // Schemas are written to a temp folder and added from there; files left in that folder
             // are deleted first, and a failed delete throws out of this method.
-            string sPath = System.IO.Path.GetTempPath() + "XMLValidate\\";
+            string sPath = System.IO.Path.GetTempPath() + "XMLValidate" + Path.DirectorySeparatorChar;
             if (!Directory.Exists(sPath))
                 Directory.CreateDirectory(sPath);
             else
@@ -2132,6 +2118,7 @@ namespace TALDERA
         /// again on the next call.
         /// </summary>
         private static string sPlaneteCommandPath = "";
+        private static Process pTool = null;
 
         /// <summary>
         /// Default service address for the office lookup, used when TALDERA.ini has no
@@ -2143,11 +2130,12 @@ namespace TALDERA
         /// <summary>
         /// Chooses the route for PlaneteSendTo and PlaneteSign: true uses execServiceRealExe, with
         /// the three settings below written into the command file, and false uses the command-line
-        /// tool.
+        /// tool. All four are read once from TALDERA.ini [PARAM]: USE_SERVICEREAL_EXE=1,
+        /// SERVICEREAL_DIR_ECHANGE, SERVICEREAL_EXE (full path) and SHOW_SERVICEREAL_EXE=1.
         /// </summary>
-        public static bool bUseServiceRealExe = false;
-        public static string sServiceReal_dirEchange = "";
-        public static string sServiceReal_exeFullPath = "";
-        public static bool bShowServiceRealExe = false;
+        public static bool bUseServiceRealExe = ReadIni("PARAM", "USE_SERVICEREAL_EXE", "0", "TALDERA.ini") == "1";
+        public static string sServiceReal_dirEchange = ReadIni("PARAM", "SERVICEREAL_DIR_ECHANGE", @"C:\tmp", "TALDERA.ini");
+        public static string sServiceReal_exeFullPath = ReadIni("PARAM", "SERVICEREAL_EXE", @"C:\JurisFR\JCA\Anx\#DLL\API-REST\ServiceReal.exe", "TALDERA.ini");
+        public static bool bShowServiceRealExe = ReadIni("PARAM", "SHOW_SERVICEREAL_EXE", "0", "TALDERA.ini") == "1";
     }
 }
