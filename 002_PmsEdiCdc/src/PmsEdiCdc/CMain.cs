@@ -553,7 +553,7 @@ namespace PmsEdiCdc
                 if (sClasse.IndexOf("\r") > 0) sClasse = sClasse.Substring(0, sClasse.IndexOf("\r") - 1);
                 if (sClasse.IndexOf(" ") > 0) sClasse = sClasse.Substring(0, sClasse.IndexOf(" ") - 1);
                 CGlobal.WriteIni("EXE", "ERRCLASS", sClasse, fNameResult);
-                if (ex.Message == "fr.melsalor.edi.notaire.schema.faults.TErrMsgFaultInfo")
+                if (ex.Message == "fr.icdc.edi.notaire.schema.faults.TErrMsgFaultInfo")
                 {
                     string textResult = ((System.Web.Services.Protocols.SoapException)ex).Detail.InnerText;
                     CGlobal.WriteIni("EXE", "EXEERR", "HABILITATION : " + textResult, fNameResult);
