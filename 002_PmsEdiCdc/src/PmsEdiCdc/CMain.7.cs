@@ -77,6 +77,7 @@ namespace PmsEdiCdc
                     SetXmlValue(ref vrt.destinataire[i-1].structure_destinataire, CGlobal.ReadIni(param_dest, "STRUCTURE_DESTINATAIRE", "", fNameTxt));
                     SetXmlValue(ref vrt.destinataire[i-1].identifiant_destinataire, CGlobal.ReadIni(param_dest, "IDENTIFIANT_DESTINATAIRE", "", fNameTxt));
                     vrt.destinataire[i-1].montant = CGlobal.StringToDecimal(CGlobal.ReadIni(param_dest, "MONTANT", "", fNameTxt));
+                    vrt.destinataire[i-1].montantSpecified = true;
                     vrt.destinataire[i-1].iban = new Iban_Type();
                     SetXmlValue(ref vrt.destinataire[i-1].iban.code_pays, CGlobal.ReadIni(param_dest, "CODE_PAYS", "", fNameTxt));
                     SetXmlValue(ref vrt.destinataire[i-1].iban.code_controle, CGlobal.ReadIni(param_dest, "CODE_CONTROLE", "", fNameTxt));
