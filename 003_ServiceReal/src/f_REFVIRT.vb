@@ -97,9 +97,7 @@ Public Class f_REFVIRT
         If f_TAB_CODE_REFEXT IsNot Nothing Then
             ReDim aTREF.CODE.REFEXT(f_TAB_CODE_REFEXT.Length - 1)
             For i As Integer = 0 To f_TAB_CODE_REFEXT.Length - 1
-                ' This reuses the virtual record's converter, so every REFEXT slot of the CLOT
-                ' code receives a tREFVIRTCODECLEEXT.
-                If f_TAB_CODE_REFEXT(i) IsNot Nothing Then aTREF.CODE.REFEXT(i) = f_TAB_CODE_REFEXT(i).TotREFVIRTCODECLEEXT()
+                If f_TAB_CODE_REFEXT(i) IsNot Nothing Then aTREF.CODE.REFEXT(i) = (New f_REFCLOTCODECLEEXT With {.f_NOMCLEEXT = f_TAB_CODE_REFEXT(i).f_NOMCLEEXT, .f_VCLEEXT = f_TAB_CODE_REFEXT(i).f_VCLEEXT}).TotREFCLOTCODECLEEXT()
             Next
         End If
 

@@ -3,7 +3,8 @@
 // Habilitation, ValidationVirement(Multi), AvisOpere, AvisReception, ExtraitCompte,
 // ClotureAffaire, EtatClotAffaire and VerifIban, working on the offices' accounts and the
 // operations recorded in the data folder. A refused request gets the fault the clients parse:
-// faultstring fr.icdc.edi.notaire.schema.faults.TErrMsgFaultInfo, detail edi-types:IDMSG/LIBMSG/CPLMSG.
+// faultstring fr.icdc.edi.notaire.schema.faults.TErrMsgFaultInfo, detail edi-types:IDMSG/LIBMSG/CPLMSG
+// (VerifIban: unprefixed TYPEMSG/IDMSG/LIBMSG/CPLMSG).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -42,12 +43,13 @@ namespace EdiServer
         readonly Bank bank;
         public EdiServices(Bank bank) { this.bank = bank; }
 
-        public static SoapFault Refuse(int id, string lib, string cpl)
+        /// <summary>bare: the detail's elements unprefixed, the form ServiceReal's CONTROLEIBAN parses.</summary>
+        public static SoapFault Refuse(int id, string lib, string cpl, bool bare = false)
         {
             return new SoapFault("fr.icdc.edi.notaire.schema.faults.TErrMsgFaultInfo",
-                new XElement(Elements + "ERRMSG",
-                    new XAttribute(XNamespace.Xmlns + "edi-elements", Elements.NamespaceName),
-                    new XAttribute(XNamespace.Xmlns + "edi-types", Types.NamespaceName),
+                new XElement((bare ? Types : Elements) + "ERRMSG",
+                    bare ? null : new XAttribute(XNamespace.Xmlns + "edi-elements", Elements.NamespaceName),
+                    bare ? null : new XAttribute(XNamespace.Xmlns + "edi-types", Types.NamespaceName),
                     new XElement(Types + "TYPEMSG", "ERR"),
                     new XElement(Types + "IDMSG", id),
                     new XElement(Types + "LIBMSG", lib),
@@ -447,7 +449,7 @@ namespace EdiServer
         {
             XElement cpte = Find(dem, "CPTE");
             string iban = Rib.Clean(Val(cpte, "BBAN"));
-            if (iban == "") throw Refuse(170, "IBAN absent", "CPTE/BBAN n'est pas renseigné");
+            if (iban == "") throw Refuse(170, "IBAN absent", "CPTE/BBAN n'est pas renseigné", true);
             string bic = Rib.Clean(Val(cpte, "CodeBic"));
             XElement info;
             if (!Rib.IbanValid(iban))

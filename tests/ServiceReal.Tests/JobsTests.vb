@@ -118,7 +118,9 @@ Public Class Lanceur
                               End Sub
         clic.Start()
         Try
-            Return CInt(GetType(ServiceReal.ComptaManager).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {commande}}))
+            ' Run as the process is: ServiceReal.exe becomes the entry assembly, whose .config file
+            ' Mono's web service clients read once they are loaded.
+            Return AppDomain.CurrentDomain.ExecuteAssembly(GetType(ServiceReal.ComptaManager).Assembly.Location, New String() {commande})
         Finally
             clic.Stop()
         End Try
