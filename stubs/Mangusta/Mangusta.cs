@@ -4,8 +4,9 @@
  * (CMain.realAuthenticate201906): the office kept for the session, a token manager made by a
  * factory, and the information read from the card. No card reader is driven: the card is the
  * DN written under [MANGUSTA] DN= in the program's INI file beside the executable
- * (PmsEdiCdc.ini for PmsEdiCdc.exe). With no DN there, no card can be read and GetTokenInfo
- * returns null, so the authentication is refused; nothing here grants more than a card would.
+ * (PmsEdiCdc.ini for PmsEdiCdc.exe, named as the program names it: folder + "\" + name).
+ * With no DN there, no card can be read and GetTokenInfo returns null, so the authentication
+ * is refused; nothing here grants more than a card would.
  */
 using System;
 using System.IO;
@@ -98,7 +99,7 @@ namespace Mangusta.Tokens
                 Assembly exe = Assembly.GetEntryAssembly();
                 if (exe == null)
                     return "";
-                string ini = Path.ChangeExtension(exe.Location, ".ini");
+                string ini = Path.GetDirectoryName(exe.Location) + "\\" + Path.GetFileNameWithoutExtension(exe.Location) + ".ini";
                 if (!File.Exists(ini))
                     return "";
                 bool inSection = false;
