@@ -273,11 +273,11 @@ Module ModMain
                 ' Doubled backslashes were collapsed first, so this finds the real last separator.
                 ' Example: "C:\\Dossier\\compta.xml" becomes "C:\Dossier\compta.xml", with
                 ' directory "C:\Dossier\" and file "compta.xml", so the third argument is
-                ' "C:\Dossier\s_compta.xml". With no backslash, LastIndexOf gives -1, the
-                ' directory is empty and the third argument is "s_" plus the name.
-                Dim vRepertoire As String = gCmdArgs(2).Substring(0, gCmdArgs(2).LastIndexOf("\") + 1)
-                Dim vFichier As String = gCmdArgs(2).Substring(gCmdArgs(2).LastIndexOf("\") + 1)
-                vRes = SigneUnFichier(gCmdArgs(1), gCmdArgs(2), vRepertoire & "s_" & vFichier, 1)
+                ' "C:\Dossier\S_compta.xml". With no backslash, LastIndexOf gives -1, the
+                ' directory is empty and the third argument is "S_" plus the name.
+                Dim vRepertoire As String = gCmdArgs(2).Substring(0, gCmdArgs(2).LastIndexOfAny("\/".ToCharArray()) + 1)
+                Dim vFichier As String = gCmdArgs(2).Substring(gCmdArgs(2).LastIndexOfAny("\/".ToCharArray()) + 1)
+                vRes = SigneUnFichier(gCmdArgs(1), gCmdArgs(2), vRepertoire & "S_" & vFichier, 1)
                 Return vRes
             End If
         Else

@@ -40,8 +40,8 @@ Partial Public Class JobsTests
         Dim statut As Integer = LancerAvecCarte("SIGNEFICHIERCOMPTA|4504|C:\compta\dap.xml|FRANCE|ORMES|45140", "CN=DUPONT JEAN (AB12CD34EF), O=NOTAIRES")
 
         Assert.Equal(0, statut)
-        Assert.True(File.Exists("C:\compta\s_dap.xml"))
-        Assert.StartsWith("Signé par : DUPONT JEAN" & vbCrLf & "Avec la carte dont le DN est : AB12CD34EF", File.ReadAllText("C:\compta\s_dap.txt"))
+        Assert.True(File.Exists("C:\compta\S_dap.xml"))
+        Assert.StartsWith("Signé par : DUPONT JEAN" & vbCrLf & "Avec la carte dont le DN est : AB12CD34EF", File.ReadAllText("C:\compta\S_dap.txt"))
     End Sub
 
     <Fact>
@@ -51,8 +51,8 @@ Partial Public Class JobsTests
         Dim statut As Integer = New Lanceur().Lancer("SIGNEFICHIERCOMPTA|4504|C:\compta\dap.xml|FRANCE|ORMES|45140")
 
         Assert.Equal(1, statut)
-        Assert.False(File.Exists("C:\compta\s_dap.xml"))
-        Assert.False(File.Exists("C:\compta\s_dap.txt"))
+        Assert.False(File.Exists("C:\compta\S_dap.xml"))
+        Assert.False(File.Exists("C:\compta\S_dap.txt"))
     End Sub
 
     <Fact>

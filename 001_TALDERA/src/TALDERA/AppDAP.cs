@@ -90,6 +90,15 @@ namespace TALDERA
             fDAP.Show();
         }
 
+        /// <summary>
+        /// The revenue-account remapping: one row per revenue account of the trial balance; the
+        /// result is kept in dataCompta.cptRenum, which the host reads back.
+        /// </summary>
+        public bool RenumCptCompta()
+        {
+            return ucCptComptaList.Edit(dataCompta);
+        }
+
         public cDAPEvent GetEvent()
         {
             return fDAP.GetEvent();
