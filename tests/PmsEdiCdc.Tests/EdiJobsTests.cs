@@ -1,5 +1,4 @@
 using System;
-using System.Diagnostics;
 using System.IO;
 using System.Linq;
 using System.Text;
@@ -44,19 +43,7 @@ namespace PmsEdiCdc.Tests
         {
             string file = Path.Combine(folder, name + ".txt");
             if (exchange != null) File.WriteAllText(file, exchange.Replace("\n", "\r\n"), ansi);
-            var start = new ProcessStartInfo("mono", "\"" + Program() + "\" \"" + command + "\" \"" + file + "\"")
-            {
-                UseShellExecute = false,
-                WorkingDirectory = folder,
-            };
-            using (Process p = Process.Start(start))
-            {
-                if (!p.WaitForExit(60000))
-                {
-                    p.Kill();
-                    throw new TimeoutException(command + " still runs after 60 s (a message box?)");
-                }
-            }
+            ProgramRuns.Start(Program(), folder, command, file);
             return file;
         }
 

@@ -1,11 +1,8 @@
 using System;
 using System.Collections.Generic;
-using System.Diagnostics;
 using System.IO;
 using System.Linq;
-using System.Runtime.InteropServices;
 using System.Text;
-using System.Threading;
 using System.Windows.Forms;
 using System.Xml.Linq;
 using Xunit;
@@ -45,67 +42,10 @@ namespace PmsEdiCdc.Tests
         }
 
         /// <summary>Runs the program from the working folder on the file named there, as the README's start command does.</summary>
-        void Run(string command, string name)
-        {
-            var start = new ProcessStartInfo("mono", "\"" + program + "\" \"" + command + "\" \"" + name + "\"") { UseShellExecute = false, WorkingDirectory = work };
-            using (Process p = Process.Start(start))
-            {
-                if (!p.WaitForExit(60000))
-                {
-                    p.Kill();
-                    throw new TimeoutException(command + " still runs after 60 s (a message box?)");
-                }
-                Assert.Equal(0, p.ExitCode);
-            }
-        }
+        void Run(string command, string name) { Assert.Equal(0, ProgramRuns.Start(program, work, command, name)); }
 
-        // Mono's Application.StartupPath is the folder of the process's first argument: it is pointed
-        // at the program of the output folder while Main runs here.
-        [DllImport("__Internal")]
-        static extern int mono_runtime_set_main_args(int argc, string[] argv);
-
-        /// <summary>
-        /// Runs Main in this process, from the working folder, on a thread of its own where a timer
-        /// closes each message box as the user would; gives the titles of the boxes closed.
-        /// </summary>
-        List<string> RunClosingBoxes(string command, string name)
-        {
-            var boxes = new List<string>();
-            Exception failure = null;
-            string[] args = Environment.GetCommandLineArgs();
-            string cwd = Environment.CurrentDirectory;
-            mono_runtime_set_main_args(1, new[] { program });
-            Environment.CurrentDirectory = work;
-            try
-            {
-                var thread = new Thread(() =>
-                {
-                    var timer = new System.Windows.Forms.Timer { Interval = 200 };
-                    timer.Tick += (s, e) =>
-                    {
-                        foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.Visible && f.Modal).ToList())
-                        {
-                            boxes.Add(f.Text);
-                            f.Close();
-                        }
-                    };
-                    timer.Start();
-                    try { typeof(CMain).Assembly.EntryPoint.Invoke(null, new object[] { new[] { command, name } }); }
-                    catch (Exception ex) { failure = ex; }
-                    timer.Stop();
-                });
-                thread.SetApartmentState(ApartmentState.STA);
-                thread.Start();
-                Assert.True(thread.Join(60000), command + " still runs after 60 s");
-            }
-            finally
-            {
-                Environment.CurrentDirectory = cwd;
-                mono_runtime_set_main_args(args.Length, args);
-            }
-            Assert.Null(failure);
-            return boxes;
-        }
+        /// <summary>Runs Main in this process, where a timer closes each message box as the user would; gives the titles of the boxes closed.</summary>
+        List<string> RunClosingBoxes(string command, string name) { return ProgramRuns.InProcess(program, work, command, name, f => false); }
 
         static string Ini(string file, string section, string key) { return CGlobal.ReadIni(section, key, null, file); }
 

@@ -1,11 +1,8 @@
 using System;
 using System.Collections.Generic;
-using System.Diagnostics;
 using System.IO;
 using System.Linq;
-using System.Runtime.InteropServices;
 using System.Text;
-using System.Threading;
 using System.Windows.Forms;
 using System.Xml.Linq;
 using Xunit;
@@ -56,72 +53,10 @@ namespace PmsEdiCdc.Tests
         }
 
         /// <summary>Runs the program on the exchange file, from the working folder.</summary>
-        void Run(string command, string file)
-        {
-            var start = new ProcessStartInfo("mono", "\"" + Path.Combine(program, "PmsEdiCdc.exe") + "\" \"" + command + "\" \"" + file + "\"")
-            {
-                UseShellExecute = false,
-                WorkingDirectory = work,
-            };
-            using (Process p = Process.Start(start))
-            {
-                if (!p.WaitForExit(60000))
-                {
-                    p.Kill();
-                    throw new TimeoutException(command + " still runs after 60 s (a message box?)");
-                }
-            }
-        }
+        void Run(string command, string file) { ProgramRuns.Start(Path.Combine(program, "PmsEdiCdc.exe"), work, command, file); }
 
-        // Mono's Application.StartupPath is the folder of the process's first argument: it is pointed
-        // at the copy of the program while Main runs here.
-        [DllImport("__Internal")]
-        static extern int mono_runtime_set_main_args(int argc, string[] argv);
-
-        /// <summary>
-        /// Runs Main in this process on a thread of its own. Every 200 ms the operator acts on the
-        /// open windows (true when it took one); any other modal window is a message box, closed and
-        /// named in the result.
-        /// </summary>
-        List<string> RunWithOperator(string command, string file, Func<Form, bool> actor)
-        {
-            var boxes = new List<string>();
-            Exception error = null;
-            string[] args = Environment.GetCommandLineArgs();
-            string cwd = Environment.CurrentDirectory;
-            mono_runtime_set_main_args(1, new[] { Path.Combine(program, "PmsEdiCdc.exe") });
-            Environment.CurrentDirectory = work;
-            try
-            {
-                var thread = new Thread(() =>
-                {
-                    var timer = new System.Windows.Forms.Timer { Interval = 200 };
-                    timer.Tick += (s, e) =>
-                    {
-                        foreach (Form f in Application.OpenForms.Cast<Form>().ToList())
-                            if (f.Visible && !actor(f) && f.Modal)
-                            {
-                                boxes.Add(f.Text);
-                                f.Close();
-                            }
-                    };
-                    timer.Start();
-                    try { typeof(CMain).Assembly.EntryPoint.Invoke(null, new object[] { new[] { command, file } }); }
-                    catch (Exception ex) { error = ex; }
-                    timer.Stop();
-                });
-                thread.SetApartmentState(ApartmentState.STA);
-                thread.Start();
-                Assert.True(thread.Join(60000), command + " still runs after 60 s");
-                Assert.Null(error);
-            }
-            finally
-            {
-                Environment.CurrentDirectory = cwd;
-                mono_runtime_set_main_args(args.Length, args);
-            }
-            return boxes;
-        }
+        /// <summary>Runs Main in this process, where the operator acts on its windows; gives the titles of the message boxes closed.</summary>
+        List<string> RunWithOperator(string command, string file, Func<Form, bool> actor) { return ProgramRuns.InProcess(Path.Combine(program, "PmsEdiCdc.exe"), work, command, file, actor); }
 
         [Fact]
         public void RmnIban_WritesTheOfficesAndTheirAccounts()
