@@ -208,7 +208,9 @@ namespace TALDERA
             System.Drawing.Bitmap smap = new System.Drawing.Bitmap(s.Width, s.Height);
             // The copy starts at the form's screen location, so whatever is visible over that
             // rectangle at this moment is captured, including other windows lying on top.
-            using (Graphics g = Graphics.FromImage(smap)) g.CopyFromScreen(s.Left, s.Top, 0, 0, s.Size);
+            // Under X11 only the part of the form that lies on the screen can be read back.
+            System.Drawing.Rectangle r = System.Drawing.Rectangle.Intersect(s, Screen.PrimaryScreen.Bounds);
+            if (r.Width > 0 && r.Height > 0) using (Graphics g = Graphics.FromImage(smap)) g.CopyFromScreen(r.Left, r.Top, r.Left - s.Left, r.Top - s.Top, r.Size);
 
 
             fCapture f = new fCapture();

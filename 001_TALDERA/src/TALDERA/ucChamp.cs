@@ -1127,6 +1127,8 @@ namespace TALDERA
                     case typeChampEnum.Masked:
                         maskedTextBox.Mask = prop_mask;
                         maskedTextBox.PromptChar = '_';
+                        // Mono's Mask setter resets the text format the designer set.
+                        maskedTextBox.TextMaskFormat = System.Windows.Forms.MaskFormat.ExcludePromptAndLiterals;
                         prop_typeChamp = typeChampEnum.Masked;
                         panelcb.Visible = false;
                         panelDate.Visible = false;
