@@ -222,6 +222,16 @@ namespace TALDERA.Tests
         }
 
         [Fact]
+        public void ATypedBalanceSheetLineReachesTheTotalsTheChecksCompare()
+        {
+            // RG47 compares the equity total with the sum of its lines, RG35 the liabilities total
+            // with the assets.
+            TypeAndEnter(Field("B08"), "1000");
+            Assert.Equal(1000m, global.StringToDecimal(app.dataCompta.GetFieldValueOnCodeChampXML("passif.totalgeneral")));
+            Assert.DoesNotContain(CheckAnomalies(), s => s.StartsWith("RG47 |"));
+        }
+
+        [Fact]
         public void SavingTheFormThenReloadingItGivesTheSameValues()
         {
             app.fDAP.tabControl1.SelectedTab = app.fDAP.tabPage2;

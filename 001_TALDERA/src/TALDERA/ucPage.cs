@@ -744,6 +744,12 @@ namespace TALDERA
         private void ucChamp_valueChangedEvent(ucChamp ucChamp)
         {
             fireValueChangedEvent(ucChamp);
+            // The page's formulas then add the value just typed: the lines computed from others
+            // (net values, "autres") first, then the sub-totals and totals.
+            for (int nPass = 0; nPass < 2; nPass++)
+                foreach (ucChamp uc in global.GetControlsUcChamp(this))
+                    if (uc.codeChamp != null && uc.codeChamp.IndexOf('=') > 0 && !uc.codeChamp.EndsWith("=") && uc.codeChamp.Contains("TOT") == (nPass == 1))
+                        global.data.CalculChamp(uc.codeChamp);
         }
 
         // ecoute les évènements des ucChamps
