@@ -1284,8 +1284,7 @@ namespace TALDERA
         public static string PlaneteSendMissingConnection(string sCRPCEN, string sFileXML, ref string sFilePELRAZO_Signed, ref string sIDPlanete)
         {
             // Derives the signed name: C:\d\dap.XML becomes C:\d\dap_sig.xml.
-            sFileXML = sFileXML.Replace(".XML", ".xml");
-            sFilePELRAZO_Signed = sFileXML.Replace(".xml", "") + "_sig.xml";
+            sFilePELRAZO_Signed = sFileXML.Replace(".XML", ".xml").Replace(".xml", "") + "_sig.xml";
 
             bool bConfirmed = false;
 
@@ -1435,8 +1434,7 @@ namespace TALDERA
         /// </summary>
         public static string PlaneteSendToDemo(string sCRPCEN, string sFileXML, ref string sFilePELRAZO_Signed, ref string sIDPlanete)
         {
-            sFileXML = sFileXML.Replace(".XML", ".xml");
-            sFilePELRAZO_Signed = sFileXML.Replace(".xml", "") + "_sig.xml";
+            sFilePELRAZO_Signed = sFileXML.Replace(".XML", ".xml").Replace(".xml", "") + "_sig.xml";
 
             string sRes = "";
 
