@@ -1557,10 +1557,11 @@ Public Class ComptaManager
                 ' would give both rows the same values.
                 If NumeroLigne > 0 Then
                     'recopie la definition de la ligne
+                    ' The end is found again from the last [FIN_TAB_LIGNE1], as filling the
+                    ' previous row changed the text length.
+                    FinDefTableau = RetC.LastIndexOf("[FIN_TAB_LIGNE1]")
+                    FinDefTableau = RetC.IndexOf("}", FinDefTableau) + 1
                     RetC = RetC.Insert(FinDefTableau, DefTableau)
-                    ' The running end offset moves past the copy just inserted, so the next
-                    ' copy lands after it. Filling placeholders changes lengths, so this
-                    ' offset is only reused within this loop.
                     FinDefTableau += DefTableau.Length
                 End If
                 NumeroLigne += 1

@@ -55,8 +55,9 @@ namespace EdiServer
                 throw Refuse(ns, 100, "Aucun critère de recherche");
             if (type != null && type != "office" && type != (iban ? "client" : "DCN"))
                 throw Refuse(ns, 101, "Type de compte inconnu : " + type);
-            // The RIB directory calls the clients' account DCN.
-            string accountType = type == "DCN" ? "client" : type;
+            // The RIB directory calls the clients' account DCN; the IBAN directory inverts the office and
+            // client types, in what it filters on and in what it answers.
+            string accountType = type == "DCN" ? "client" : iban && type != null ? (type == "office" ? "client" : "office") : type;
             List<Office> found = bank.Offices.Where(o => (crpcen == null || o.Crpcen == crpcen) && Like(o.Name, name)
                 && (postalCode == null || o.Attr("postalCode").StartsWith(postalCode)) && Like(o.Attr("city"), city)
                 && Like(o.Attr("line3") + " " + o.Attr("line4") + " " + o.Attr("line5"), address)).ToList();
@@ -74,7 +75,7 @@ namespace EdiServer
                     new XElement(Notariat + "country", o.Attr("country"))),
                 o.Accounts.Where(a => accountType == null || a.Type == accountType).Select(a => iban
                     ? new XElement(ns + "account",
-                        new XElement(ns + "accountType", a.Type),
+                        new XElement(ns + "accountType", a.Type == "office" ? "client" : "office"),
                         new XElement(ns + "accountLabel", a.Label),
                         new XElement(ns + "accountBankCode", a.Bank),
                         new XElement(ns + "accountCounterCode", a.Counter),

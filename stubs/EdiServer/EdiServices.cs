@@ -451,15 +451,12 @@ namespace EdiServer
             string iban = Rib.Clean(Val(cpte, "BBAN"));
             if (iban == "") throw Refuse(170, "IBAN absent", "CPTE/BBAN n'est pas renseigné", true);
             string bic = Rib.Clean(Val(cpte, "CodeBic"));
-            XElement info;
             if (!Rib.IbanValid(iban))
-                info = InfoMsg("ERR", 171, "IBAN invalide", iban.Length > 4 && char.IsLetter(iban[0]) && char.IsLetter(iban[1])
-                    ? "clé de contrôle attendue " + Rib.CheckDigits(iban.Substring(0, 2), iban.Substring(4)) : "format incorrect");
-            else if (bic != "" && ((bic.Length != 8 && bic.Length != 11) || bic.Substring(4, 2) != iban.Substring(0, 2)))
-                info = InfoMsg("ERR", 172, "BIC incohérent avec l'IBAN", bic);
-            else
-                info = InfoMsg("RET", 0, "IBAN valide", bank.FindAccount(iban)?.Holder);
-            return new XElement(Elements + "MSG", info);
+                throw Refuse(171, "IBAN invalide", iban.Length > 4 && char.IsLetter(iban[0]) && char.IsLetter(iban[1])
+                    ? "clé de contrôle attendue " + Rib.CheckDigits(iban.Substring(0, 2), iban.Substring(4)) : "format incorrect", true);
+            if (bic != "" && ((bic.Length != 8 && bic.Length != 11) || bic.Substring(4, 2) != iban.Substring(0, 2)))
+                throw Refuse(172, "BIC incohérent avec l'IBAN", bic, true);
+            return new XElement(Elements + "MSG", InfoMsg("RET", 0, "IBAN valide", bank.FindAccount(iban)?.Holder));
         }
     }
 }

@@ -205,25 +205,24 @@ namespace PmsEdiCdc.Tests
             Assert.Contains("<TYPEDEM>EC</TYPEDEM>", File.ReadAllText(Path.Combine(folder, "etat-AODEM.xml")));
         }
 
-        [Theory]
-        [InlineData("TEST1.55", "FR76" + Outside, "RET", "0")]
-        [InlineData("TEST12.0", "FR7630006000011234567890188", "ERR", "171")]   // wrong check digits
-        public void VerifIban_WritesTheBanksAnswer(string version, string iban, string type, string id)
+        [Fact]
+        public void VerifIban_WritesTheBanksAnswer()
         {
-            string file = Run("VERIFIBAN+" + version, "verif", "[DEM]\nIBAN=" + iban + "\nBIC=\nTITULAIRE=DURAND Paul\n");
+            string file = Run("VERIFIBAN+TEST1.55", "verif", "[DEM]\nIBAN=FR76" + Outside + "\nBIC=\nTITULAIRE=DURAND Paul\n");
 
             Assert.Equal("OK", Ini(file, "EXE", "EXERESULT"));
-            Assert.Equal(type, Ini(file, "MSG", "TYPEMSG"));
-            Assert.Equal(id, Ini(file, "MSG", "IDMSG"));
+            Assert.Equal("RET", Ini(file, "MSG", "TYPEMSG"));
+            Assert.Equal("0", Ini(file, "MSG", "IDMSG"));
         }
 
         [Fact]
         public void VerifIban_Refused_WritesTheFaultAsError()
         {
-            string file = Run("VERIFIBAN+TEST12.0", "verif", "[DEM]\nIBAN=\nBIC=\nTITULAIRE=DURAND Paul\n");
+            // Wrong check digits: the service refuses with a fault, whose detail the program writes.
+            string file = Run("VERIFIBAN+TEST12.0", "verif", "[DEM]\nIBAN=FR7630006000011234567890188\nBIC=\nTITULAIRE=DURAND Paul\n");
 
             Assert.Equal("ERR", Ini(file, "EXE", "EXERESULT"));
-            Assert.Contains("IBAN absent", Ini(file, "EXE", "EXEERR"));
+            Assert.Contains("ERR171IBAN invalide", Ini(file, "EXE", "EXEERR"));
             Assert.Equal("System.Web.Services.Protocols.SoapException", Ini(file, "EXE", "ERRCLASS"));
         }
 

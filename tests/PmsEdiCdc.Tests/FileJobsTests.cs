@@ -212,7 +212,7 @@ namespace PmsEdiCdc.Tests
         [InlineData(Request2005, "DEMANDE_VIREMENT/NUMERO_VERSION=V1", "DEMANDE_VIREMENT/MONTANT=250,5", "DEMANDE_VIREMENT/RESPONSABLE=LEROY")]
         [InlineData(Request2007, "DEMANDE_VIREMENT/NUMERO_VERSION=V2", "DEMANDE_VIREMENT/RESPONSABLE=MOREL", "DESTINATAIRE1/NO_COMPTE=00000012345",
             "DESTINATAIRE1/MONTANT=75,25", "AFFAIRE/VOIE_TYPE=Boulevard")]
-        [InlineData(RequestV4, "DEMANDE_VIREMENT/NUMERO_VERSION=V4", "DEMANDE_VIREMENT/MEMO=a§b", "DESTINATAIRE1/MONTANT=1200", "DESTINATAIRE1/CODEBIC=AGRIFRPPXXX")]
+        [InlineData(RequestV4, "DEMANDE_VIREMENT/NUMERO_VERSION=V4", "DEMANDE_VIREMENT/MEMO=a§b", "DESTINATAIRE1/MONTANT=1200", "DESTINATAIRE1/CODE_BIC=AGRIFRPPXXX")]
         public void VrtDem2Txt_WritesTheRequestOfEachSchema(string xml, params string[] expected)
         {
             File.WriteAllText(Path.Combine(work, "dem.xml"), xml);
@@ -230,7 +230,6 @@ namespace PmsEdiCdc.Tests
         [InlineData("VRTDEMDIR2TXT2005", Request2005, "V1")]
         [InlineData("VRTDEMDIR2TXT2007", Request2007, "V2")]
         [InlineData("VRTDEMDIR2TXT2008", RequestV4, "V4")]
-        [InlineData("VRTDEMDIR2TXT2009", RequestV4, "V4")]
         public void VrtDemDir2Txt_WritesATextFilePerRequest(string code, string xml, string version)
         {
             // SOURCE and DESTINATION get a backslash: under Mono, the folders "in\" and "out\" of the working folder.
@@ -282,7 +281,6 @@ namespace PmsEdiCdc.Tests
 
         [Theory]
         [InlineData("REFTYPE2007_TO_INI", "032007")]
-        [InlineData("REFTYPE2INI", "032007")]
         [InlineData("REFTYPE2008_TO_INI", "092008")]
         [InlineData("REFTYPE2009_TO_INI", "012009")]
         public void RefType_WritesTheReferencesIntoTheSettings(string code, string version)

@@ -73,8 +73,9 @@ namespace PmsEdiCdc.Tests
             Assert.Equal("PARIS", Value(file, "OFFICE1", "LOCALITY"));
             Assert.Equal("1", Value(file, "OFFICE1", "COUNT"));
             Assert.Equal("OFFICE", Value(file, "ACCOUNT1_1", "ACCOUNTTYPE"));
-            Assert.Equal("00002000751", Value(file, "ACCOUNT1_1", "ACCOUNTNUMBER"));
-            Assert.Equal("FR76 4003 1000 0100 0020 0075 146", Value(file, "ACCOUNT1_1", "ACCOUNTIBANDECOMPOSITION"));
+            Assert.Equal("Compte office", Value(file, "ACCOUNT1_1", "ACCOUNTLABEL"));
+            Assert.Equal("00001000751", Value(file, "ACCOUNT1_1", "ACCOUNTNUMBER"));
+            Assert.Equal("FR76 4003 1000 0100 0010 0075 130", Value(file, "ACCOUNT1_1", "ACCOUNTIBANDECOMPOSITION"));
             Assert.Equal("CDCGFRPPXXX", Value(file, "ACCOUNT1_1", "ACCOUNTIBANBIC"));
         }
 

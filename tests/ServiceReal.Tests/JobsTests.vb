@@ -56,7 +56,12 @@ Public Class JobsTests
             "<libelle-ch>SPF Montargis</libelle-ch><adresse-ch commune=""MONTARGIS""/><coordonnees-bancaires-ch><iban><zone-bban>10071450000000100000123</zone-bban></iban></coordonnees-bancaires-ch>" &
             "<libelle-facture>Facture</libelle-facture><date-facture>2026-12-15</date-facture>" &
             "<coordonnees-usager><nom>DURAND</nom><type-usager>SCP</type-usager><adresse-usager commune=""ORMES""/></coordonnees-usager>" &
-            "<DOSSIER><numero-dossier>2026-118</numero-dossier><formalite><libelle-piece>Vente</libelle-piece>" &
+            "<DOSSIER><numero-dossier>2026-118</numero-dossier>" &
+            "<prorogation><libelle-piece>Prorogation A</libelle-piece><ref-depot><annee>2016</annee><code>D</code><sequence>777</sequence></ref-depot>" &
+            "<detail-liquidation><montant-salaires>15</montant-salaires><majoration-salaires>4.75</majoration-salaires><montant-frais-prorogation>61.20</montant-frais-prorogation></detail-liquidation></prorogation>" &
+            "<prorogation><libelle-piece>Prorogation B</libelle-piece><ref-depot><annee>2017</annee><code>D</code><sequence>888</sequence></ref-depot>" &
+            "<detail-liquidation><montant-salaires>15</montant-salaires><montant-frais-prorogation>30.60</montant-frais-prorogation></detail-liquidation></prorogation>" &
+            "<formalite><libelle-piece>Vente</libelle-piece>" &
             "<ref-depot><code-sages>4504P01</code-sages><annee>2026</annee><code>D</code><sequence>12345</sequence></ref-depot></formalite></DOSSIER>" &
             "<virement-en-provision><numero>V0001</numero><montant-virement>1500.00</montant-virement><libelle>Provision</libelle><date>2026-12-01</date></virement-en-provision>" &
             "<montant-total-liquidation>1230.50</montant-total-liquidation><montant-total-provisions>1500</montant-total-provisions><solde>269.50</solde>" &
@@ -67,7 +72,14 @@ Public Class JobsTests
         Dim rtf As String = File.ReadAllText("facture.rtf", Encoding.GetEncoding(28591))
         Assert.StartsWith("{\rtf1", rtf)
         Assert.Contains("SCP DURAND", rtf)
-        Assert.Contains("4504P012026D12345", rtf)
+        ' Each prorogation row and the formalite row stand whole, each in its own table row.
+        Dim lignes As List(Of String) = RegularExpressions.Regex.Matches(rtf, "\{\\trowd[^{}]*\[DEB_TAB_LIGNE1\][^{}]*\\row\}").Cast(Of RegularExpressions.Match)().Select(Function(m) m.Value).ToList()
+        Assert.Equal(3, lignes.Count)
+        Assert.Contains("Prorogation A \cell 2016D777\cell", lignes(0))
+        Assert.Contains("Majoration salaires 4,75\par Montant frais prorogation 61,20\v [FIN_TAB_LIGNE1]", lignes(0))
+        Assert.Contains("Prorogation B \cell 2017D888\cell", lignes(1))
+        Assert.Contains("Salaires 15\par Montant frais prorogation 30,60\v [FIN_TAB_LIGNE1]", lignes(1))
+        Assert.Contains("4504P012026D12345", lignes(2))
         Assert.Contains("V0001\cell", rtf)
         Assert.Contains("Solde : 269,50", rtf)
         Assert.DoesNotContain("[MONTANT_VIR]", rtf)

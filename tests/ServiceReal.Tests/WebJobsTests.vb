@@ -235,16 +235,18 @@ Partial Public Class JobsTests
     End Sub
 
     <Fact>
-    Public Sub ControleIban_SansIban_EcritLeCodeEtRendKo()
-        File.WriteAllText("C:\tmp\WebAller.txt", <f_VERIFIBAN><f_CPTE><f_CPT_Titulaire>DURAND</f_CPT_Titulaire></f_CPTE></f_VERIFIBAN>.ToString())
+    Public Sub ControleIban_IbanInvalide_EcritLeCodeEtRendKo()
+        ' Wrong check digits: the service refuses with a fault.
+        File.WriteAllText("C:\tmp\WebAller.txt", <f_VERIFIBAN><f_CPTE><f_CPT_BBAN>FR7630006000011234567890188</f_CPT_BBAN><f_CPT_Titulaire>DURAND</f_CPT_Titulaire></f_CPTE></f_VERIFIBAN>.ToString())
 
         Assert.Equal(-1, New Lanceur().Lancer("CONTROLEIBAN|COMPTAXE400EDI83"))
-        Assert.Equal("ERREUR=170" & vbCrLf, Retour())
+        Assert.Equal("ERREUR=171" & vbCrLf, Retour())
     End Sub
 
     <Fact>
     Public Sub GetIban_EcritLesComptesDeLOffice()
-        Dim offices As XElement = XElement.Parse(Job("GETIBAN", DemandeGetRib("75001", "office")))
+        ' The IBAN directory inverts the office and client types: the office's account is asked as "client".
+        Dim offices As XElement = XElement.Parse(Job("GETIBAN", DemandeGetRib("75001", "client")))
 
         Dim compte As XElement = offices.<f_OFFICE>.Single().<f_account>.<f_CDCAccount>.Single()
         Assert.Equal("FR76 4003 1000 0100 0010 0075 130", compte.<f_accountIbanDecomposition>.Value)

@@ -578,7 +578,7 @@ namespace PmsEdiCdc
 								CGlobal.WriteIni(section, "CODE_PAYS", virV3.destinataire[i-1].compte.IBAN.code_pays, fNameTxt);
 								CGlobal.WriteIni(section, "CODE_CONTROLE", virV3.destinataire[i-1].compte.IBAN.code_controle, fNameTxt);
 								CGlobal.WriteIni(section, "CODE_BBAN", virV3.destinataire[i-1].compte.IBAN.code_BBAN, fNameTxt);
-								CGlobal.WriteIni(section, "CODEBIC", virV3.destinataire[i-1].compte.IBAN.codeBIC, fNameTxt);
+								CGlobal.WriteIni(section, "CODE_BIC", virV3.destinataire[i-1].compte.IBAN.codeBIC, fNameTxt);
 								CGlobal.WriteIni(section, "BANQUE", virV3.destinataire[i-1].compte.banque, fNameTxt);
 								CGlobal.WriteIni(section, "AGENCE", virV3.destinataire[i-1].compte.agence, fNameTxt);
 								CGlobal.WriteIni(section, "TITULAIRE", virV3.destinataire[i-1].compte.titulaire, fNameTxt);

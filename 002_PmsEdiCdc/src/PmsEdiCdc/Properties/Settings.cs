@@ -1,7 +1,7 @@
 /*
  * The program's own application settings: the address of the RMN IBAN directory read by the
  * IbanRmnService proxy's constructor (execRMNIBAN then sets the proxy's Url from [URL] RMNIBAN
- * of PmsEdiCdc.ini). The default points at this machine.
+ * of PmsEdiCdc.ini). No address in code: the value comes from the program's App.config.
  */
 namespace PmsEdiCdc.Properties
 {
@@ -19,7 +19,7 @@ namespace PmsEdiCdc.Properties
 
         [global::System.Configuration.ApplicationScopedSettingAttribute()]
         [global::System.Configuration.SpecialSettingAttribute(global::System.Configuration.SpecialSetting.WebServiceUrl)]
-        [global::System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8731/rmn-iban/v1.0/IbanRmnService")]
+        [global::System.Configuration.DefaultSettingValueAttribute("")]
         public string PmsEdiCdc_WebReference1_IbanRmnService
         {
             get
