@@ -2,7 +2,11 @@
  * Example host: stands in for the accounting package that loads TALDERA, doing the host's part
  * and no more. It creates AppDAP, hands it the office data and the trial balance read from its
  * own data file (data/office.txt), shows the declaration form, and prints to the console each
- * event that the form signals by clicking the host's message label.
+ * event that the form signals by clicking the host's message label. Its buttons make the host's
+ * other calls, which no control of the form makes, each printing what comes back: the
+ * revenue-account remapping (RenumCptCompta, then dataCompta.cptRenum), the reprint of the last
+ * send (fDAP.PrintLastSent), the export (SaveToXmlLORROZA into DAP-EXPORT.XML of the data folder),
+ * the card check (global.VerifCarteNotaire) and the update (global.RunSetup of a chosen program).
  * Usage: ExampleHost.exe [data file] [data folder]; by default data/office.txt beside the program
  * and the current folder, where the form keeps its files (DAP-FORM.XML, history...).
  */
@@ -36,6 +40,38 @@ namespace ExampleHost
                 for (cDAPEvent ev = app.GetEvent(); ev != null; ev = app.GetEvent())
                     Console.WriteLine("event: " + ev.eventType + (ev.eventArg != null ? " " + ev.eventArg : ""));
             };
+            FlowLayoutPanel bar = new FlowLayoutPanel();
+            bar.Dock = DockStyle.Top;
+            bar.AutoSize = true;
+            fHost.Controls.Add(bar);
+            AddButton(bar, "Renuméroter les comptes", delegate
+            {
+                Console.WriteLine("RenumCptCompta: " + app.RenumCptCompta());
+                foreach (cDAPCptRenum c in app.dataCompta.cptRenum.items)
+                    Console.WriteLine("cptRenum: " + c.sOldNCPT + " " + c.sOldIntitule + " -> " + c.sNewNCPT + " " + c.sNewIntitule + " (" + c.pSolde.ToString("0.00") + ")");
+            });
+            AddButton(bar, "Réimprimer le dernier envoi", delegate
+            {
+                app.fDAP.PrintLastSent();
+                Console.WriteLine("PrintLastSent: " + (app.fDAP.listView1.SelectedItems.Count > 0 ? app.fDAP.listView1.SelectedItems[0].Tag : "aucun envoi"));
+            });
+            AddButton(bar, "Exporter le XML", delegate
+            {
+                string sFile = Path.Combine(sPathData, "DAP-EXPORT.XML");
+                app.SaveToXmlLORROZA(sFile);
+                Console.WriteLine("SaveToXmlLORROZA: " + sFile);
+            });
+            AddButton(bar, "Vérifier la carte", delegate
+            {
+                Console.WriteLine("VerifCarteNotaire: " + global.VerifCarteNotaire(app.dataCompta.GetFieldValue("codeOfficeCRPCEN"), null));
+            });
+            AddButton(bar, "Mise à jour", delegate
+            {
+                OpenFileDialog dlg = new OpenFileDialog();
+                dlg.Title = "Programme de mise à jour";
+                if (dlg.ShowDialog() == DialogResult.OK)
+                    Console.WriteLine("RunSetup: '" + global.RunSetup(dlg.FileName, enumLogicielCompta.JCA, "") + "'");
+            });
             fHost.Load += delegate
             {
                 app.fDAP.FormClosed += delegate { fHost.Close(); };
@@ -43,6 +79,15 @@ namespace ExampleHost
                 Console.WriteLine("form shown: " + app.fDAP.Text);
             };
             Application.Run(fHost);
+        }
+
+        static void AddButton(FlowLayoutPanel bar, string sText, EventHandler onClick)
+        {
+            Button bt = new Button();
+            bt.Text = sText;
+            bt.AutoSize = true;
+            bt.Click += onClick;
+            bar.Controls.Add(bt);
         }
 
         /// <summary>

@@ -185,6 +185,36 @@ namespace TALDERA.Tests
             Assert.Equal(1, Export().SelectNodes(D1).Count);
         }
 
+        [Fact]
+        public void RemovingANotaryTakesHisAmountsOutOfTheTotals()
+        {
+            app.fDAP.tabControl1.SelectedTab = app.fDAP.tabPage2;
+            ucPageDeuxItemsContainer container = app.fDAP.ucPageDeux1.ucPageDeuxItemsContainer1;
+            ucAddRemove d2Links = (ucAddRemove)typeof(ucD2).GetField("ucAddRemove1", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(container.ucD2List[0]);
+            ClickLink(container.ucD1List[0].ucAddRemove1.lnkAction1);
+            ClickLink(d2Links.lnkAction1);
+            TypeAndEnter(Field("d1[1].benefperte"), "8000,50");
+            TypeAndEnter(Field("d1[2].benefperte"), "12000");
+            TypeAndEnter(Field("d1[2].interetsdesemprunts"), "300");
+            TypeAndEnter(Field("d2[1].benefperte"), "1000");
+            Assert.Equal(21000.50m, global.StringToDecimal(app.dataCompta.GetFieldValue("totalbenefperte")));
+
+            ClickLink(d2Links.lnkAction2);
+            Assert.Equal(20000.50m, global.StringToDecimal(app.dataCompta.GetFieldValue("totalbenefperte")));
+            ClickLink(container.ucD1List[1].ucAddRemove1.lnkAction2);
+            Assert.Equal(8000.50m, global.StringToDecimal(app.dataCompta.GetFieldValue("totalbenefperte")));
+            Assert.Equal(0m, global.StringToDecimal(app.dataCompta.GetFieldValue("totalinteretsdesemprunts")));
+            Assert.Equal(0m, global.StringToDecimal(app.dataCompta.GetFieldValue("P95")));
+
+            // Every page of volet 2 shows the office in its header; the original values stay.
+            ClickLink(container.ucD1List[0].ucAddRemove1.lnkAction1);
+            ClickLink(container.ucD1List[1].ucAddRemove1.lnkAction1);
+            Assert.True(container.itemList.Count > 1);
+            foreach (ucPageDeuxItem page in container.itemList)
+                Assert.Equal("12345", global.GetControlsUcChamp(page).Find(uc => uc.codeChamp == "codeOfficeCRPCEN").getValue());
+            Assert.Equal("LYON", app.dataCompta.GetFieldOriginalValue("siege_loc"));
+        }
+
         private const string D1 = "//*[local-name()='cadre-d1']/*[local-name()='notaires-porteurs-parts-ou-d-actions-cloture-exercice-comptable']";
 
         private XmlDocument Export()

@@ -221,14 +221,20 @@ namespace TALDERA.Tests
             Ini("DAP_SIGNATURE=DEMO\n");
             Open();
             SignAndSend();
-            // Opening a PDF is the desktop's job: where none is set up, Mono refuses it.
-            Exception e = Record.Exception(() => Answering(app.fDAP.PrintLastSent));
+            // The viewer stand-in, started through the stubs' xdg-open first on PATH, says what it opened.
+            string sBin = Directory.CreateDirectory(sPathData + "bin").FullName, sSeen = sPathData + "viewer.txt";
+            File.WriteAllText(sBin + "/xdg-open", "#!/bin/sh\n\"" + Path.GetFullPath(Path.Combine(sDir, "../../../../../stubs/PdfViewer/xdg-open")) + "\" \"$@\" > " + sSeen + "\n");
+            Process.Start("chmod", "+x " + sBin + "/xdg-open").WaitForExit();
+            string sPath = Environment.GetEnvironmentVariable("PATH");
+            Environment.SetEnvironmentVariable("PATH", sBin + ":" + sPath);
+            try { Answering(app.fDAP.PrintLastSent); }
+            finally { Environment.SetEnvironmentVariable("PATH", sPath); }
 
-            Assert.True(e == null || e is System.ComponentModel.Win32Exception, e?.ToString());
             Assert.Same(app.fDAP.tabPage11, app.fDAP.tabControl1.SelectedTab);
             ListViewItem item = app.fDAP.listView1.SelectedItems.Cast<ListViewItem>().Single();
             Assert.Equal("Envoi n°01", item.Text);
-            Assert.True(File.Exists((string)item.Tag));
+            for (int i = 0; i < 100 && (!File.Exists(sSeen) || File.ReadAllText(sSeen) == ""); i++) System.Threading.Thread.Sleep(200);
+            Assert.Matches("^visionneuse PDF : .*DAP-20230101-20231231-V01.DAP-FORM.PDF ouvert \\([1-9][0-9]* page\\(s\\)\\)", File.ReadAllText(sSeen));
         }
 
         [Fact]

@@ -68,14 +68,34 @@ namespace TALDERA
         }
 
         /// <summary>
-        /// Keeps the counts that the export and the saved form read, and binds the fields of a
-        /// notary that has just been added.
+        /// Keeps the counts that the export and the saved form read, and binds the fields of the
+        /// notaries as they now stand. Each control keeps the original value of its field (a notary
+        /// moved up by a deletion brings his own), a control bound just now beside others (the
+        /// header of a new page) shows its field's value, and the totals of volet 2, with P95 and
+        /// TOT_F3_13 that follow them, cover the notaries that remain.
         /// </summary>
         private void ucPageDeux1_notaireCountChangedEvent(int nD1, int nD2)
         {
             dataCompta.SetVarValue("nNotaireD1", nD1.ToString());
             dataCompta.SetVarValue("nNotaireD2", nD2.ToString());
+            Dictionary<Control, string> originals = new Dictionary<Control, string>();
+            foreach (cDAPDataField field in dataCompta.fieldList)
+                foreach (Control ctrl in field.fieldControls) originals[ctrl] = field.fieldOriginalValue;
             dataCompta.fieldListInit(lstVolet);
+            // The form being built: nothing is bound nor entered yet.
+            if (originals.Count == 0) return;
+
+            foreach (cDAPDataField field in dataCompta.fieldList)
+            {
+                string sOriginal;
+                if (originals.TryGetValue(field.fieldControls[0], out sOriginal)) field.fieldOriginalValue = sOriginal;
+                if (field.fieldControls.Count > 1 && field.fieldControls.Exists(c => !originals.ContainsKey(c))) field.fieldValue = field.fieldValue;
+            }
+            foreach (string sChamp in new string[] { ".benefperte", ".cotisationssocialesnotaire", ".capitalrembourse", ".interetsdesemprunts",
+                ".beneficedistribuable", ".remunerationnotairesel", ".remunerationnotairesal", ".nbparts" })
+                calculTotVolet2(sChamp);
+            dataCompta.SetFieldValue("P95", (double)-global.StringToDecimal(dataCompta.GetFieldValue("totalinteretsdesemprunts")));
+            dataCompta.CalculChamp("TOT_F3_13");
         }
 
         /// <summary>
@@ -131,7 +151,14 @@ namespace TALDERA
             if (listView1.SelectedItems.Count == 0) return;
             string sPDF = (string)listView1.SelectedItems[0].Tag;
             if (File.Exists(sPDF))
-                System.Diagnostics.Process.Start(sPDF);
+            {
+                // The desktop's program opens it: through the shell on Windows, through xdg-open
+                // elsewhere, as Mono hands no document to it by itself.
+                if (Environment.OSVersion.Platform == PlatformID.Unix)
+                    System.Diagnostics.Process.Start("xdg-open", "\"" + sPDF + "\"");
+                else
+                    System.Diagnostics.Process.Start(sPDF);
+            }
             else
                 MessageBox.Show("Le fichier " + sPDF + " est introuvable !", this.Text, MessageBoxButtons.OK, MessageBoxIcon.Error);
         }
