@@ -245,8 +245,9 @@ Module ModCarte
         Dim aFS As FileStream
         Dim aSW As StreamWriter
         If gVersSign.StartsWith("OT") Then
-            ModOpenTrust.VBInitSignActeOT(bynotaire, ApCert, profileId, 0)
+            Dim aInitErr As Integer = ModOpenTrust.VBInitSignActeOT(bynotaire, ApCert, profileId, 0)
             ModOpenTrust.VBDeInitSignActeOT()
+            If aInitErr <> 0 Then Return 1
         Else
             MsgBox("Outil de signature non implémenté.")
         End If
@@ -296,7 +297,7 @@ Module ModCarte
         ' Role 1 and role 2 use the same init arguments as compta modes 1 and 2 in SigneUnFichier.
         ' Returns -1 with no card.
         If aRole = 1 Then
-            Return GetDn(1, aDestFile, 1)
+            Return GetDn(1, aDestFile, 2)
         ElseIf aRole = 2 Then
             Return GetDn(0, aDestFile, 3)
         Else
