@@ -296,14 +296,13 @@ Module ModMain
     End Function
 
     Public Sub ControleOptionsRegionales()
-        ' Any failure ends this silently, for example OpenSubKey returning Nothing for a missing
+        ' Any failure ends this and is logged, for example OpenSubKey returning Nothing for a missing
         ' key, or a write being refused. Settings not yet written stay as they were.
         Try
             ' Acts only when this marker file exists; otherwise regional settings are left alone.
             If System.IO.File.Exists("C:\Pelvimex\Authentic\Options\OptionsRegionales.txt") Then
                 log.Info("ControleOptionsRegionales")
-                Dim vKeySub As Microsoft.Win32.RegistryKey
-                vKeySub = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Control Panel\International", True)
+                Using vKeySub As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Control Panel\International", True)
                 ' The comparison relies on Option Strict Off, since GetValue returns Object. Each
                 ' value is written only when it differs, giving a comma decimal separator and a
                 ' space thousands separator.
@@ -316,7 +315,8 @@ Module ModMain
                 If vKeySub.GetValue("sMonThousandSep") <> " " Then
                     vKeySub.SetValue("sMonThousandSep", " ")
                 End If
-                vKeySub = Microsoft.Win32.Registry.Users.OpenSubKey(".DEFAULT\Control Panel\International", True)
+                End Using
+                Using vKeySub As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.Users.OpenSubKey(".DEFAULT\Control Panel\International", True)
                 If vKeySub.GetValue("sDecimal") <> "," Then
                     vKeySub.SetValue("sDecimal", ",")
                 End If
@@ -326,8 +326,10 @@ Module ModMain
                 If vKeySub.GetValue("sMonThousandSep") <> " " Then
                     vKeySub.SetValue("sMonThousandSep", " ")
                 End If
+                End Using
             End If
         Catch ex As Exception
+            log.Error("ControleOptionsRegionales : ", ex)
 
         End Try
 
