@@ -16,9 +16,10 @@ Module ModUtile
         ' Code page 28591 is Latin-1, and characters outside it are written as question marks.
         ' Existing files are overwritten. DeSerializeObject reads these files back with the same
         ' code page.
-        Dim writer As New StreamWriter(filename, False, System.Text.Encoding.GetEncoding(28591))
-        serializer.Serialize(writer, aObject)
-        writer.Close()
+        Using writer As New StreamWriter(filename, False, System.Text.Encoding.GetEncoding(28591))
+            serializer.Serialize(writer, aObject)
+            writer.Close()
+        End Using
     End Sub
 
     Public Sub SerializeObjectUtf8(ByVal filename As String, ByVal aObject As Object)
@@ -30,10 +31,12 @@ Module ModUtile
         Try
             ' Create truncates an existing file. ReadWrite sharing lets other processes keep the
             ' file open meanwhile.
-            Dim filestream As System.IO.FileStream = New System.IO.FileStream(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.ReadWrite)
-            Dim writer As New StreamWriter(filestream, encoding)
-            serializer.Serialize(writer, aObject)
-            writer.Close()
+            Using filestream As System.IO.FileStream = New System.IO.FileStream(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.ReadWrite)
+                Using writer As New StreamWriter(filestream, encoding)
+                    serializer.Serialize(writer, aObject)
+                    writer.Close()
+                End Using
+            End Using
 
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
@@ -60,36 +63,41 @@ Module ModUtile
 
         ' Declare an object variable.
 
-        Dim filestream As System.IO.FileStream = New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
+        Using filestream As System.IO.FileStream = New System.IO.FileStream(filename, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
 
-        ' A byte-order mark is detected if present, so files with or without one read the same.
-        Dim reader As New StreamReader(filestream, System.Text.Encoding.UTF8)
+            ' A byte-order mark is detected if present, so files with or without one read the same.
+            Using reader As New StreamReader(filestream, System.Text.Encoding.UTF8)
 
 
-        DeSerializeObjectUtf8 = serializer.Deserialize(reader)
+                DeSerializeObjectUtf8 = serializer.Deserialize(reader)
 
-        reader.Close()
-        filestream.Close()
+                reader.Close()
+            End Using
+            filestream.Close()
+        End Using
     End Function
     Public Function DeSerializeObject(ByVal filename As String, ByVal aType As Type) As Object
         Dim serializer As XmlSerializer
 
         serializer = New XmlSerializer(aType)
         ' Declare an object variable.
-        Dim reader As New StreamReader(filename, System.Text.Encoding.GetEncoding(28591))
+        Using reader As New StreamReader(filename, System.Text.Encoding.GetEncoding(28591))
 
-        DeSerializeObject = serializer.Deserialize(reader)
-        reader.Close()
+            DeSerializeObject = serializer.Deserialize(reader)
+            reader.Close()
+        End Using
     End Function
 
     Public Function DeSerializeWebAller(ByVal filename As String) As f_VIREMENT
         Dim serializer As XmlSerializer
         serializer = New XmlSerializer(GetType(f_VIREMENT))
 
-        Dim reader As New StreamReader(filename, System.Text.Encoding.GetEncoding(28591))
-        Dim monVirement As f_VIREMENT = serializer.Deserialize(reader)
+        Dim monVirement As f_VIREMENT
+        Using reader As New StreamReader(filename, System.Text.Encoding.GetEncoding(28591))
+            monVirement = serializer.Deserialize(reader)
 
-        reader.Close()
+            reader.Close()
+        End Using
         Return monVirement
     End Function
 
