@@ -65,9 +65,9 @@ Public Class f_CLOTURE
         If Not f_CLODESTCLOT_MNTDEST Is Nothing Then
             If f_CLODESTCLOT_MNTDEST <> "" Then
                 ltCLOTURE.DEST_CLOT.MNTDESTSpecified = True
-                ' The dot becomes a comma before CDec, which parses with the current culture:
-                ' "1234.56" becomes "1234,56".
-                ltCLOTURE.DEST_CLOT.MNTDEST = CDec(f_CLODESTCLOT_MNTDEST.Replace(".", ","))
+                ' The comma becomes a dot before parsing with the invariant culture:
+                ' "1234,56" becomes "1234.56".
+                ltCLOTURE.DEST_CLOT.MNTDEST = Decimal.Parse(f_CLODESTCLOT_MNTDEST.Replace(",", "."), System.Globalization.NumberStyles.Any, System.Globalization.CultureInfo.InvariantCulture)
             End If
         End If
         Return ltCLOTURE
