@@ -36,9 +36,11 @@ Public Class f_OUVERTURE
         If Not f_OUVDEVISE Is Nothing Then
             ltOUVERTURE.DEVISE = f_OUVDEVISE
         End If
-        ' f_OUVREFOUV and f_OUVLIBS are used without a Nothing check, so both must be set before
+        ' f_OUVLIBS is used without a Nothing check, so it must be set before
         ' converting.
-        ltOUVERTURE.REFOUV = f_OUVREFOUV.TotREFOUV()
+        If Not f_OUVREFOUV Is Nothing Then
+            ltOUVERTURE.REFOUV = f_OUVREFOUV.TotREFOUV()
+        End If
         ltOUVERTURE.LIBS.LIB = f_OUVLIBS.TotLIB()
         Return ltOUVERTURE
     End Function
