@@ -114,9 +114,10 @@ Public Class f_VIREMENT
         Dim jour As Integer = aJavaDate.Substring(0, 2)
         ' The time of day is not in the input, so it is taken from the local clock when the call
         ' runs. Converting the same text twice at different moments gives different results.
-        Dim heure As Integer = System.DateTime.Now.Hour
-        Dim minutes As Integer = System.DateTime.Now.Minute
-        Dim NewDate As New Date(annee, mois, jour, heure, minutes, System.DateTime.Now.Second)
+        Dim maintenant As Date = System.DateTime.Now
+        Dim heure As Integer = maintenant.Hour
+        Dim minutes As Integer = maintenant.Minute
+        Dim NewDate As New Date(annee, mois, jour, heure, minutes, maintenant.Second)
         ' The function is declared As String, so the Date is turned into text implicitly here. The
         ' output layout follows that conversion, not the layout of the input.
         Return NewDate
@@ -162,6 +163,13 @@ Public Class f_VIREMENT
         MyVirement.REFVIRT.CODE = New tREFVIRTCODE
         If f_REFCLT IsNot Nothing Then
             MyVirement.REFVIRT.CODE.REFCLT = f_REFCLT
+        End If
+        If f_REFEDI IsNot Nothing Then
+            MyVirement.REFVIRT.CODE.REFEDI = f_REFEDI
+        End If
+        If f_DTEDI IsNot Nothing Then
+            MyVirement.REFVIRT.CODE.DTEDI = f_DTEDI
+            MyVirement.REFVIRT.CODE.DTEDISpecified = True
         End If
         ' At most one external key is sent, built from the REFEXTNOM/REFEXTVAL pair. FromtVIREMENT
         ' never fills these two fields.
