@@ -35,7 +35,7 @@ Public Class wsEdiNotarial
             Dim Fichier_Retour As New FileStream("C:\tmp\WebRetour.txt", FileMode.Create, FileAccess.Write)
             ' Code page 28591 is ISO-8859-1, so the accounting module must read the file as
             ' Latin-1.
-            Dim Writer_Retour As New StreamWriter(Fichier_Retour, System.Text.Encoding.GetEncoding(28591))
+            Using Writer_Retour As New StreamWriter(Fichier_Retour, System.Text.Encoding.GetEncoding(28591))
 
             Writer_Retour.WriteLine("<" + "MSG" + ">")
             Writer_Retour.WriteLine("   <" + "INFOMSG" + ">")
@@ -48,13 +48,14 @@ Public Class wsEdiNotarial
             Writer_Retour.WriteLine("</" + "MSG" + ">")
             Writer_Retour.Flush()
             Writer_Retour.Close()
+            End Using
             log.Info("return True")
             Return True
 
         Catch ex As System.Web.Services.Protocols.SoapException
             log.Error("SoapException VerifIban", ex)
-            log.Error(ex.Detail.InnerText)
-            Dim RetourMSGDETAIL As String = ex.Detail.OuterXml
+            log.Error(If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message))
+            Dim RetourMSGDETAIL As String = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             ' Without an ERR marker the code stays 0 and 0 is what gets reported.
             If RetourMSGDETAIL.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 ' Voir si Erreur AR présente
