@@ -82,19 +82,33 @@ namespace MIROVEX
             reqFTP.Method = WebRequestMethods.Ftp.UploadFile;
             fi = new FileInfo(sFilePath);
             FileStream fs = fi.OpenRead();
-            int BufferSize = 2048;
-            byte[] buffer = new byte[BufferSize];
-            // Opening the request stream sends the command; the bytes then go over in 2048-byte
-            // chunks until Read returns 0 at end of file.
-            Stream strm = reqFTP.GetRequestStream();
-            int contentLen = fs.Read(buffer, 0, BufferSize);
-            while (contentLen != 0)
+            Stream strm = null;
+            try
             {
-                strm.Write(buffer, 0, contentLen);
-                contentLen = fs.Read(buffer, 0, BufferSize);
+                int BufferSize = 2048;
+                byte[] buffer = new byte[BufferSize];
+                // Opening the request stream sends the command; the bytes then go over in 2048-byte
+                // chunks until Read returns 0 at end of file.
+                strm = reqFTP.GetRequestStream();
+                int contentLen = fs.Read(buffer, 0, BufferSize);
+                while (contentLen != 0)
+                {
+                    strm.Write(buffer, 0, contentLen);
+                    contentLen = fs.Read(buffer, 0, BufferSize);
+                }
             }
-            strm.Close();
-            fs.Close();
+            finally
+            {
+                try
+                {
+                    if (strm != null)
+                        strm.Close();
+                }
+                finally
+                {
+                    fs.Close();
+                }
+            }
             reqFTP = null;
             // Always returns an empty string; any failure surfaces as an exception instead.
             return "";
@@ -122,7 +136,8 @@ namespace MIROVEX
                     ftpRequest.KeepAlive = true;
                     // The ContentLength of a GetFileSize response carries the remote size, which
                     // becomes the loop's stopping point below.
-                    iFileSize = (int)ftpRequest.GetResponse().ContentLength;
+                    using (WebResponse sizeResponse = ftpRequest.GetResponse())
+                        iFileSize = (int)sizeResponse.ContentLength;
                     sMsgErreur = "";
                     iES = 3;
                 }
@@ -181,6 +196,8 @@ namespace MIROVEX
                         try
                         {
                             int bytesRead = ftpResponseStream.Read(buffer, 0, buffer.Length);
+                            if (bytesRead == 0)
+                                throw new EndOfStreamException();
                             // Seeking to offset keeps the writes contiguous, so each chunk lands
                             // right after the bytes already written.
                             file.Seek(offset, SeekOrigin.Begin);
@@ -267,6 +284,7 @@ namespace MIROVEX
 
             if (sMsgErreur == "")
             {
+                webResponse.Close();
                 ftpRequest = (FtpWebRequest)WebRequest.Create(sRemotePath);
                 ftpRequest.Proxy = null;
                 ftpRequest.Method = WebRequestMethods.Ftp.ListDirectory;
@@ -292,7 +310,17 @@ namespace MIROVEX
                     SetStatus("Lecture du répertoire distant : " + sRemotePath);
                     Stream stm = webResponse.GetResponseStream();
                     System.IO.StreamReader sr = new System.IO.StreamReader(stm);
-                    string ss = sr.ReadToEnd();
+                    string ss;
+                    try
+                    {
+                        ss = sr.ReadToEnd();
+                    }
+                    catch
+                    {
+                        sr.Close();
+                        webResponse.Close();
+                        throw;
+                    }
                     // The ListDirectory reply has one name per CRLF-terminated line, and the split
                     // drops empty lines.
                     string[] files = ss.Split(new string[] { "\r\n" }, StringSplitOptions.RemoveEmptyEntries);
