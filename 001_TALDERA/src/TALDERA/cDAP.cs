@@ -91,8 +91,8 @@ namespace TALDERA
 
             // The key uses positions converted to screen coordinates, so controls held in
             // different containers are compared on one common basis.
-            posUc1 = uc1.PointToScreen (posUc1);
-            posUc2 = uc2.PointToScreen (posUc2);
+            posUc1 = uc1.Parent.PointToScreen (posUc1);
+            posUc2 = uc2.Parent.PointToScreen (posUc2);
 
             // Adding 10000 gives each coordinate five digits across the usual screen range, so the
             // string comparison follows the numeric order. For example, Y=120 and X=45 give
@@ -560,7 +560,7 @@ namespace TALDERA
                         }
 
                         if (nI < sFormuleTmp.Length)
-                            sFormuleTmp = sFormuleTmp.Substring(nI + 1);
+                            sFormuleTmp = sFormuleTmp.Substring(nI);
                         else
                             sFormuleTmp = "";
                     }
