@@ -53,7 +53,12 @@ namespace TALDERA
             fDAP.lblStatus.Refresh();
             
             // Page numbers outside 1..pageCount return false and nothing is rendered.
-            if (iPage < 1 || iPage > pageCount) return false;
+            if (iPage < 1 || iPage > pageCount)
+            {
+                fDAP.lblStatus.Text = sStatus;
+                fDAP.lblStatus.Refresh();
+                return false;
+            }
             else
             {
                 // Page 1
