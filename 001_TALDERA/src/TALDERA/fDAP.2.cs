@@ -860,11 +860,12 @@ namespace TALDERA
                         dTemp = global.StringToDecimal(global.FormatMontant(dTemp.ToString()));
                         dTemp1 = global.StringToDecimal(global.FormatMontant(dTemp1.ToString()));
                         // RG44 additionally requires the net sum to equal the brut total minus the
-                        // amortisation total. That difference is compared without the formatting
+                        // amortisation total. That difference is compared after the formatting
                         // round-trip.
                         if (rg[ibouc] == "RG44")
                         {
                             dTemp2 = global.StringToDecimal(dataCompta.GetFieldValueOnCodeChampXML("actifcirculantetcomptesregularisation.total.brut")) - global.StringToDecimal(dataCompta.GetFieldValueOnCodeChampXML("actifcirculantetcomptesregularisation.total.ammortis"));
+                            dTemp2 = global.StringToDecimal(global.FormatMontant(dTemp2.ToString()));
                             if (dTemp != dTemp1 || dTemp != dTemp2)
                             {
                                 res = global.RG_GetTxt(rg[ibouc]).Replace("?1", global.FormatMontant(dTemp1.ToString())).Replace("?2", global.FormatMontant(dTemp.ToString())).Replace("?3", global.FormatMontant(dTemp2.ToString()));
