@@ -556,7 +556,8 @@ namespace TALDERA
         
         /// <summary>
         /// Picks the tab icon from status (19 unsent with no prior send, 20 unsent after earlier
-        /// sends, 21 sent) and applies it to tab pages 0 through 8. Each page control then applies
+        /// sends, 21 sent) and applies it to tab pages 0 through 8; once a declaration has been
+        /// sent, page 0 shows image 7 instead. Each page control then applies
         /// the status and numDAP, and the signing page is rebuilt last. The numbers index
         /// imageList1's key list, so the image order matters.
         /// </summary>
@@ -580,6 +581,7 @@ namespace TALDERA
             if(dataCompta.numDAP > 0)
             {
                 tabControl1.TabPages[p].ImageKey = imageList1.Images.Keys[7];
+                p++;
             }
 
             for ( int i = p; i <= q; i++ )
@@ -730,9 +732,10 @@ namespace TALDERA
 
             //d'abord on vérifie les LORROZA à 6 chiffres
             sMesg = ControleNoLORROZA() ;
-            // Any LORROZA problem only sends the user to the second volet; nothing is signed or saved.
+            // Any LORROZA problem is shown and sends the user to the second volet; nothing is signed or saved.
             if ( sMesg != "" )
             {
+                MessageBox.Show( sMesg, this.Text, MessageBoxButtons.OK, MessageBoxIcon.Error );
                 tabControl1.SelectedTab = tabPage2;
             }
             else
