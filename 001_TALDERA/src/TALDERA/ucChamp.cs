@@ -1503,7 +1503,10 @@ namespace TALDERA
                     Rectangle rec = new Rectangle(0, 0, this.Width, this.Height);
                     rec.Width = rec.Width - 1;
                     rec.Height = rec.Height - 1;
-                    e.Graphics.DrawRectangle(new Pen(prop_borderColor), rec);
+                    using (Pen pen = new Pen(prop_borderColor))
+                    {
+                        e.Graphics.DrawRectangle(pen, rec);
+                    }
                     textBox1.Refresh();
                 }
             }
