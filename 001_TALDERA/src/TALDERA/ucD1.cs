@@ -304,7 +304,7 @@ namespace TALDERA
             // global.data.AppDAP without a null check.
             if (sRegime == null) return;
 
-            if (global.data.AppDAP.fDAP.isINDIV())
+            if (global.data.AppDAP.fDAP.isAlsaceMoselle() || global.data.AppDAP.fDAP.isINDIV() || global.data.AppDAP.fDAP.isSDN())
             {
                 ucChamp9.Enabled = false; // géré par EnableNbAction, mais ici aussi par sécurité
                 ucChamp9.setValue(global.FormatMontant((0).ToString()));
@@ -438,7 +438,7 @@ namespace TALDERA
                 color = System.Drawing.Color.White;
                 background = Color.FromKnownColor(KnownColor.Highlight);
             }
-            e.Graphics.FillRectangle(new SolidBrush(background), border);
+            using (SolidBrush bgBrush = new SolidBrush(background)) e.Graphics.FillRectangle(bgBrush, border);
 
             if ((e.State & DrawItemState.Focus) == DrawItemState.Focus) e.DrawFocusRectangle();
 
@@ -448,7 +448,9 @@ namespace TALDERA
             string sTempo = lst[0].Trim() + "  -  " + lst[1].Trim() + " " + lst[2].Trim();
             sTempo = sTempo.Trim();
             sTempo = sTempo + " (du " + lst[3].Trim() + " au " + lst[4].Trim() + ")";
-            e.Graphics.DrawString(sTempo, new Font(listBox1.Font.Name, 9, FontStyle.Regular), new SolidBrush(color), border);
+            using (Font itemFont = new Font(listBox1.Font.Name, 9, FontStyle.Regular))
+            using (SolidBrush textBrush = new SolidBrush(color))
+                e.Graphics.DrawString(sTempo, itemFont, textBrush, border);
         }
 
         private void listBox1_VisibleChanged(object sender, EventArgs e)
