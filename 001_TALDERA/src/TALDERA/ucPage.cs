@@ -169,6 +169,7 @@ namespace TALDERA
                 Bitmap bmFormulaire = new Bitmap(SrcRect.Width, SrcRect.Height);
                 ctlPage.DrawToBitmap(bmFormulaire, SrcRect);
                 bmFormulaire.Save(@"C:\" + sVolet + ".JPG", ImageFormat.Jpeg);
+                bmFormulaire.Dispose();
             }
         }
 
@@ -344,7 +345,7 @@ namespace TALDERA
 
             // The field's back colour is painted first, so the text sits on the same fill as on
             // screen.
-            g.FillRectangle(new SolidBrush(ucChamp.BackColor), r);
+            using (SolidBrush brFond = new SolidBrush(ucChamp.BackColor)) g.FillRectangle(brFond, r);
 
             // With iWidth at 0, these two lines leave r unchanged.
             int iWidth = 0;
@@ -386,14 +387,16 @@ namespace TALDERA
                 // 32 units shorter than the field and centred on it.
                 rr.Inflate(0, -16);
 
-                g.FillRectangle(new SolidBrush(Color.Yellow), rr);
+                using (SolidBrush brJaune = new SolidBrush(Color.Yellow)) g.FillRectangle(brJaune, rr);
             }
 
 
             // Dividing the font size by prc enlarges it to the background's resolution; for
             // example, a 850-pixel panel over a 2550-pixel background gives prc ≈ 0.333, so 8.25
             // pt becomes about 24.75 pt.
-            g.DrawString(sOriValue, new Font(ucChamp.Font.Name, (float)ucChamp.Font.Size / prc, ucChamp.Font.Style), new SolidBrush(ucChamp.ForeColor), r, stringFormat);
+            using (Font fntChamp = new Font(ucChamp.Font.Name, (float)ucChamp.Font.Size / prc, ucChamp.Font.Style))
+            using (SolidBrush brTexte = new SolidBrush(ucChamp.ForeColor))
+                g.DrawString(sOriValue, fntChamp, brTexte, r, stringFormat);
         }
 
         /// <summary>
@@ -406,6 +409,7 @@ namespace TALDERA
             Graphics gX = cX.CreateGraphics();
             float dpiX, dpiY;
             dpiX = gX.DpiX; dpiY = gX.DpiY;
+            gX.Dispose(); cX.Dispose();
             float res = (float)x * (float)dpiX / 96;
             return (float)x * (float)dpiX / 96;
         }
@@ -454,6 +458,7 @@ namespace TALDERA
                 }
 
                 g.DrawImage(img, r);
+                img.Dispose();
             }
 
             // The children are copied into a list first and then drawn in that order, so later
@@ -503,7 +508,8 @@ namespace TALDERA
         {
             // The background is copied into a new bitmap that is drawn on and saved, so the
             // embedded image is not drawn on directly.
-            Bitmap bmFond = new Bitmap(ctlPage.PageBackground());
+            Bitmap bmFond;
+            using (Image imgFond = ctlPage.PageBackground()) bmFond = new Bitmap(imgFond);
             Graphics g = Graphics.FromImage(bmFond);
 
             // prc is panel width divided by background width; every screen coordinate is divided
@@ -524,14 +530,14 @@ namespace TALDERA
                 int iPanelLeft = 0, iPanelTop = 0;
                 Control parent = lCtls[i].Parent;
                 // The loop runs once for each ancestor between the control and the background
-                // panel, adding the immediate parent's Left and Top each time. A direct child of
+                // panel, adding that ancestor's Left and Top each time. A direct child of
                 // the background panel gets no offset. The loop is skipped when there is no
                 // background panel and stops when there are no more parents.
                 while (ctlPage.BackgroundPanel() != null &&
                     parent != null && parent != ctlPage.BackgroundPanel())
                 {
-                    iPanelLeft += lCtls[i].Parent.Left;
-                    iPanelTop += lCtls[i].Parent.Top;
+                    iPanelLeft += parent.Left;
+                    iPanelTop += parent.Top;
                     parent = parent.Parent;
                 }
                 rOri.X = rOri.X + iPanelLeft;
@@ -590,7 +596,8 @@ namespace TALDERA
         { 
             if (ctlPage == null) ctlPage = this;
 
-            Bitmap bmFond = new Bitmap(ctlPage.PageBackground());
+            Bitmap bmFond;
+            using (Image imgFond = ctlPage.PageBackground()) bmFond = new Bitmap(imgFond);
             Graphics g = Graphics.FromImage(bmFond);
 
             // redimensionnement
@@ -615,12 +622,12 @@ namespace TALDERA
                 int iPanelLeft = 0, iPanelTop = 0;
                 Control parent = lucChamps[i].Parent;
                 // This uses the same ancestor walk as the page-two renderer: one pass per ancestor
-                // below the background panel, each adding the immediate parent's offset.
+                // below the background panel, each adding that ancestor's offset.
                 while (ctlPage.BackgroundPanel() != null &&
                     parent != null && parent != ctlPage.BackgroundPanel())
                 {
-                    iPanelLeft += lucChamps[i].Parent.Left;
-                    iPanelTop += lucChamps[i].Parent.Top;
+                    iPanelLeft += parent.Left;
+                    iPanelTop += parent.Top;
                     parent = parent.Parent;
                 }
                 rOri.X = rOri.X + iPanelLeft;
