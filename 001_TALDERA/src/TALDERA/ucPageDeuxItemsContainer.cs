@@ -32,6 +32,7 @@ namespace TALDERA
             this.iPageHeaderHeight211 = System.Convert.ToInt32(global.convertToDisplaySize(this, this.iPageHeaderHeight211));
 
             panel1.Width = oPage.Width;
+            oPage.Dispose();
             panel1.BackColor = this.BackColor;
         }
 
