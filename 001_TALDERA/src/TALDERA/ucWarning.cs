@@ -130,7 +130,7 @@ namespace TALDERA
             ucTootip1.text = toolTip1.GetToolTip(label2);
             // The point is taken in screen coordinates, then converted to form coordinates because
             // the tooltip is parented to the form.
-            Point p = label2.PointToScreen(label2.Location);            
+            Point p = this.PointToScreen(Point.Empty);            
             ucTootip1.Parent = FindForm();
             p = FindForm().PointToClient(p);
             p.X = p.X;
