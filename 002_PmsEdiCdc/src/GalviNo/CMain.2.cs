@@ -95,7 +95,7 @@ namespace PmsEdiCdc
 			catch (SoapException exse)
 			{
 				result = "OK";
-				string sRet = exse.Detail.InnerXml;
+				string sRet = exse.Detail != null ? exse.Detail.InnerXml : "";
 				if (sRet.IndexOf(":LIBMSG>") > 0)
 				{
 					sRet = sRet.Substring(sRet.IndexOf(":LIBMSG>") + 8);
@@ -104,7 +104,7 @@ namespace PmsEdiCdc
 						sRet = sRet.Substring(0, sRet.IndexOf("<"));
 					}
 				}
-				string sRet2 = exse.Detail.InnerXml;
+				string sRet2 = exse.Detail != null ? exse.Detail.InnerXml : "";
 				if (sRet2.IndexOf(":CPLMSG>") > 0)
 				{
 					sRet2 = sRet2.Substring(sRet2.IndexOf(":CPLMSG>") + 8);
@@ -113,7 +113,7 @@ namespace PmsEdiCdc
 						sRet2 = sRet2.Substring(0, sRet2.IndexOf("<"));
 					}
 				}
-				string sRet3 = exse.Detail.InnerXml;
+				string sRet3 = exse.Detail != null ? exse.Detail.InnerXml : "";
 				if (sRet3.IndexOf(":IDMSG>") > 0)
 				{
 					sRet3 = sRet3.Substring(sRet3.IndexOf(":IDMSG>") + 7);
