@@ -105,7 +105,7 @@ namespace PmsEdiCdc
                 sResult = "OK";
                 // recup. des messages d'erreur
                 string sAUX;
-                sAUX = err.Detail.InnerXml;
+                sAUX = err.Detail != null ? err.Detail.InnerXml : err.Message;
                 if (sAUX.IndexOf(":LIBMSG>") > 0)
                 {
                     sAUX = sAUX.Substring(sAUX.IndexOf(":LIBMSG>") + 8);
@@ -115,7 +115,7 @@ namespace PmsEdiCdc
                     }
                 }
                 string sCPLAUX;
-                sCPLAUX = err.Detail.InnerXml;
+                sCPLAUX = err.Detail != null ? err.Detail.InnerXml : "";
                 if (sCPLAUX.IndexOf(":CPLMSG>") > 0)
                 {
                     sCPLAUX = sCPLAUX.Substring(sCPLAUX.IndexOf(":CPLMSG>") + 8);
@@ -125,7 +125,7 @@ namespace PmsEdiCdc
                     }
                 }
                 string sIDAUX;
-                sIDAUX = err.Detail.InnerXml;
+                sIDAUX = err.Detail != null ? err.Detail.InnerXml : "";
                 if (sIDAUX.IndexOf(":IDMSG>") > 0)
                 {
                     sIDAUX = sIDAUX.Substring(sIDAUX.IndexOf(":IDMSG>") + 7);
@@ -165,8 +165,9 @@ namespace PmsEdiCdc
 
                 // serialisation xml 
                 string fName = fNameTxt;
-                fName = fName.Replace(".TXT", ".XML");
-                fName = fName.Replace(".txt", ".XML");
+                if (fName.ToUpper().EndsWith(".TXT"))
+                    fName = fName.Substring(0, fName.Length - 4);
+                fName = fName + ".XML";
                 System.IO.Stream mytextfile2 = new System.IO.FileStream(fName,
                 System.IO.FileMode.Create);
                 System.Xml.XmlWriter xwriter2 = new System.Xml.XmlTextWriter(mytextfile2,
