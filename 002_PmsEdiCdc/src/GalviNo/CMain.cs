@@ -52,10 +52,12 @@ namespace PmsEdiCdc
                 // Transformation en fichier xml du fichier des ordres de type "virement"  
                 // fichier legacy puis lecture fichier xml 
                 string fNameXML = TxtToXml(sCodeOp, fNameTxt);
-                StreamReader sr = new StreamReader(fNameXML);
-                XmlSerializer xs = new XmlSerializer(typeof(WebReference90.tVIREMENT));
-                virt = (WebReference90.tVIREMENT)xs.Deserialize(sr);
-                sr.Close();
+                using (StreamReader sr = new StreamReader(fNameXML))
+                {
+                    XmlSerializer xs = new XmlSerializer(typeof(WebReference90.tVIREMENT));
+                    virt = (WebReference90.tVIREMENT)xs.Deserialize(sr);
+                    sr.Close();
+                }
             }
             else
             {
@@ -278,10 +280,12 @@ namespace PmsEdiCdc
                 // Transformation en fichier xml du fichier des ordres de type "virement"  
                 // fichier legacy puis lecture fichier xml 
                 string fNameXML = TxtToXml(sCodeOp, fNameTxt);
-                StreamReader sr = new StreamReader(fNameXML);
-                XmlSerializer xs = new XmlSerializer(typeof(WebReference100.tVIREMENT));
-                virt = (WebReference100.tVIREMENT)xs.Deserialize(sr);
-                sr.Close();
+                using (StreamReader sr = new StreamReader(fNameXML))
+                {
+                    XmlSerializer xs = new XmlSerializer(typeof(WebReference100.tVIREMENT));
+                    virt = (WebReference100.tVIREMENT)xs.Deserialize(sr);
+                    sr.Close();
+                }
             }
             else
             {
