@@ -1557,13 +1557,15 @@ namespace PmsEdiCdc
 
             if ((sCodeOp == "CLOTURE" || sCodeOp == "ETATCLOTURE") && radioButton4.Checked == true)
             {
-                frInteret oFrInteret = new frInteret();
-                oFrInteret.ShowDialog();
+                using (frInteret oFrInteret = new frInteret())
+                {
+                    oFrInteret.ShowDialog();
 
-                if (oFrInteret.DialogResult == System.Windows.Forms.DialogResult.Cancel)
-                    return;
+                    if (oFrInteret.DialogResult == System.Windows.Forms.DialogResult.Cancel)
+                        return;
 
-                mtInteret = oFrInteret.mtInteret;
+                    mtInteret = oFrInteret.mtInteret;
+                }
             }
 
             this.Cursor = Cursors.WaitCursor;
@@ -2184,13 +2186,11 @@ namespace PmsEdiCdc
                                                  oAv90.VIREMENT.LIDEST[0].CPTDEST.Titulaire.Contains("NVDO")))
                                                 sIdAff = "F1" +
                                                          DateTime.Now.ToString("yyyyMMdd").Substring(1) +
-                                                         ((DateTime.Now.Ticks.ToString() + "00000").
-                                                             Substring(0, 5));
+                                                         ((int) DateTime.Now.TimeOfDay.TotalSeconds).ToString("00000");
                                             else
                                                 sIdAff = "F1" +
                                                          DateTime.Now.ToString("yyyyMMdd").Substring(1) +
-                                                         ((DateTime.Now.Ticks.ToString() + "00000").
-                                                             Substring(0, 5));
+                                                         ((int) DateTime.Now.TimeOfDay.TotalSeconds).ToString("00000");
                                         }
 
                                         CGlobal.WriteIni("AO", "IDAFF", sIdAff, fNameResult);
@@ -2282,17 +2282,20 @@ namespace PmsEdiCdc
                                                      CMain.GetStringStr(oAv90.CLOTURE.REFCLOT.CODE.REFTC), fNameResult);
                                     CGlobal.WriteIni("AO", "DTTC",
                                                      CMain.GetDateTimeStr(oAv90.CLOTURE.REFCLOT.CODE.DTTC), fNameResult);
-                                    CGlobal.WriteIni("CLOTURE", "NLIB", oAv90.CLOTURE.LIBS.GetLength(0).ToString(),
-                                                     fNameResult);
-                                    for (int i = 0; i < oAv90.CLOTURE.LIBS.GetLength(0); i++)
+                                    if (oAv90.CLOTURE.DEST_CLOT != null && oAv90.CLOTURE.ORIGINE_CLOT != null)
                                     {
-                                        CGlobal.WriteIni("CLOTURE", "TXTLIB_" + (i + 1).ToString(),
-                                                         oAv90.CLOTURE.LIBS[i].TXTLIB, fNameResult);
+                                        CGlobal.WriteIni("CLOTURE", "NLIB", oAv90.CLOTURE.LIBS.GetLength(0).ToString(),
+                                                         fNameResult);
+                                        for (int i = 0; i < oAv90.CLOTURE.LIBS.GetLength(0); i++)
+                                        {
+                                            CGlobal.WriteIni("CLOTURE", "TXTLIB_" + (i + 1).ToString(),
+                                                             oAv90.CLOTURE.LIBS[i].TXTLIB, fNameResult);
+                                        }
+                                        CGlobal.WriteIni("DEST", "MNTDEST", oAv90.CLOTURE.DEST_CLOT.MNTDEST.ToString(),
+                                                         fNameResult);
+                                        CGlobal.WriteIni("ORIGINE", "MNTO", oAv90.CLOTURE.ORIGINE_CLOT.MNTO.ToString(),
+                                                         fNameResult);
                                     }
-                                    CGlobal.WriteIni("DEST", "MNTDEST", oAv90.CLOTURE.DEST_CLOT.MNTDEST.ToString(),
-                                                     fNameResult);
-                                    CGlobal.WriteIni("ORIGINE", "MNTO", oAv90.CLOTURE.ORIGINE_CLOT.MNTO.ToString(),
-                                                     fNameResult);
                                 }
 
                                 string file90 = fNameResult.Substring(0, fNameResult.Length - 4) + "-AO.xml";
@@ -2476,13 +2479,11 @@ namespace PmsEdiCdc
                                                  oAv100.VIREMENT.LIDEST[0].CPTDEST.Titulaire.Contains("NVDO")))
                                                 sIdAff = "F1" +
                                                          DateTime.Now.ToString("yyyyMMdd").Substring(1) +
-                                                         ((DateTime.Now.Ticks.ToString() + "00000").
-                                                             Substring(0, 5));
+                                                         ((int) DateTime.Now.TimeOfDay.TotalSeconds).ToString("00000");
                                             else
                                                 sIdAff = "F1" +
                                                          DateTime.Now.ToString("yyyyMMdd").Substring(1) +
-                                                         ((DateTime.Now.Ticks.ToString() + "00000").
-                                                             Substring(0, 5));
+                                                         ((int) DateTime.Now.TimeOfDay.TotalSeconds).ToString("00000");
                                         }
 
                                         CGlobal.WriteIni("AO", "IDAFF", sIdAff, fNameResult);
@@ -2578,17 +2579,20 @@ namespace PmsEdiCdc
                                     CGlobal.WriteIni("AO", "DTTC",
                                                      CMain.GetDateTimeStr(oAv100.CLOTURE.REFCLOT.CODE.DTTC),
                                                      fNameResult);
-                                    CGlobal.WriteIni("CLOTURE", "NLIB", oAv100.CLOTURE.LIBS.GetLength(0).ToString(),
-                                                     fNameResult);
-                                    for (int i = 0; i < oAv100.CLOTURE.LIBS.GetLength(0); i++)
+                                    if (oAv100.CLOTURE.DEST_CLOT != null && oAv100.CLOTURE.ORIGINE_CLOT != null)
                                     {
-                                        CGlobal.WriteIni("CLOTURE", "TXTLIB_" + (i + 1).ToString(),
-                                                         oAv100.CLOTURE.LIBS[i].TXTLIB, fNameResult);
+                                        CGlobal.WriteIni("CLOTURE", "NLIB", oAv100.CLOTURE.LIBS.GetLength(0).ToString(),
+                                                         fNameResult);
+                                        for (int i = 0; i < oAv100.CLOTURE.LIBS.GetLength(0); i++)
+                                        {
+                                            CGlobal.WriteIni("CLOTURE", "TXTLIB_" + (i + 1).ToString(),
+                                                             oAv100.CLOTURE.LIBS[i].TXTLIB, fNameResult);
+                                        }
+                                        CGlobal.WriteIni("DEST", "MNTDEST", oAv100.CLOTURE.DEST_CLOT.MNTDEST.ToString(),
+                                                         fNameResult);
+                                        CGlobal.WriteIni("ORIGINE", "MNTO", oAv100.CLOTURE.ORIGINE_CLOT.MNTO.ToString(),
+                                                         fNameResult);
                                     }
-                                    CGlobal.WriteIni("DEST", "MNTDEST", oAv100.CLOTURE.DEST_CLOT.MNTDEST.ToString(),
-                                                     fNameResult);
-                                    CGlobal.WriteIni("ORIGINE", "MNTO", oAv100.CLOTURE.ORIGINE_CLOT.MNTO.ToString(),
-                                                     fNameResult);
                                 }
 
                                 string file100 = fNameResult.Substring(0, fNameResult.Length - 4) + "-AO.xml";
@@ -2770,13 +2774,11 @@ namespace PmsEdiCdc
                                                  oAv11.VIREMENT.LIDEST[0].CPTDEST.Titulaire.Contains("NVDO")))
                                                 sIdAff = "F1" +
                                                          DateTime.Now.ToString("yyyyMMdd").Substring(1) +
-                                                         ((DateTime.Now.Ticks.ToString() + "00000").
-                                                             Substring(0, 5));
+                                                         ((int) DateTime.Now.TimeOfDay.TotalSeconds).ToString("00000");
                                             else
                                                 sIdAff = "F1" +
                                                          DateTime.Now.ToString("yyyyMMdd").Substring(1) +
-                                                         ((DateTime.Now.Ticks.ToString() + "00000").
-                                                             Substring(0, 5));
+                                                         ((int) DateTime.Now.TimeOfDay.TotalSeconds).ToString("00000");
                                         }
 
                                         CGlobal.WriteIni("AO", "IDAFF", sIdAff, fNameResult);
@@ -2879,17 +2881,20 @@ namespace PmsEdiCdc
                                     CGlobal.WriteIni("AO", "DTTC",
                                                      CMain.GetDateTimeStrFromUtc(oAv11.CLOTURE.REFCLOT.CODE.DTTC),
                                                      fNameResult);
-                                    CGlobal.WriteIni("CLOTURE", "NLIB", oAv11.CLOTURE.LIBS.GetLength(0).ToString(),
-                                                     fNameResult);
-                                    for (int i = 0; i < oAv11.CLOTURE.LIBS.GetLength(0); i++)
+                                    if (oAv11.CLOTURE.DEST_CLOT != null && oAv11.CLOTURE.ORIGINE_CLOT != null)
                                     {
-                                        CGlobal.WriteIni("CLOTURE", "TXTLIB_" + (i + 1).ToString(),
-                                                         oAv11.CLOTURE.LIBS[i].TXTLIB, fNameResult);
+                                        CGlobal.WriteIni("CLOTURE", "NLIB", oAv11.CLOTURE.LIBS.GetLength(0).ToString(),
+                                                         fNameResult);
+                                        for (int i = 0; i < oAv11.CLOTURE.LIBS.GetLength(0); i++)
+                                        {
+                                            CGlobal.WriteIni("CLOTURE", "TXTLIB_" + (i + 1).ToString(),
+                                                             oAv11.CLOTURE.LIBS[i].TXTLIB, fNameResult);
+                                        }
+                                        CGlobal.WriteIni("DEST", "MNTDEST", oAv11.CLOTURE.DEST_CLOT.MNTDEST.ToString(),
+                                                         fNameResult);
+                                        CGlobal.WriteIni("ORIGINE", "MNTO", oAv11.CLOTURE.ORIGINE_CLOT.MNTO.ToString(),
+                                                         fNameResult);
                                     }
-                                    CGlobal.WriteIni("DEST", "MNTDEST", oAv11.CLOTURE.DEST_CLOT.MNTDEST.ToString(),
-                                                     fNameResult);
-                                    CGlobal.WriteIni("ORIGINE", "MNTO", oAv11.CLOTURE.ORIGINE_CLOT.MNTO.ToString(),
-                                                     fNameResult);
                                 }
 
                                 string file11 = fNameResult.Substring(0, fNameResult.Length - 4) + "-AO.xml";
@@ -3073,13 +3078,11 @@ namespace PmsEdiCdc
                                                  oAv115.VIREMENT.LIDEST[0].CPTDEST.Titulaire.Contains("NVDO")))
                                                 sIdAff = "F1" +
                                                          DateTime.Now.ToString("yyyyMMdd").Substring(1) +
-                                                         ((DateTime.Now.Ticks.ToString() + "00000").
-                                                             Substring(0, 5));
+                                                         ((int) DateTime.Now.TimeOfDay.TotalSeconds).ToString("00000");
                                             else
                                                 sIdAff = "F1" +
                                                          DateTime.Now.ToString("yyyyMMdd").Substring(1) +
-                                                         ((DateTime.Now.Ticks.ToString() + "00000").
-                                                             Substring(0, 5));
+                                                         ((int) DateTime.Now.TimeOfDay.TotalSeconds).ToString("00000");
                                         }
 
                                         CGlobal.WriteIni("AO", "IDAFF", sIdAff, fNameResult);
@@ -3183,17 +3186,20 @@ namespace PmsEdiCdc
                                     CGlobal.WriteIni("AO", "DTTC",
                                                      CMain.GetDateTimeStrFromUtc(oAv115.CLOTURE.REFCLOT.CODE.DTTC),
                                                      fNameResult);
-                                    CGlobal.WriteIni("CLOTURE", "NLIB", oAv115.CLOTURE.LIBS.GetLength(0).ToString(),
-                                                     fNameResult);
-                                    for (int i = 0; i < oAv115.CLOTURE.LIBS.GetLength(0); i++)
+                                    if (oAv115.CLOTURE.DEST_CLOT != null && oAv115.CLOTURE.ORIGINE_CLOT != null)
                                     {
-                                        CGlobal.WriteIni("CLOTURE", "TXTLIB_" + (i + 1).ToString(),
-                                                         oAv115.CLOTURE.LIBS[i].TXTLIB, fNameResult);
+                                        CGlobal.WriteIni("CLOTURE", "NLIB", oAv115.CLOTURE.LIBS.GetLength(0).ToString(),
+                                                         fNameResult);
+                                        for (int i = 0; i < oAv115.CLOTURE.LIBS.GetLength(0); i++)
+                                        {
+                                            CGlobal.WriteIni("CLOTURE", "TXTLIB_" + (i + 1).ToString(),
+                                                             oAv115.CLOTURE.LIBS[i].TXTLIB, fNameResult);
+                                        }
+                                        CGlobal.WriteIni("DEST", "MNTDEST", oAv115.CLOTURE.DEST_CLOT.MNTDEST.ToString(),
+                                                         fNameResult);
+                                        CGlobal.WriteIni("ORIGINE", "MNTO", oAv115.CLOTURE.ORIGINE_CLOT.MNTO.ToString(),
+                                                         fNameResult);
                                     }
-                                    CGlobal.WriteIni("DEST", "MNTDEST", oAv115.CLOTURE.DEST_CLOT.MNTDEST.ToString(),
-                                                     fNameResult);
-                                    CGlobal.WriteIni("ORIGINE", "MNTO", oAv115.CLOTURE.ORIGINE_CLOT.MNTO.ToString(),
-                                                     fNameResult);
                                 }
 
                                 string file115 = fNameResult.Substring(0, fNameResult.Length - 4) + "-AO.xml";
