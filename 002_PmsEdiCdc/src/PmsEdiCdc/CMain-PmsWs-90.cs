@@ -88,7 +88,7 @@ namespace PmsEdiCdc
             catch (SoapException se)
             {
                 cStr = "OK";
-                cValue = se.Detail.InnerXml;
+                cValue = se.Detail != null ? se.Detail.InnerXml : "";
                 if (cValue.IndexOf(":LIBMSG>") > 0)
                 {
                     cValue = cValue.Substring(cValue.IndexOf(":LIBMSG>") + 8);
@@ -98,7 +98,7 @@ namespace PmsEdiCdc
                     }
                 }
 
-                string cValue1 = se.Detail.InnerXml;
+                string cValue1 = se.Detail != null ? se.Detail.InnerXml : "";
                 if (cValue1.IndexOf(":CPLMSG>") > 0)
                 {
                     cValue1 = cValue1.Substring(cValue1.IndexOf(":CPLMSG>") + 8);
@@ -108,7 +108,7 @@ namespace PmsEdiCdc
                     }
                 }
 
-                string cValue2 = se.Detail.InnerXml;
+                string cValue2 = se.Detail != null ? se.Detail.InnerXml : "";
                 if (cValue2.IndexOf(":IDMSG>") > 0)
                 {
                     cValue2 = cValue2.Substring(cValue2.IndexOf(":IDMSG>") + 7);
