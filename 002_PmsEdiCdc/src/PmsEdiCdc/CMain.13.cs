@@ -120,21 +120,21 @@ namespace PmsEdiCdc
                 string cMsg;
                 string sCplMsg;
                 string sIdMsg;
-                cMsg = x.Detail.InnerXml;
+                cMsg = x.Detail != null ? x.Detail.InnerXml : x.Message;
                 if (cMsg.IndexOf(":LIBMSG>") > 0)
                 {
                     cMsg = cMsg.Substring(cMsg.IndexOf(":LIBMSG>") + 8);
                     if (cMsg.IndexOf("<") > 0)
                     { cMsg = cMsg.Substring(0, cMsg.IndexOf("<")); }
                 }
-                sCplMsg = x.Detail.InnerXml;
+                sCplMsg = x.Detail != null ? x.Detail.InnerXml : "";
                 if (sCplMsg.IndexOf(":CPLMSG>") > 0)
                 {
                     sCplMsg = sCplMsg.Substring(sCplMsg.IndexOf(":CPLMSG>") + 8);
                     if (sCplMsg.IndexOf("<") > 0)
                     { sCplMsg = sCplMsg.Substring(0, sCplMsg.IndexOf("<")); }
                 }
-                sIdMsg = x.Detail.InnerXml;
+                sIdMsg = x.Detail != null ? x.Detail.InnerXml : "";
                 if (sIdMsg.IndexOf(":IDMSG>") > 0)
                 {
                     sIdMsg = sIdMsg.Substring(sIdMsg.IndexOf(":IDMSG>") + 7);
@@ -173,8 +173,8 @@ namespace PmsEdiCdc
                 CGlobal.WriteIni("EXE", "ERRCLASS", "", fNameTxt);
 
                 string S2 = fNameTxt;
-                S2 = S2.Replace(".TXT", ".XML");
-                S2 = S2.Replace(".txt", ".XML");
+                if (S2.ToUpper().EndsWith(".TXT"))
+                    S2 = S2.Substring(0, S2.Length - 4) + ".XML";
                 System.IO.Stream oIO2 = new System.IO.FileStream(S2, System.IO.FileMode.Create);
                 System.Xml.XmlWriter oTW2 = new System.Xml.XmlTextWriter(oIO2, new System.Text.UTF8Encoding());
                 System.Xml.Serialization.XmlSerializer oSer2 = new System.Xml.Serialization.XmlSerializer(typeof(PmsEdiCdc.WebReference11.tEXTRAIT));
