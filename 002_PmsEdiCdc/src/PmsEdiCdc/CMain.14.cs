@@ -103,7 +103,7 @@ namespace PmsEdiCdc
 			catch (System.Web.Services.Protocols.SoapException e)
 			{
 				sResult = "OK";
-				string sTemp = e.Detail.InnerXml;
+				string sTemp = e.Detail != null ? e.Detail.InnerXml : "";
 				if (sTemp.IndexOf(":LIBMSG>") > 0)
 				{
 					sTemp = sTemp.Substring(sTemp.IndexOf(":LIBMSG>") + 8);
@@ -113,7 +113,7 @@ namespace PmsEdiCdc
 					}
 				}
 
-				string sTemp2 = e.Detail.InnerXml;
+				string sTemp2 = e.Detail != null ? e.Detail.InnerXml : "";
 				if (sTemp2.IndexOf(":CPLMSG>") > 0)
 				{
 					sTemp2 = sTemp2.Substring(sTemp2.IndexOf(":CPLMSG>") + 8);
@@ -123,7 +123,7 @@ namespace PmsEdiCdc
 					}
 				}
 
-				string sTemp3 = e.Detail.InnerXml;
+				string sTemp3 = e.Detail != null ? e.Detail.InnerXml : "";
 				if (sTemp3.IndexOf(":IDMSG>") > 0)
 				{
 					sTemp3 = sTemp3.Substring(sTemp3.IndexOf(":IDMSG>") + 7);
