@@ -304,7 +304,7 @@ namespace PmsEdiCdc
             {
                 if (myStatusRMN != null)
                 {
-                    int nbOffices = myStatusRMN.offices.GetLength(0);
+                    int nbOffices = myStatusRMN.offices == null ? 0 : myStatusRMN.offices.GetLength(0);
                     CGlobal.WriteIni("OFFICE", "COUNT", nbOffices.ToString(), fNameTxt);
                     for (int iOffice = 0; iOffice < nbOffices; iOffice++)
                     {
