@@ -152,6 +152,7 @@ namespace PmsEdiCdc
 							ok = false;
 							errMsg = exeName + " n'a pas pu être exécuté - Process.Start(" + p.StartInfo.FileName + ") a déclenché l'erreur suivante :  " + ex.Message;
 						}
+						p.Dispose();
 					}
 				}
 			}
@@ -239,13 +240,20 @@ namespace PmsEdiCdc
 			leFlux.contentType = "text/xml; charset=UTF-8";
 			if (!File.Exists(source))
 			{
-				CGlobal.WriteIni("EXE", "EXERESULT", "OK", fNameTxt);
+				CGlobal.WriteIni("EXE", "EXERESULT", "ERR", fNameTxt);
 				CGlobal.WriteIni("EXE", "EXEERR", "Le fichier source " + source + " est introuvable !", fNameTxt);
 				CGlobal.WriteIni("EXE", "ERRCLASS", "", fNameTxt);
 			}
 			else
 			{
 				bool bok = leFlux.ficEncodeBase64(source);
+				if (!bok)
+				{
+					CGlobal.WriteIni("EXE", "EXERESULT", "ERR", fNameTxt);
+					CGlobal.WriteIni("EXE", "EXEERR", "Echec d'encodage du fichier source " + source, fNameTxt);
+					CGlobal.WriteIni("EXE", "ERRCLASS", "", fNameTxt);
+					return;
+				}
 				MessageEntity myMessage = new MessageEntity();
 				myMessage.id = uniqueID;
 				myMessage.to = to;
@@ -307,7 +315,7 @@ namespace PmsEdiCdc
 						CGlobal.WriteIni("EXE", "ERRCLASS", "", fNameTxt);
 					}
 				}
-				else
+				else if (myService != null)
 				{
 					string wsLastErr = string.Empty;
 					if (myService != null)
