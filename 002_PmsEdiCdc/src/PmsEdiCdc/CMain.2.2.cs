@@ -52,8 +52,14 @@ namespace PmsEdiCdc
 
                 //'execution de vir
                 srlVIREMENT = new System.Xml.Serialization.XmlSerializer(typeof(WebReference115.tVIREMENT));
-                ediVirement = (WebReference115.tVIREMENT)srlVIREMENT.Deserialize(fsXml);
-                fsXml.Close();
+                try
+                {
+                    ediVirement = (WebReference115.tVIREMENT)srlVIREMENT.Deserialize(fsXml);
+                }
+                finally
+                {
+                    fsXml.Close();
+                }
             }
             else
             {
@@ -119,7 +125,7 @@ namespace PmsEdiCdc
             {
                 sRetVal = "OK";
                 string strMsg, strCplmsg, strIdmsg;
-                strMsg = soapEx.Detail.InnerXml;
+                strMsg = soapEx.Detail != null ? soapEx.Detail.InnerXml : soapEx.Message;
                 if (strMsg.IndexOf(":LIBMSG>") > 0)
                 {
                     strMsg = strMsg.Substring(strMsg.IndexOf(":LIBMSG>") + 8);
@@ -128,7 +134,7 @@ namespace PmsEdiCdc
                         strMsg = strMsg.Substring(0, strMsg.IndexOf("<"));
                     }
                 }
-                strCplmsg = soapEx.Detail.InnerXml;
+                strCplmsg = soapEx.Detail != null ? soapEx.Detail.InnerXml : "";
                 if (strCplmsg.IndexOf(":CPLMSG>") > 0)
                 {
                     strCplmsg = strCplmsg.Substring(strCplmsg.IndexOf(":CPLMSG>") + 8);
@@ -137,7 +143,7 @@ namespace PmsEdiCdc
                         strCplmsg = strCplmsg.Substring(0, strCplmsg.IndexOf("<"));
                     }
                 }
-                strIdmsg = soapEx.Detail.InnerXml;
+                strIdmsg = soapEx.Detail != null ? soapEx.Detail.InnerXml : "";
                 if (strIdmsg.IndexOf(":IDMSG>") > 0)
                 {
                     strIdmsg = strIdmsg.Substring(strIdmsg.IndexOf(":IDMSG>") + 7);
