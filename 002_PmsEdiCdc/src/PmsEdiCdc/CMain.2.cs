@@ -414,7 +414,7 @@ namespace PmsEdiCdc
 					}
 					catch
 					{
-						RemonteErr += "***catch : e.InnerException.Message ***";
+						if (e.InnerException != null) RemonteErr += " " + e.InnerException.Message;
 					}
 					
 					CGlobal.WriteIni("EXE", "EXEERR", "HABILITATION : " + RemonteErr
@@ -525,7 +525,7 @@ namespace PmsEdiCdc
 					}
 					catch
 					{
-						RemonteErr += "***catch : e.InnerException.Message ***";
+						if (e.InnerException != null) RemonteErr += " " + e.InnerException.Message;
 					}
 					
 					CGlobal.WriteIni("EXE", "EXEERR", "HABILITATION : " + RemonteErr
@@ -636,7 +636,7 @@ namespace PmsEdiCdc
 					}
 					catch
 					{
-						RemonteErr += "***catch : e.InnerException.Message ***";
+						if (e.InnerException != null) RemonteErr += " " + e.InnerException.Message;
 					}
 					
 					CGlobal.WriteIni("EXE", "EXEERR", "HABILITATION : " + RemonteErr
