@@ -295,10 +295,12 @@ namespace PmsEdiCdc
             if (fNameXml.ToUpper().EndsWith(".TXT"))
                 fNameXml = fNameXml.Substring(0, fNameXml.Length - 4);
             fNameXml += ".xml";
-            Stream oStream = new FileStream(fNameXml, FileMode.Create);
-            System.Xml.XmlWriter oxmltwriter = new System.Xml.XmlTextWriter(oStream, new UTF8Encoding());
-            oxmlserial.Serialize(oxmltwriter, objClotXml);
-            oxmltwriter.Close();
+            using (Stream oStream = new FileStream(fNameXml, FileMode.Create))
+            using (System.Xml.XmlWriter oxmltwriter = new System.Xml.XmlTextWriter(oStream, new UTF8Encoding()))
+            {
+                oxmlserial.Serialize(oxmltwriter, objClotXml);
+                oxmltwriter.Close();
+            }
             return fNameXml;
         }
 
@@ -435,10 +437,12 @@ namespace PmsEdiCdc
             if (fNameXml.ToUpper().EndsWith(".TXT"))
                 fNameXml = fNameXml.Substring(0, fNameXml.Length - 4);
             fNameXml += ".xml";
-            Stream oStream = new FileStream(fNameXml, FileMode.Create);
-            System.Xml.XmlWriter oxmltwriter = new System.Xml.XmlTextWriter(oStream, new UTF8Encoding());
-            oxmlserial.Serialize(oxmltwriter, objClotXml);
-            oxmltwriter.Close();
+            using (Stream oStream = new FileStream(fNameXml, FileMode.Create))
+            using (System.Xml.XmlWriter oxmltwriter = new System.Xml.XmlTextWriter(oStream, new UTF8Encoding()))
+            {
+                oxmlserial.Serialize(oxmltwriter, objClotXml);
+                oxmltwriter.Close();
+            }
             return fNameXml;
         }
 
@@ -575,10 +579,12 @@ namespace PmsEdiCdc
             if (fNameXml.ToUpper().EndsWith(".TXT"))
                 fNameXml = fNameXml.Substring(0, fNameXml.Length - 4);
             fNameXml += ".xml";
-            Stream oStream = new FileStream(fNameXml, FileMode.Create);
-            System.Xml.XmlWriter oxmltwriter = new System.Xml.XmlTextWriter(oStream, new UTF8Encoding());
-            oxmlserial.Serialize(oxmltwriter, objClotXml);
-            oxmltwriter.Close();
+            using (Stream oStream = new FileStream(fNameXml, FileMode.Create))
+            using (System.Xml.XmlWriter oxmltwriter = new System.Xml.XmlTextWriter(oStream, new UTF8Encoding()))
+            {
+                oxmlserial.Serialize(oxmltwriter, objClotXml);
+                oxmltwriter.Close();
+            }
             return fNameXml;
         }
         #endregion
