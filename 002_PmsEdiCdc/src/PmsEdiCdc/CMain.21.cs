@@ -376,6 +376,7 @@ namespace PmsEdiCdc
 						SetXmlValue(ref mSw, "3");
 						mLIB3.IDLIB = mSw;
 						SetXmlValue(ref mSw, CGlobal.ReadIni("VIREMENT", "TXTLIB", "", fNameIn).Substring(70), true);
+						if (mSw.Length > 35) mSw = mSw.Substring(0, 35);
 						mLIB3.TXTLIB = mSw;
 						lVIREMENT.LIBS.SetValue(mLIB3, 2);
 					}
