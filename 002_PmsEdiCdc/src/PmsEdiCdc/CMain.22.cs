@@ -241,6 +241,8 @@ namespace PmsEdiCdc
                     SetXmlValue(ref tmp, "3");
                     _LIBCOM3.IDLIB = tmp;
                     SetXmlValue(ref tmp, CGlobal.ReadIni("VIREMENT", "TXTLIB", "", fNameIn).Substring(70), true);
+                    if (tmp.Length > 35)
+                        tmp = tmp.Substring(0, 35);
                     _LIBCOM3.TXTLIB = tmp;
                     _VRT.LIBS.SetValue(_LIBCOM3, 2);
                 }
@@ -524,6 +526,8 @@ namespace PmsEdiCdc
                     SetXmlValue(ref tmp, "3");
                     _LIBCOM3.IDLIB = tmp;
                     SetXmlValue(ref tmp, CGlobal.ReadIni("VIREMENT", "TXTLIB", "", fNameIn).Substring(70), true);
+                    if (tmp.Length > 35)
+                        tmp = tmp.Substring(0, 35);
                     _LIBCOM3.TXTLIB = tmp;
                     _VRT.LIBS.SetValue(_LIBCOM3, 2);
                 }
