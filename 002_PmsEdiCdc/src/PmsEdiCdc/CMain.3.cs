@@ -53,8 +53,14 @@ namespace PmsEdiCdc
 
                 //'execution de vir
                 srlVIREMENT = new System.Xml.Serialization.XmlSerializer(typeof(WebReference11.tVIREMENT));
-                ediVirement = (WebReference11.tVIREMENT)srlVIREMENT.Deserialize(fsXml);
-                fsXml.Close();
+                try
+                {
+                    ediVirement = (WebReference11.tVIREMENT)srlVIREMENT.Deserialize(fsXml);
+                }
+                finally
+                {
+                    fsXml.Close();
+                }
             }
             else
             {
