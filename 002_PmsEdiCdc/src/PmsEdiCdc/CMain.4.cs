@@ -47,8 +47,14 @@ namespace PmsEdiCdc
 				string xmlvrt = TxtToXml(sCodeOp, fNameTxt);
 				StreamReader strmrd120 = new StreamReader(xmlvrt);
 				XmlSerializer sr120 = new XmlSerializer(typeof(PmsEdiCdc.WebReference120.tVIREMENT));
-				ediVirement = (PmsEdiCdc.WebReference120.tVIREMENT)(sr120.Deserialize(strmrd120));
-				strmrd120.Close() ; 
+				try
+				{
+					ediVirement = (PmsEdiCdc.WebReference120.tVIREMENT)(sr120.Deserialize(strmrd120));
+				}
+				finally
+				{
+					strmrd120.Close() ; 
+				}
 			}
 			else
 			{
@@ -69,8 +75,15 @@ namespace PmsEdiCdc
 				sDEMPath += "-AODEM.xml";
 				Stream sDEM = new FileStream(sDEMPath, FileMode.Create);
 				XmlTextWriter w = new XmlTextWriter(sDEM, new System.Text.UTF8Encoding());
-				srDem120.Serialize(w, aoDem);
-				w.Close();
+				try
+				{
+					srDem120.Serialize(w, aoDem);
+					w.Close();
+				}
+				finally
+				{
+					sDEM.Close();
+				}
 			}
 			CGlobal.WriteIni("EXE", "EXEERR", "", fNameTxt);
 			CGlobal.WriteIni("EXE", "ERRCLASS", "", fNameTxt);
@@ -107,7 +120,7 @@ namespace PmsEdiCdc
 			catch (SoapException e)
 			{
 				sRetVal = "OK";
-				string sTxtStart = e.Detail.InnerXml;
+				string sTxtStart = e.Detail != null ? e.Detail.InnerXml : "";
 				if (sTxtStart.IndexOf(":LIBMSG>") > 0)
 				{
 					sTxtStart = sTxtStart.Substring(sTxtStart.IndexOf(":LIBMSG>") + 8);
@@ -116,7 +129,7 @@ namespace PmsEdiCdc
 						sTxtStart = sTxtStart.Substring(0, sTxtStart.IndexOf("<"));
 					}
 				}
-				string sTxtEnd = e.Detail.InnerXml;
+				string sTxtEnd = e.Detail != null ? e.Detail.InnerXml : "";
 				if (sTxtEnd.IndexOf(":CPLMSG>") > 0)
 				{
 					sTxtEnd = sTxtEnd.Substring(sTxtEnd.IndexOf(":CPLMSG>") + 8);
@@ -125,7 +138,7 @@ namespace PmsEdiCdc
 						sTxtEnd = sTxtEnd.Substring(0, sTxtEnd.IndexOf("<"));
 					}
 				}
-				string sTxtCode = e.Detail.InnerXml;
+				string sTxtCode = e.Detail != null ? e.Detail.InnerXml : "";
 				if (sTxtCode.IndexOf(":IDMSG>") > 0)
 				{
 					sTxtCode = sTxtCode.Substring(sTxtCode.IndexOf(":IDMSG>") + 7);
@@ -371,8 +384,15 @@ namespace PmsEdiCdc
 			Stream strmWrt = new FileStream(sUrlAVOArchive, FileMode.Create);
 			XmlTextWriter w = new XmlTextWriter(strmWrt, new System.Text.UTF8Encoding());
 			XmlSerializer srAVO = new XmlSerializer(typeof(PmsEdiCdc.WebReference90.tAVOPERE));
-			srAVO.Serialize(w,ediAVO);
-			w.Close();
+			try
+			{
+				srAVO.Serialize(w,ediAVO);
+				w.Close();
+			}
+			finally
+			{
+				strmWrt.Close();
+			}
 			ReplaceTextFile(sUrlAVOArchive, "tAVOPERE", "AVOPERE");
 			ReplaceTextFile(sUrlAVOArchive, "<AVOPERE", "<AVOPERE xmlns=\"elements.schema.notaire.edi.icdc.fr\"");
 			makeBis(sUrlAVOArchive);
