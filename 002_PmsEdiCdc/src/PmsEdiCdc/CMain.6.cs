@@ -323,6 +323,8 @@ namespace PmsEdiCdc
 					}
 					catch (Exception err)
 					{
+						r0.Close();
+						ReplaceTextFile(fNameXML, ".real.not/FR/V3", ".real.not/FR/2007");
 						sErr = err.Message + "\n\n";
 						if (err.InnerException != null)
 							sErr += err.InnerException.ToString();
@@ -496,6 +498,7 @@ namespace PmsEdiCdc
 								Stream stream = thisAssembly.GetManifestResourceStream("PmsEdiCdc.voie.xml");
 								XmlSerializer ser = new XmlSerializer(typeof(type_voie));
 								type_voie typ = (type_voie) ser.Deserialize(stream);
+								stream.Close();
 
 								string value = vir.affaire.adresse.voie_type.ToString();
 								
@@ -634,6 +637,7 @@ namespace PmsEdiCdc
 								Stream stream = thisAssembly.GetManifestResourceStream("PmsEdiCdc.voie.xml");
 								XmlSerializer ser = new XmlSerializer(typeof(type_voie));
 								type_voie voie_type = (type_voie) ser.Deserialize(stream);
+								stream.Close();
 
 								string value = virV3.affaire.adresse.voie_type.ToString();
 								
