@@ -137,9 +137,10 @@ namespace PmsEdiCdc
                 SetXmlValue(ref vrt.affaire.adresse.voie_extension, CGlobal.ReadIni("AFFAIRE", "VOIE_EXTENSION", "", fNameTxt));
                 string vtype = CGlobal.ReadIni("AFFAIRE", "VOIE_TYPE", "", fNameTxt);
                 Assembly newAssembly = Assembly.GetExecutingAssembly();
-                Stream resourceFileStream = newAssembly.GetManifestResourceStream("PmsEdiCdc.voie.xml");
                 XmlSerializer cSerializer = new XmlSerializer(typeof(type_voie));
-                type_voie voietype = (type_voie)cSerializer.Deserialize(resourceFileStream);
+                type_voie voietype;
+                using (Stream resourceFileStream = newAssembly.GetManifestResourceStream("PmsEdiCdc.voie.xml"))
+                    voietype = (type_voie)cSerializer.Deserialize(resourceFileStream);
                 for (int i = 0; i < voietype.Items.GetLength(0); i++)
                 {
                     if (vtype == voietype.Items[i].lib)
@@ -161,11 +162,12 @@ namespace PmsEdiCdc
             string newFname = fNameTxt;
             if (newFname.ToUpper().EndsWith(".TXT")) newFname = newFname.Substring(0, newFname.Length - 4);
             newFname = newFname + ".xml";
-            Stream fileStream = new FileStream(newFname, FileMode.Create);
-            XmlWriter writer = new XmlTextWriter(fileStream, new UTF8Encoding());
-
-            xMLSerializer.Serialize(writer, vrt);
-            writer.Close();
+            using (Stream fileStream = new FileStream(newFname, FileMode.Create))
+            using (XmlWriter writer = new XmlTextWriter(fileStream, new UTF8Encoding()))
+            {
+                xMLSerializer.Serialize(writer, vrt);
+                writer.Close();
+            }
 
         }
 
@@ -289,9 +291,10 @@ namespace PmsEdiCdc
                 SetXmlValue(ref vrt.affaire.adresse.voie_extension, CGlobal.ReadIni("AFFAIRE", "VOIE_EXTENSION", "", fNameTxt));
                 string vtype = CGlobal.ReadIni("AFFAIRE", "VOIE_TYPE", "", fNameTxt);
                 Assembly newAssembly = Assembly.GetExecutingAssembly();
-                Stream resourceFileStream = newAssembly.GetManifestResourceStream("PmsEdiCdc.voie.xml");
                 XmlSerializer cSerializer = new XmlSerializer(typeof(type_voie));
-                type_voie voietype = (type_voie)cSerializer.Deserialize(resourceFileStream);
+                type_voie voietype;
+                using (Stream resourceFileStream = newAssembly.GetManifestResourceStream("PmsEdiCdc.voie.xml"))
+                    voietype = (type_voie)cSerializer.Deserialize(resourceFileStream);
                 for (int i = 0; i < voietype.Items.GetLength(0); i++)
                 {
                     if (vtype == voietype.Items[i].lib)
@@ -314,11 +317,12 @@ namespace PmsEdiCdc
             string newFname = fNameTxt;
             if (newFname.ToUpper().EndsWith(".TXT")) newFname = newFname.Substring(0, newFname.Length - 4);
             newFname = newFname + ".xml";
-            Stream fileStream = new FileStream(newFname, FileMode.Create);
-            XmlWriter writer = new XmlTextWriter(fileStream, new UTF8Encoding());
-
-            xMLSerializer.Serialize(writer, vrt);
-            writer.Close();
+            using (Stream fileStream = new FileStream(newFname, FileMode.Create))
+            using (XmlWriter writer = new XmlTextWriter(fileStream, new UTF8Encoding()))
+            {
+                xMLSerializer.Serialize(writer, vrt);
+                writer.Close();
+            }
 
         }
     }
