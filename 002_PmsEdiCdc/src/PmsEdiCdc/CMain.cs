@@ -197,6 +197,9 @@ namespace PmsEdiCdc
                     || (sPmsCode == "PLANETE_SEND")
                     || (sPmsCode == "RMNIBAN")
                     || (sPmsCode == "VRTDEMERR2XML")
+                    || (sPmsCode == "VRTDEMERR2XML2007")
+                    || (sPmsCode == "VRTDEMERR2XML2008")
+                    || (sPmsCode == "VRTDEMERR2XML2009")
                     || (sPmsCode == "VRTDEMDIR2TXT")
                     || (sPmsCode == "VRTDEMDIR2TXT2005")
                     || (sPmsCode == "VRTDEMDIR2TXT2007")
@@ -204,6 +207,9 @@ namespace PmsEdiCdc
                     || (sPmsCode == "VRTDEMDIR2TXT2009")
                     || (sPmsCode == "VRTDEM2TXT")
                     || (sPmsCode == "VRTDEM2XML")
+                    || (sPmsCode == "VRTDEM2XML2007")
+                    || (sPmsCode == "VRTDEM2XML2008")
+                    || (sPmsCode == "VRTDEM2XML2009")
                     || (sPmsCode == "VRT")
                     || (sPmsCode == "VRTMULTI")
                     || (sPmsCode == "AO")
@@ -463,8 +469,8 @@ namespace PmsEdiCdc
                             if ((sPmsCode != "TDB_TXT2XML")
                               && (sPmsCode != "TDBV1_TXT2XML")
                               && (sPmsCode != "RMNIBAN")
-                              && (sPmsCode == "STAT_TXT2XML")
-                              && (sPmsCode == "PLANETE_SEND"))
+                              && (sPmsCode != "STAT_TXT2XML")
+                              && (sPmsCode != "PLANETE_SEND"))
                             {
                                 CGlobal.WriteIni("EXE", "EXERESULT", sResult, sFilename);
                             }
