@@ -52,10 +52,12 @@ namespace PmsEdiCdc
             if (sCodeOp == "VRT" | sCodeOp == "VRTMULTI")
             {
                 String fNameXML = TxtToXml(sCodeOp, fNameTxt);
-                StreamReader reader = new StreamReader(fNameXML);
+                using (StreamReader reader = new StreamReader(fNameXML))
+                {
                 XmlSerializer Serializer = new XmlSerializer(typeof(tVIREMENT));
                 oVIREMENT = (tVIREMENT)Serializer.Deserialize(reader);
                 reader.Close();
+                }
             }
             else
             {
@@ -335,10 +337,12 @@ namespace PmsEdiCdc
             if (sCodeOp == "VRT" | sCodeOp == "VRTMULTI")
             {
                 String fNameXML = TxtToXml(sCodeOp, fNameTxt);
-                StreamReader reader = new StreamReader(fNameXML);
+                using (StreamReader reader = new StreamReader(fNameXML))
+                {
                 XmlSerializer Serializer = new XmlSerializer(typeof(tVIREMENT));
                 oVIREMENT = (tVIREMENT)Serializer.Deserialize(reader);
                 reader.Close();
+                }
             }
             else
             {
