@@ -437,6 +437,10 @@ namespace PmsEdiCdc
                         dn = ti.DN;
                     }
                 }
+                else
+                {
+                    msg = "Impossible d'initialiser le gestionnaire de carte.";
+                }
             }
             if (msg == "")
             {
