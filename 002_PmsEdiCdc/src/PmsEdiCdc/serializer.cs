@@ -21,8 +21,14 @@ namespace PmsEdiCdc
             if (!fNameXml.ToUpper().EndsWith(".XML")) fNameXml += ".xml";
             Stream filestream = new FileStream(fNameXml, System.IO.FileMode.Create);
             XmlWriter writer = new XmlTextWriter(filestream, new UTF8Encoding());
-            xs.Serialize(writer, obj);
-            writer.Close();
+            try
+            {
+                xs.Serialize(writer, obj);
+            }
+            finally
+            {
+                writer.Close();
+            }
         }
     }
 }
