@@ -317,10 +317,10 @@ Public Class ComptaManager
             ' WebRetour.txt already written with the results.
             SerializeObjectUtf8(fichierWebRetourIban.FullName, ibanRTY)
         Catch ex As SoapException
-            log.Error("Erreur GetIban : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur GetIban : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRet As String
             Dim strMsgErr As String = ""
-            StrRet = ex.Detail.OuterXml
+            StrRet = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             ' A SOAP fault detail is recognised in three textual forms: bare TYPEMSG,
             ' edi-types-prefixed TYPEMSG, and a namespaced errorMessage. Anything else is
             ' reported as -1 with the whole detail XML as the message. If IDMSG is 0,
@@ -452,10 +452,10 @@ Public Class ComptaManager
             SerializeObject(fichierWebRetour.FullName, fics)
             SerializeObjectUtf8(fichierWebRib.FullName, ribRTY)
         Catch ex As SoapException
-            log.Error("Erreur GetRib : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur GetRib : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRet As String
             Dim strMsgErr As String = ""
-            StrRet = ex.Detail.OuterXml
+            StrRet = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRet.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRet.IndexOf("<IDMSG>")
@@ -604,9 +604,9 @@ Public Class ComptaManager
             Next
             strMsgRet &= "</f_HABILITATION>"
         Catch ex As SoapException
-            log.Error("Erreur Habilitation : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur Habilitation : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRet As String
-            StrRet = ex.Detail.OuterXml
+            StrRet = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRet.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRet.IndexOf("<IDMSG>")
@@ -712,10 +712,10 @@ Public Class ComptaManager
             SerializeObjectUtf8(fichierWebAvopere.FullName, oWebMsg)
 
         Catch ex As SoapException
-            log.Error("Erreur Virement : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur Virement : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRt As String
             strMsgErr = ""
-            StrRt = ex.Detail.OuterXml
+            StrRt = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRt.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRt.IndexOf("<IDMSG>")
@@ -826,9 +826,9 @@ Public Class ComptaManager
 
         Catch ex As SoapException
 
-            log.Error("Erreur VirementMulti : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur VirementMulti : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRet As String
-            StrRet = ex.Detail.OuterXml
+            StrRet = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRet.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRet.IndexOf("<IDMSG>")
@@ -923,9 +923,9 @@ Public Class ComptaManager
             SerializeObjectUtf8(fichierWebAvopere.FullName, oWebMsg)
 
         Catch ex As SoapException
-            log.Error("Erreur Avisoperer : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur Avisoperer : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRt As String
-            StrRt = ex.Detail.OuterXml
+            StrRt = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRt.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRt.IndexOf("<IDMSG>")
@@ -1036,9 +1036,9 @@ Public Class ComptaManager
             ' text, which leaves WebRetour.txt empty.
             WriteRetourReal(0, "")
         Catch ex As SoapException
-            log.Error("Erreur ARavisoperer : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur ARavisoperer : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRt As String
-            StrRt = ex.Detail.OuterXml
+            StrRt = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRt.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRt.IndexOf("<IDMSG>")
@@ -1129,9 +1129,9 @@ Public Class ComptaManager
             f = New f_EXTRAIT(oWebMsg)
             SerializeObject(fichierWebRetour.FullName, f)
         Catch ex As SoapException
-            log.Error("Erreur Extrait : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur Extrait : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRt As String
-            StrRt = ex.Detail.OuterXml
+            StrRt = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRt.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRt.IndexOf("<IDMSG>")
@@ -1221,10 +1221,10 @@ Public Class ComptaManager
             f = New f_AVOPERE(oWebMsg)
             SerializeObject(fichierWebRetour.FullName, f)
         Catch ex As SoapException
-            log.Error("Erreur ClotureAff : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur ClotureAff : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRt As String
             Dim strMsgErr As String
-            StrRt = ex.Detail.OuterXml
+            StrRt = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRt.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRt.IndexOf("<IDMSG>")
@@ -1326,10 +1326,10 @@ Public Class ComptaManager
 
         Catch ex As SoapException
 
-            log.Error("Erreur EtatClotureAff : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur EtatClotureAff : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRt As String
             Dim strMsgErr As String
-            StrRt = ex.Detail.OuterXml
+            StrRt = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRt.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRt.IndexOf("<IDMSG>")
@@ -1817,9 +1817,9 @@ Public Class ComptaManager
             SerializeObject(fichierWebRetour.FullName, fCodeLORROZARet)
 
         Catch ex As SoapException
-            log.Error("Erreur GetCodeLORROZA : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur GetCodeLORROZA : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRt As String
-            StrRt = ex.Detail.OuterXml
+            StrRt = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRt.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRt.IndexOf("<IDMSG>")
@@ -1894,9 +1894,9 @@ Public Class ComptaManager
             SerializeObject(fichierWebRetour.FullName, fOfficeNotInfo)
 
         Catch ex As SoapException
-            log.Error("Erreur GetOfficeInfo : " & ex.Detail.InnerText, ex)
+            log.Error("Erreur GetOfficeInfo : " & If(ex.Detail IsNot Nothing, ex.Detail.InnerText, ex.Message), ex)
             Dim StrRt As String
-            StrRt = ex.Detail.OuterXml
+            StrRt = If(ex.Detail IsNot Nothing, ex.Detail.OuterXml, "")
             If StrRt.IndexOf("<TYPEMSG>ERR</TYPEMSG>") >= 0 Then
                 Dim pos1, pos2 As Integer
                 pos1 = StrRt.IndexOf("<IDMSG>")

@@ -152,8 +152,8 @@ namespace PmsEdiCdc
 				CGlobal.WriteIni("EXE", "EXEERR", "", fNameTxt);
 				CGlobal.WriteIni("EXE", "ERRCLASS", "", fNameTxt);
 				string xmlFNAmeRes = fNameTxt;
-				xmlFNAmeRes = xmlFNAmeRes.Replace(".TXT", ".XML");
-				xmlFNAmeRes = xmlFNAmeRes.Replace(".txt", ".XML");
+				if (xmlFNAmeRes.ToUpper().EndsWith(".TXT"))
+					xmlFNAmeRes = xmlFNAmeRes.Substring(0, xmlFNAmeRes.Length - 4) + ".XML";
 				xmlStream = new System.IO.FileStream(xmlFNAmeRes, System.IO.FileMode.Create);
 				xmlw = new System.Xml.XmlTextWriter(xmlStream, new System.Text.UTF8Encoding());
 				xmlSeria = new System.Xml.Serialization.XmlSerializer(typeof(tEXTRAIT));

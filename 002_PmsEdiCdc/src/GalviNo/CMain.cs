@@ -114,7 +114,7 @@ namespace PmsEdiCdc
             {
                 sRetour = "OK";
                 // Récupération du message d'erreur renvoyé par le WEBSERVICE
-                string Msg = ex.Detail.InnerXml;
+                string Msg = ex.Detail != null ? ex.Detail.InnerXml : "";
                 if (Msg.IndexOf(":LIBMSG>") > 0)
                 {
                     Msg = Msg.Substring(Msg.IndexOf(":LIBMSG>") + 8);
@@ -124,7 +124,7 @@ namespace PmsEdiCdc
                     }
                 }
 
-                string Cplmsg = ex.Detail.InnerXml;
+                string Cplmsg = ex.Detail != null ? ex.Detail.InnerXml : "";
                 if (Cplmsg.IndexOf(":CPLMSG>") > 0)
                 {
                     Cplmsg = Cplmsg.Substring(Cplmsg.IndexOf(":CPLMSG>") + 8);
@@ -134,7 +134,7 @@ namespace PmsEdiCdc
                     }
                 }
 
-                string IDMsg = ex.Detail.InnerXml;
+                string IDMsg = ex.Detail != null ? ex.Detail.InnerXml : "";
                 if (IDMsg.IndexOf(":IDMSG>") > 0)
                 {
                     IDMsg = IDMsg.Substring(IDMsg.IndexOf(":IDMSG>") + 7);
@@ -342,7 +342,7 @@ namespace PmsEdiCdc
             {
                 sRetour = "OK";
                 // Récupération du message d'erreur renvoyé par le WEBSERVICE
-                string Msg = ex.Detail.InnerXml;
+                string Msg = ex.Detail != null ? ex.Detail.InnerXml : "";
                 if (Msg.IndexOf(":LIBMSG>") > 0)
                 {
                     Msg = Msg.Substring(Msg.IndexOf(":LIBMSG>") + 8);
@@ -352,7 +352,7 @@ namespace PmsEdiCdc
                     }
                 }
 
-                string Cplmsg = ex.Detail.InnerXml;
+                string Cplmsg = ex.Detail != null ? ex.Detail.InnerXml : "";
                 if (Cplmsg.IndexOf(":CPLMSG>") > 0)
                 {
                     Cplmsg = Cplmsg.Substring(Cplmsg.IndexOf(":CPLMSG>") + 8);
@@ -362,7 +362,7 @@ namespace PmsEdiCdc
                     }
                 }
 
-                string IDMsg = ex.Detail.InnerXml;
+                string IDMsg = ex.Detail != null ? ex.Detail.InnerXml : "";
                 if (IDMsg.IndexOf(":IDMSG>") > 0)
                 {
                     IDMsg = IDMsg.Substring(IDMsg.IndexOf(":IDMSG>") + 7);

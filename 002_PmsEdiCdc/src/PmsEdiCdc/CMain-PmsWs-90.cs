@@ -148,8 +148,8 @@ namespace PmsEdiCdc
                 CGlobal.WriteIni("EXE", "ERRCLASS", "", fNameTxt);
 
                 sfNameXml = fNameTxt;
-                sfNameXml = sfNameXml.Replace(".TXT", ".XML");
-                sfNameXml = sfNameXml.Replace(".txt", ".XML");
+                if (sfNameXml.ToUpper().EndsWith(".TXT"))
+                    sfNameXml = sfNameXml.Substring(0, sfNameXml.Length - 4) + ".XML";
 
                 strXml = new FileStream(sfNameXml, FileMode.Create);
                 wrtrXml = new XmlTextWriter(strXml, new System.Text.UTF8Encoding());

@@ -99,7 +99,7 @@ namespace PmsEdiCdc
                 sResult = "OK";
 
 
-                string sLibMsg = se.Detail.InnerXml;
+                string sLibMsg = se.Detail != null ? se.Detail.InnerXml : "";
                 if (sLibMsg.IndexOf(":LIBMSG>") > 0)
                 {
                     sLibMsg = sLibMsg.Substring(sLibMsg.IndexOf(":LIBMSG>") + 8);
@@ -108,7 +108,7 @@ namespace PmsEdiCdc
                         sLibMsg = sLibMsg.Substring(0, sLibMsg.IndexOf("<"));
                     }
                 }
-                string sCplMsg = se.Detail.InnerXml;
+                string sCplMsg = se.Detail != null ? se.Detail.InnerXml : "";
                 if (sCplMsg.IndexOf(":CPLMSG>") > 0)
                 {
                     sCplMsg = sCplMsg.Substring(sCplMsg.IndexOf(":CPLMSG>") + 8);
@@ -117,7 +117,7 @@ namespace PmsEdiCdc
                         sCplMsg = sCplMsg.Substring(0, sCplMsg.IndexOf("<"));
                     }
                 }
-                string sIdMsg = se.Detail.InnerXml;
+                string sIdMsg = se.Detail != null ? se.Detail.InnerXml : "";
                 if (sIdMsg.IndexOf(":IDMSG>") > 0)
                 {
                     sIdMsg = sIdMsg.Substring(sIdMsg.IndexOf(":IDMSG>") + 7);
@@ -322,7 +322,7 @@ namespace PmsEdiCdc
                 sResult = "OK";
 
 
-                string sLibMsg = se.Detail.InnerXml;
+                string sLibMsg = se.Detail != null ? se.Detail.InnerXml : "";
                 if (sLibMsg.IndexOf(":LIBMSG>") > 0)
                 {
                     sLibMsg = sLibMsg.Substring(sLibMsg.IndexOf(":LIBMSG>") + 8);
@@ -331,7 +331,7 @@ namespace PmsEdiCdc
                         sLibMsg = sLibMsg.Substring(0, sLibMsg.IndexOf("<"));
                     }
                 }
-                string sCplMsg = se.Detail.InnerXml;
+                string sCplMsg = se.Detail != null ? se.Detail.InnerXml : "";
                 if (sCplMsg.IndexOf(":CPLMSG>") > 0)
                 {
                     sCplMsg = sCplMsg.Substring(sCplMsg.IndexOf(":CPLMSG>") + 8);
@@ -340,7 +340,7 @@ namespace PmsEdiCdc
                         sCplMsg = sCplMsg.Substring(0, sCplMsg.IndexOf("<"));
                     }
                 }
-                string sIdMsg = se.Detail.InnerXml;
+                string sIdMsg = se.Detail != null ? se.Detail.InnerXml : "";
                 if (sIdMsg.IndexOf(":IDMSG>") > 0)
                 {
                     sIdMsg = sIdMsg.Substring(sIdMsg.IndexOf(":IDMSG>") + 7);

@@ -79,7 +79,7 @@ namespace PmsEdiCdc
 			{
 				// Si erreur TYPEMSG = ERR alors les autres infos sont vide/null, mais dans le Detail du SoapException : LIBMSG, CPLMSG et IDMSG
 				sCodeErr="OK";
-				string sLibMsg = es.Detail.InnerXml;
+				string sLibMsg = es.Detail != null ? es.Detail.InnerXml : "";
 				if (sLibMsg.IndexOf(":LIBMSG>") > 0)
 				{
 					sLibMsg = sLibMsg.Substring(sLibMsg.IndexOf(":LIBMSG>") + 8); // 8 = Len(":LIBMSG>")
@@ -87,7 +87,7 @@ namespace PmsEdiCdc
 						sLibMsg = sLibMsg.Substring(0, sLibMsg.IndexOf("<"));
 					}
 				}
-				string sCplMsg = es.Detail.InnerXml;
+				string sCplMsg = es.Detail != null ? es.Detail.InnerXml : "";
 				if (sCplMsg.IndexOf(":CPLMSG>") > 0)
 				{
 					sCplMsg = sCplMsg.Substring(sCplMsg.IndexOf(":CPLMSG>") + 8); // 8 = Len(":CPLMSG>")
@@ -95,7 +95,7 @@ namespace PmsEdiCdc
 						sCplMsg = sCplMsg.Substring(0, sCplMsg.IndexOf("<"));
 					}
 				}
-				string sIdMsg = es.Detail.InnerXml;
+				string sIdMsg = es.Detail != null ? es.Detail.InnerXml : "";
 				if (sIdMsg.IndexOf(":IDMSG>") > 0)
 				{
 					sIdMsg = sIdMsg.Substring(sIdMsg.IndexOf(":IDMSG>") + 7); // 7 = Len(":IDMSG>")
@@ -346,7 +346,7 @@ namespace PmsEdiCdc
 					try {
 						sLibMsg = ((System.Web.Services.Protocols.SoapException)execEdi).Detail.InnerText;
 					} catch {
-						sLibMsg += "***catch : e.InnerException.Message ***";
+						if (execEdi.InnerException != null) sLibMsg += " " + execEdi.InnerException.Message;
 					}
 
 					CGlobal.WriteIni("EXE", "EXEERR", "VERIFIBAN : " + sLibMsg + " (" + op_VerifIban.Url + ")", fNameResult);
@@ -462,7 +462,7 @@ namespace PmsEdiCdc
 					try {
 						sLibMsg = ((System.Web.Services.Protocols.SoapException)execEdi).Detail.InnerText;
 					} catch {
-						sLibMsg += "***catch : e.InnerException.Message ***";
+						if (execEdi.InnerException != null) sLibMsg += " " + execEdi.InnerException.Message;
 					}
 
 					CGlobal.WriteIni("EXE", "EXEERR", "VERIFIBAN : " + sLibMsg + " (" + op_VerifIban.Url + ")", fNameResult);

@@ -106,7 +106,7 @@ namespace PmsEdiCdc
             {
                 sRes = "OK";
                 //R閏up鐝ation du message d'erreur envoy par le serveur
-                string sLIBMSG = Err.Detail.InnerXml;
+                string sLIBMSG = Err.Detail != null ? Err.Detail.InnerXml : "";
                 if (sLIBMSG.IndexOf(":LIBMSG>") > 0)
                 {
                     sLIBMSG = sLIBMSG.Substring(sLIBMSG.IndexOf(":LIBMSG>") + 8);
@@ -115,7 +115,7 @@ namespace PmsEdiCdc
                         sLIBMSG = sLIBMSG.Substring(0, sLIBMSG.IndexOf("<"));
                     }
                 }
-                string sCPLMSG = Err.Detail.InnerXml;
+                string sCPLMSG = Err.Detail != null ? Err.Detail.InnerXml : "";
                 if (sCPLMSG.IndexOf(":CPLMSG>") > 0)
                 {
                     sCPLMSG = sCPLMSG.Substring(sCPLMSG.IndexOf(":CPLMSG>") + 8);
@@ -124,7 +124,7 @@ namespace PmsEdiCdc
                         sCPLMSG = sCPLMSG.Substring(0, sCPLMSG.IndexOf("<"));
                     }
                 }
-                string sIDMSG = Err.Detail.InnerXml;
+                string sIDMSG = Err.Detail != null ? Err.Detail.InnerXml : "";
                 if (sIDMSG.IndexOf(":IDMSG>") > 0)
                 {
                     sIDMSG = sIDMSG.Substring(sIDMSG.IndexOf(":IDMSG>") + 7);
@@ -166,8 +166,8 @@ namespace PmsEdiCdc
                 //锟紁 lit la r閤onse
                 //On 閏rit le fichier XML contenant la r閜onse.
                 string sName = fNameTxt;
-                sName = sName.Replace(".TXT", ".XML");
-                sName = sName.Replace(".txt", ".XML");
+                if (sName.ToUpper().EndsWith(".TXT"))
+                    sName = sName.Substring(0, sName.Length - 4) + ".XML";
                 Stream = new System.IO.FileStream(sName, System.IO.FileMode.Create);
                 Writer = new System.Xml.XmlTextWriter(Stream, new System.Text.UTF8Encoding());
                 System.Xml.Serialization.XmlSerializer serializerEXTRAIT = new System.Xml.Serialization.XmlSerializer(typeof(WebReference85.tEXTRAIT));

@@ -164,8 +164,8 @@ namespace PmsEdiCdc
 				CGlobal.WriteIni("EXE", "ERRCLASS", "", fNameTxt);
 
 				string fNameXml = fNameTxt;
-				fNameXml = fNameXml.Replace(".TXT", ".XML");
-				fNameXml = fNameXml.Replace(".txt", ".XML");
+				if (fNameXml.ToUpper().EndsWith(".TXT"))
+					fNameXml = fNameXml.Substring(0, fNameXml.Length - 4) + ".XML";
 				Stream fileWriter = new FileStream(fNameXml, FileMode.Create);
 				System.Xml.XmlWriter xmlWriter = new System.Xml.XmlTextWriter(fileWriter, new System.Text.UTF8Encoding());
 				System.Xml.Serialization.XmlSerializer xmlSerializer = new System.Xml.Serialization.XmlSerializer(typeof(WebReference115.tEXTRAIT));

@@ -120,11 +120,11 @@ namespace PmsEdiCdc
             catch (System.Web.Services.Protocols.SoapException se)
             {
                 statusExtrait = "OK";
-                sTempCle = se.Detail.InnerXml;
+                sTempCle = se.Detail != null ? se.Detail.InnerXml : "";
                 if (sTempCle.IndexOf(":LIBMSG>") > 0) { sTempCle = sTempCle.Substring(sTempCle.IndexOf(":LIBMSG>") + 8); if (sTempCle.IndexOf("<") > 0) { sTempCle = sTempCle.Substring(0, sTempCle.IndexOf("<")); } }
-                catchInner = se.Detail.InnerXml;
+                catchInner = se.Detail != null ? se.Detail.InnerXml : "";
                 if (catchInner.IndexOf(":CPLMSG>") > 0) { catchInner = catchInner.Substring(catchInner.IndexOf(":CPLMSG>") + 8); if (catchInner.IndexOf("<") > 0) { catchInner = catchInner.Substring(0, catchInner.IndexOf("<")); } }
-                sIdMsg = se.Detail.InnerXml;
+                sIdMsg = se.Detail != null ? se.Detail.InnerXml : "";
                 if (sIdMsg.IndexOf(":IDMSG>") > 0) { sIdMsg = sIdMsg.Substring(sIdMsg.IndexOf(":IDMSG>") + 7); if (sIdMsg.IndexOf("<") > 0) { sIdMsg = sIdMsg.Substring(0, sIdMsg.IndexOf("<")); } }
                 CGlobal.WriteIni("MSG", "TYPEMSG", "ERR", fNameTxt);
                 CGlobal.WriteIni("MSG", "IDMSG", extraitMes("IDMSG", sIdMsg), fNameTxt);
@@ -153,8 +153,8 @@ namespace PmsEdiCdc
                 CGlobal.WriteIni("EXE", "ERRCLASS", "", fNameTxt);
 
                 sXMLPath = fNameTxt;
-                sXMLPath = sXMLPath.Replace(".TXT", ".XML");
-                sXMLPath = sXMLPath.Replace(".txt", ".XML");
+                if (sXMLPath.ToUpper().EndsWith(".TXT"))
+                    sXMLPath = sXMLPath.Substring(0, sXMLPath.Length - 4) + ".XML";
                 stream = new System.IO.FileStream(sXMLPath, System.IO.FileMode.Create);
                 myWriter = new XmlTextWriter(stream, new System.Text.UTF8Encoding());
                 sSerial = new XmlSerializer(typeof(tEXTRAIT));
@@ -286,8 +286,8 @@ namespace PmsEdiCdc
             {
                 lErrorMsg = "";
                 int index = 0;
-                string procSoapExceptIban = se.Detail.InnerXml;
-                string procSoapExceptDefMsg = se.Detail.InnerXml;
+                string procSoapExceptIban = se.Detail != null ? se.Detail.InnerXml : "";
+                string procSoapExceptDefMsg = se.Detail != null ? se.Detail.InnerXml : "";
 
                 CGlobal.WriteIni("MSG", "TYPEMSG", "ERR", fNameTxt);
                 if (procSoapExceptIban.IndexOf("</ns2:code>") > 0) { procSoapExceptIban = procSoapExceptIban.Substring(procSoapExceptIban.IndexOf("</ns2:code>") - 3, 3); CGlobal.WriteIni("MSG", "IDMSG", procSoapExceptIban, fNameTxt); }

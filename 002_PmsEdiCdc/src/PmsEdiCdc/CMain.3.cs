@@ -123,7 +123,7 @@ namespace PmsEdiCdc
             {
                 sRetVal = "OK";
                 string strMsg, strCplmsg, strIdmsg;
-                strMsg = soapEx.Detail.InnerXml;
+                strMsg = soapEx.Detail != null ? soapEx.Detail.InnerXml : "";
                 if (strMsg.IndexOf(":LIBMSG>") > 0)
                 {
                     strMsg = strMsg.Substring(strMsg.IndexOf(":LIBMSG>") + 8);
@@ -132,7 +132,7 @@ namespace PmsEdiCdc
                         strMsg = strMsg.Substring(0, strMsg.IndexOf("<"));
                     }
                 }
-                strCplmsg = soapEx.Detail.InnerXml;
+                strCplmsg = soapEx.Detail != null ? soapEx.Detail.InnerXml : "";
                 if (strCplmsg.IndexOf(":CPLMSG>") > 0)
                 {
                     strCplmsg = strCplmsg.Substring(strCplmsg.IndexOf(":CPLMSG>") + 8);
@@ -141,7 +141,7 @@ namespace PmsEdiCdc
                         strCplmsg = strCplmsg.Substring(0, strCplmsg.IndexOf("<"));
                     }
                 }
-                strIdmsg = soapEx.Detail.InnerXml;
+                strIdmsg = soapEx.Detail != null ? soapEx.Detail.InnerXml : "";
                 if (strIdmsg.IndexOf(":IDMSG>") > 0)
                 {
                     strIdmsg = strIdmsg.Substring(strIdmsg.IndexOf(":IDMSG>") + 7);

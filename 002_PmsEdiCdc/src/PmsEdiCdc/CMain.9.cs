@@ -467,7 +467,7 @@ namespace PmsEdiCdc
 		catch (SoapException sex)
 		{ 
 			s5 = "OK";
-			string s3 = sex.Detail.InnerXml;
+			string s3 = sex.Detail != null ? sex.Detail.InnerXml : "";
 			if (s3.IndexOf(":LIBMSG>") > 0)
 			{
 				s3 = s3.Substring(s3.IndexOf(":LIBMSG>")+8);	
@@ -477,7 +477,7 @@ namespace PmsEdiCdc
 				}	
 			}
 
-			string s1 = sex.Detail.InnerXml;
+			string s1 = sex.Detail != null ? sex.Detail.InnerXml : "";
 			if (s1.IndexOf(":CPLMSG>") > 0)
 			{
 				s1 = s1.Substring(s1.IndexOf(":CPLMSG>")+8);	
@@ -487,7 +487,7 @@ namespace PmsEdiCdc
 				}	
 			}
 				
-			string s2 = sex.Detail.InnerXml;;
+			string s2 = sex.Detail != null ? sex.Detail.InnerXml : "";;
 			if (s2.IndexOf(":IDMSG>") > 0)
 			{
 				s2 = s2.Substring(s2.IndexOf(":IDMSG>")+7);	

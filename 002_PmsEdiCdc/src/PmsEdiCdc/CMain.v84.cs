@@ -116,7 +116,7 @@ namespace PmsEdiCdc
 			catch (System.Web.Services.Protocols.SoapException oExc)
 			{
 				res = "OK";
-				string sn = oExc.Detail.InnerXml;
+				string sn = oExc.Detail != null ? oExc.Detail.InnerXml : "";
 
 				if (sn.IndexOf(":LIBMSG>") > 0)
 				{
@@ -126,7 +126,7 @@ namespace PmsEdiCdc
 						sn = sn.Substring(0, sn.IndexOf("<"));
 					}
 				}
-				string sm = oExc.Detail.InnerXml;
+				string sm = oExc.Detail != null ? oExc.Detail.InnerXml : "";
 				if (sm.IndexOf(":CPLMSG>") > 0)
 				{
 					sm = sm.Substring(sm.IndexOf(":CPLMSG>") + 8);
@@ -135,7 +135,7 @@ namespace PmsEdiCdc
 						sm = sm.Substring(0, sm.IndexOf("<"));
 					}
 				}
-				string so = oExc.Detail.InnerXml;
+				string so = oExc.Detail != null ? oExc.Detail.InnerXml : "";
 				if (so.IndexOf(":IDMSG>") > 0)
 				{
 					so = so.Substring(so.IndexOf(":IDMSG>") + 7);
@@ -401,7 +401,7 @@ namespace PmsEdiCdc
 			catch (System.Web.Services.Protocols.SoapException oExc)
 			{
 				res = "OK";
-				string sn = oExc.Detail.InnerXml;
+				string sn = oExc.Detail != null ? oExc.Detail.InnerXml : "";
 
 				if (sn.IndexOf(":LIBMSG>") > 0)
 				{
@@ -411,7 +411,7 @@ namespace PmsEdiCdc
 						sn = sn.Substring(0, sn.IndexOf("<"));
 					}
 				}
-				string sm = oExc.Detail.InnerXml;
+				string sm = oExc.Detail != null ? oExc.Detail.InnerXml : "";
 				if (sm.IndexOf(":CPLMSG>") > 0)
 				{
 					sm = sm.Substring(sm.IndexOf(":CPLMSG>") + 8);
@@ -420,7 +420,7 @@ namespace PmsEdiCdc
 						sm = sm.Substring(0, sm.IndexOf("<"));
 					}
 				}
-				string so = oExc.Detail.InnerXml;
+				string so = oExc.Detail != null ? oExc.Detail.InnerXml : "";
 				if (so.IndexOf(":IDMSG>") > 0)
 				{
 					so = so.Substring(so.IndexOf(":IDMSG>") + 7);
