@@ -2,6 +2,7 @@ using System;
 using System.IO;
 using System.Linq;
 using System.Text;
+using System.Xml.Linq;
 using Xunit;
 
 namespace PmsEdiCdc.Tests
@@ -121,6 +122,19 @@ namespace PmsEdiCdc.Tests
             AssertAccepted(file, id);
             Assert.Equal("AFF" + id, Ini(file, "AO", "IDAFF"));
             Assert.Contains("<MNTDEST>12.34</MNTDEST>", File.ReadAllText(Path.Combine(folder, "vrt.xml")));
+        }
+
+        [Theory]
+        [InlineData("TEST1.30")]   // 9.0
+        [InlineData("TEST1.50")]   // 11.0
+        public void Vrt_LongLabel_CutsEachOfItsThreeLinesTo35Characters(string version)
+        {
+            string label = string.Concat(Enumerable.Range(0, 12).Select(n => "Ligne " + n.ToString("000") + " "));
+            string file = Run("VRT+" + version, "vrt", Transfer(Unique(), "1", Dest("DEST", Outside, "DURAND Paul", "12,34")).Replace("Vente MARTIN / DURAND", label));
+
+            Assert.Equal("OK", Ini(file, "EXE", "EXERESULT"));
+            Assert.Equal(new[] { label.Substring(0, 35), label.Substring(35, 35), label.Substring(70, 35) },
+                XElement.Load(Path.Combine(folder, "vrt.xml")).Descendants().Where(e => e.Name.LocalName == "TXTLIB").Select(e => e.Value));
         }
 
         [Theory]

@@ -147,6 +147,19 @@ namespace PmsEdiCdc.Tests
         }
 
         [Fact]
+        public void PlaneteSend_MissingSource_AnswersErr()
+        {
+            CGlobal.WriteIni("PLANETE", "OUTBOX", "envois", Ini);
+            string file = Exchange("send", "[DEM]\nSOURCE=absent.xml\nFLOWID=FICEN_TB_V2_REQ\nUNIQUEID=TDB2026\nID=tableau-bord\n"
+                + "MANUFACTURERID=pms#ficen#v1.0\nFROM=not_75001\nTO=ficen\n");
+
+            Run("PLANETE_SEND+TEST1.55", file);
+
+            Assert.Equal("ERR", Value(file, "EXE", "EXERESULT"));
+            Assert.Contains("absent.xml", Value(file, "EXE", "EXEERR"));
+        }
+
+        [Fact]
         public void PlaneteSend_Rest_SendsThroughServiceRealAndKeepsTheMessageNumber()
         {
             // ServiceReal.exe (part 003) of this build sends C:\tmp\WebAller.txt through its
