@@ -1,5 +1,5 @@
 /*
- * PELRAZO: classes of the declaration that the export fills (cDataLORROZA.5.cs) and that no generated file of
+ * PELRAZO: classes of the declaration that the export fills (cDataLORROZA.V2_00.cs) and that no generated file of
  * this year held, written from their users in the style of the generated classes beside them.
  */
 namespace PELRAZO {

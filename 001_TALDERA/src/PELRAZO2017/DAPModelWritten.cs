@@ -1,5 +1,5 @@
 /*
- * PELRAZO2017: classes of the declaration that the export fills (cDataLORROZA.2.cs) and that no generated file of
+ * PELRAZO2017: classes of the declaration that the export fills (cDataLORROZA.V2017.cs) and that no generated file of
  * this year held, written from their users in the style of the generated classes beside them.
  */
 namespace PELRAZO2017 {

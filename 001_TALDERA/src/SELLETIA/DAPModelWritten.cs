@@ -1,5 +1,5 @@
 /*
- * SELLETIA: classes of the declaration that the export fills (cDataLORROZA.4.cs) and that no generated file of
+ * SELLETIA: classes of the declaration that the export fills (cDataLORROZA.V2015.cs) and that no generated file of
  * this year held, written from their users in the style of the generated classes beside them.
  */
 namespace SELLETIA {

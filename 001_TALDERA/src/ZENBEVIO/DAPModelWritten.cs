@@ -1,5 +1,5 @@
 /*
- * ZENBEVIO: classes of the declaration that the export fills (cDataLORROZA.3.cs) and that no generated file of
+ * ZENBEVIO: classes of the declaration that the export fills (cDataLORROZA.V2016.cs) and that no generated file of
  * this year held, written from their users in the style of the generated classes beside them.
  */
 namespace TALDERA.ZENBEVIO {

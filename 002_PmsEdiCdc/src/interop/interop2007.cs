@@ -1,5 +1,5 @@
 // Transfer-request ("demande de virement") interop types of the XML namespace interoperabilite.real.not/FR/2007,
-// written from their users (CMain.6.cs execVRTDEM2TXT, CMain.7.cs execVRTDEM2XML2007, CMain.8.cs execREFTYPE2007_TO_INI)
+// written from their users (CMain.AOSave120AndVrtDem2Txt.cs execVRTDEM2TXT, CMain.VrtDem2Xml2007And2008.cs execVRTDEM2XML2007, CMain.VrtDem2009ErrRefTypeAndRefClot.cs execREFTYPE2007_TO_INI)
 // in the form of erreur_Type (Password201906.cs): public fields, XmlSerializer attributes.
 // Demande_Virement is the older (2005) request, read by execVRTDEM2TXT after the 2007 and V3 forms.
 using System;

@@ -1,6 +1,6 @@
 // Transfer-request ("demande de virement") interop types of the XML namespace interoperabilite.real.not/FR/V3
-// (request versions V3 and V4), written from their users (CMain.6.cs execVRTDEM2TXT, CMain.7.cs execVRTDEM2XML2008,
-// CMain.8.cs execVRTDEM2XML2009, execVRTDEMERR2XML2008/2009, execREFTYPE2008_TO_INI/2009_TO_INI)
+// (request versions V3 and V4), written from their users (CMain.AOSave120AndVrtDem2Txt.cs execVRTDEM2TXT, CMain.VrtDem2Xml2007And2008.cs execVRTDEM2XML2008,
+// CMain.VrtDem2009ErrRefTypeAndRefClot.cs execVRTDEM2XML2009, execVRTDEMERR2XML2008/2009, execREFTYPE2008_TO_INI/2009_TO_INI)
 // in the form of erreur_Type (Password201906.cs): public fields, XmlSerializer attributes.
 // Prenom_Etat_Civil_Type and Enum_Type_Voies are shared with the 2007 types (interop2007.cs).
 using System;
