@@ -410,8 +410,7 @@ namespace TALDERA
             float dpiX, dpiY;
             dpiX = gX.DpiX; dpiY = gX.DpiY;
             gX.Dispose(); cX.Dispose();
-            float res = (float)x * (float)dpiX / 96;
-            return (float)x * (float)dpiX / 96;
+            return x * dpiX / 96;
         }
 
         private void DrawVersionFormulaire(Graphics g, Bitmap bmPage, float prc)

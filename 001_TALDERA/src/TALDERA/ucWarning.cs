@@ -133,7 +133,6 @@ namespace TALDERA
             Point p = this.PointToScreen(Point.Empty);            
             ucTootip1.Parent = FindForm();
             p = FindForm().PointToClient(p);
-            p.X = p.X;
             // Lines up the tooltip's right edge with this control's right edge, 10 px above it;
             // for example, p = (300, 200), a 150x40 tooltip and Width 20 give (170, 150).
             ucTootip1.Location = new Point(p.X - ucTootip1.Width+this.Width, p.Y - ucTootip1.Height - 10);
