@@ -1,4 +1,4 @@
-// CDC EDI notarial web services, version 8.5: the data types and enumerations used by the callers, in the form of the generated proxies; after the 8.x contract (003_ServiceReal/src types.vb, EDIcdc.vb, avopere.2.vb, Reference1.vb).
+// CDC EDI notarial web services, version 8.5: the data types and enumerations used by the callers, in the form of the generated proxies; after the 8.x contract (003_ServiceReal/src types.vb, EDIcdc.vb, avopere.Types.vb, Reference1.vb).
 
 namespace PmsEdiCdc.WebReference85 {
     using System.Xml.Serialization;
