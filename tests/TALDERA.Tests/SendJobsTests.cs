@@ -338,6 +338,8 @@ namespace TALDERA.Tests
             List<cDAPCptRenum> items = app.dataCompta.cptRenum.items.Cast<cDAPCptRenum>().ToList();
             Assert.Equal(new[] { "706110", "706120", "706200" }, items.Select(i => i.sOldNCPT).OrderBy(s => s).ToArray());
             Assert.Equal(3, items.Select(i => i.sNewNCPT).Distinct().Count());
+            // The formalities account keeps its eight digits under its own root.
+            Assert.Equal("70612000", items.Single(i => i.sOldNCPT == "706120").sNewNCPT);
         }
     }
 }

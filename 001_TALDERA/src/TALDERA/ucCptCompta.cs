@@ -190,7 +190,7 @@ namespace TALDERA
                         break;
                     default:
                         cbPCN.Items.Add(new CptPCN("706110", "70611 - Emoluments fixes - Actes".ToUpper()));
-                        cbPCN.Items.Add(new CptPCN("70612", "70612 - Emoluments fixes - Formalités".ToUpper()));
+                        cbPCN.Items.Add(new CptPCN("706120", "70612 - Emoluments fixes - Formalités".ToUpper()));
                         cbPCN.Items.Add(new CptPCN("706129", "706129 - Ecrêtement sur émol. de ormalités".ToUpper()));
                         break;
                 }
