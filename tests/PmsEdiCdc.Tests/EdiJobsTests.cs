@@ -158,11 +158,14 @@ namespace PmsEdiCdc.Tests
         public void Ao_AsksTheNoticeOfAnEarlierTransfer(string version)
         {
             string id = Unique();
-            string refedi = AssertAccepted(Run("VRT+" + version, "vrt", Transfer(id, "1", Dest("DEST", Outside, "DURAND Paul", "15,00"))), id);
+            string refedi = AssertAccepted(Run("VRT+" + version, "vrt", Transfer(id, "1", Dest("DEST", Outside, "DURAND Paul", "15,00"))
+                + "[REFEXT1]\nNOMCLEEXT=DOSSIER\nVCLEEXT=D42\n\n[REFEXT2]\nNOMCLEEXT=LOT\nVCLEEXT=7\n"), id);
 
             string file = Run("AO+" + version, "ao", "[VIREMENT]\nIDCLT=42\nUNIQUEID=" + id + "\n");
 
             Assert.Equal(refedi, AssertAccepted(file, id));
+            Assert.Equal("D42", Ini(file, "AO", "REFEXT1_VCLEEXT"));
+            Assert.Equal("LOT", Ini(file, "AO", "REFEXT2_NOMCLEEXT"));
             Assert.Contains("<TYPEDEM>AO</TYPEDEM>", File.ReadAllText(Path.Combine(folder, "ao-AODEM.xml")));
         }
 

@@ -45,8 +45,8 @@ namespace PmsEdiCdc {
                 if (ediAVO.VIREMENT.REFVIRT.CODE.REFEXT != null) {
                     if (ediAVO.VIREMENT.REFVIRT.CODE.REFEXT.Length > 0) {
                         for (i = 0; i < ediAVO.VIREMENT.REFVIRT.CODE.REFEXT.Length; i++) {
-                            CGlobal.WriteIni("AO", "REFEXT" + i + 1 + "_NOMCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].NOMCLEEXT), fNameTxt);
-                            CGlobal.WriteIni("AO", "REFEXT" + i + 1 + "_VCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].VCLEEXT), fNameTxt);
+                            CGlobal.WriteIni("AO", "REFEXT" + (i + 1) + "_NOMCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].NOMCLEEXT), fNameTxt);
+                            CGlobal.WriteIni("AO", "REFEXT" + (i + 1) + "_VCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].VCLEEXT), fNameTxt);
                         }
                     }
                 }
@@ -158,8 +158,8 @@ namespace PmsEdiCdc {
                 if (ediAVO.VIREMENT.REFVIRT.CODE.REFEXT != null) {
                     if (ediAVO.VIREMENT.REFVIRT.CODE.REFEXT.Length > 0) {
                         for (i = 0; i < ediAVO.VIREMENT.REFVIRT.CODE.REFEXT.Length; i++) {
-                            CGlobal.WriteIni("AO", "REFEXT" + i + 1 + "_NOMCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].NOMCLEEXT), fNameTxt);
-                            CGlobal.WriteIni("AO", "REFEXT" + i + 1 + "_VCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].VCLEEXT), fNameTxt);
+                            CGlobal.WriteIni("AO", "REFEXT" + (i + 1) + "_NOMCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].NOMCLEEXT), fNameTxt);
+                            CGlobal.WriteIni("AO", "REFEXT" + (i + 1) + "_VCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].VCLEEXT), fNameTxt);
                         }
                     }
                 }
@@ -271,8 +271,8 @@ namespace PmsEdiCdc {
                 if (ediAVO.VIREMENT.REFVIRT.CODE.REFEXT != null) {
                     if (ediAVO.VIREMENT.REFVIRT.CODE.REFEXT.Length > 0) {
                         for (i = 0; i < ediAVO.VIREMENT.REFVIRT.CODE.REFEXT.Length; i++) {
-                            CGlobal.WriteIni("AO", "REFEXT" + i + 1 + "_NOMCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].NOMCLEEXT), fNameTxt);
-                            CGlobal.WriteIni("AO", "REFEXT" + i + 1 + "_VCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].VCLEEXT), fNameTxt);
+                            CGlobal.WriteIni("AO", "REFEXT" + (i + 1) + "_NOMCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].NOMCLEEXT), fNameTxt);
+                            CGlobal.WriteIni("AO", "REFEXT" + (i + 1) + "_VCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].VCLEEXT), fNameTxt);
                         }
                     }
                 }

@@ -62,8 +62,8 @@ namespace PmsEdiCdc
 					{
 						for (i=0; i<ediAVO.VIREMENT.REFVIRT.CODE.REFEXT.Length; i++)
 						{
-							CGlobal.WriteIni("AO", "REFEXT" + i + 1 + "_NOMCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].NOMCLEEXT), fNameTxt);
-							CGlobal.WriteIni("AO", "REFEXT" + i + 1 + "_VCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].VCLEEXT), fNameTxt);
+							CGlobal.WriteIni("AO", "REFEXT" + (i + 1) + "_NOMCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].NOMCLEEXT), fNameTxt);
+							CGlobal.WriteIni("AO", "REFEXT" + (i + 1) + "_VCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].VCLEEXT), fNameTxt);
 						}
 					}
 				}

@@ -290,8 +290,8 @@ namespace PmsEdiCdc
 					{
 						for (i=0 ; i < ediAVO.VIREMENT.REFVIRT.CODE.REFEXT.Length ; i++)
 						{
-							CGlobal.WriteIni("AO", "REFEXT" + i.ToString() + 1.ToString() + "_NOMCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].NOMCLEEXT), fNameTxt);
-							CGlobal.WriteIni("AO", "REFEXT" + i.ToString() + 1.ToString() + "_VCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].VCLEEXT), fNameTxt);
+							CGlobal.WriteIni("AO", "REFEXT" + (i + 1).ToString() + "_NOMCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].NOMCLEEXT), fNameTxt);
+							CGlobal.WriteIni("AO", "REFEXT" + (i + 1).ToString() + "_VCLEEXT", GetStringStr(ediAVO.VIREMENT.REFVIRT.CODE.REFEXT[i].VCLEEXT), fNameTxt);
 						}
 					}
 				}
