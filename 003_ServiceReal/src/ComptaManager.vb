@@ -1405,7 +1405,7 @@ Public Class ComptaManager
             ' application de visionnage du fichier RTF
             Dim Proc_winword As New Process()
             Proc_winword.StartInfo.FileName = "winword.exe"
-            Proc_winword.StartInfo.Arguments = FicRtf
+            Proc_winword.StartInfo.Arguments = """" & FicRtf & """"
             Proc_winword.Start()
         End If
     End Sub
@@ -1472,15 +1472,14 @@ Public Class ComptaManager
 
                 If modele <> "" Then
                     modele = MettreEnFormeRtfFacture(modele, FactureP)
-                    ' Replace changes every ".xml" in the path, folder names included;
-                    ' "C:\a.xml.d\f.xml" becomes "C:\a.rtf.d\f.rtf". A path without ".xml"
-                    ' maps to itself, and the RTF then overwrites the source XML.
-                    fs = IO.File.Open(pFicXml.Replace(".xml", ".rtf"), IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.ReadWrite)
+                    ' Only the extension changes, whatever its case: "C:\a.xml.d\F.XML" becomes
+                    ' "C:\a.xml.d\F.rtf", and a path without extension gets ".rtf" added.
+                    fs = IO.File.Open(IO.Path.ChangeExtension(pFicXml, ".rtf"), IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.ReadWrite)
                     With New IO.StreamWriter(fs, System.Text.Encoding.GetEncoding(28591))
                         .Write(modele)
                         .Close()
                     End With
-                    Return pFicXml.Replace(".xml", ".rtf")
+                    Return IO.Path.ChangeExtension(pFicXml, ".rtf")
                 End If
             Catch ex As Exception
                 MsgBox("Erreur de Traitement du fichier XML de facture")

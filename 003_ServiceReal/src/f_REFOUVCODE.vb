@@ -33,7 +33,7 @@ Public Class f_REFOUVCODE
         End If
     End Sub
     ''' <summary>
-    ''' Only the scalar codes and dates are copied back.
+    ''' The codes, dates and external keys are copied back.
     ''' </summary>
     Public Function TotREFOUVCODE() As tCODE
         Dim ltREFOUVCODE As New tCODE
@@ -42,6 +42,12 @@ Public Class f_REFOUVCODE
         ltREFOUVCODE.DTEDI = f_DTEDI
         ltREFOUVCODE.REFTC = f_REFTC
         ltREFOUVCODE.DTTC = f_DTTC
+        If Not f_REFEXT Is Nothing Then
+            ReDim ltREFOUVCODE.REFEXT(f_REFEXT.Length - 1)
+            For ulI As Integer = 0 To f_REFEXT.Length - 1
+                ltREFOUVCODE.REFEXT(ulI) = f_REFEXT(ulI).TotCODECLEEXT
+            Next
+        End If
         Return ltREFOUVCODE
     End Function
 End Class

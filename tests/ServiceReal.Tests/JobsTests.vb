@@ -83,6 +83,12 @@ Public Class JobsTests
         Assert.Contains("V0001\cell", rtf)
         Assert.Contains("Solde : 269,50", rtf)
         Assert.DoesNotContain("[MONTANT_VIR]", rtf)
+
+        ' An upper-case extension: the RTF goes beside the invoice, which stays as it was.
+        File.Copy("facture.xml", "FACTURE2.XML")
+        Call New Lanceur().Lancer("GENFACT|FACTURE2.XML")
+        Assert.StartsWith("{\rtf1", File.ReadAllText("FACTURE2.rtf"))
+        Assert.Equal(File.ReadAllText("facture.xml"), File.ReadAllText("FACTURE2.XML"))
     End Sub
 
     <Fact>
